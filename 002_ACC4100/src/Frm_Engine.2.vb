@@ -1,0 +1,456 @@
+Partial Public Class Frm_Engine
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Controls are numbered rather than named. Linguister is the one place that maps each control
+    ''' to the setting it shows, so use it to find a field before changing it.
+    ''' </summary>
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents EditConfig_1 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_4 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_5 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_6 As NorleNix.EditConfig_
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents EditConfig_8 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_9 As NorleNix.EditConfig_
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents EditConfig_7 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_10 As NorleNix.EditConfig_
+    Friend WithEvents CheckBox6 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBox7 As System.Windows.Forms.CheckBox
+    Friend WithEvents EditConfig_11 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_12 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_13 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_14 As NorleNix.EditConfig_
+    Friend WithEvents CheckBox9 As System.Windows.Forms.CheckBox
+    Friend WithEvents EditConfig_15 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_22 As NorleNix.EditConfig_
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox11 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents EditConfig_17 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_18 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_19 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_20 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_21 As NorleNix.EditConfig_
+    Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox10 As System.Windows.Forms.CheckBox
+    Friend WithEvents EditConfig_16 As NorleNix.EditConfig_
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox8 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox5 As System.Windows.Forms.CheckBox
+    Friend WithEvents EditConfig_2 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_3 As NorleNix.EditConfig_
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents EditConfig_25 As NorleNix.EditConfig_
+    Friend WithEvents CheckBox12 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBox13 As System.Windows.Forms.CheckBox
+    Friend WithEvents EditConfig_23 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_24 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_26 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_27 As NorleNix.EditConfig_
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox15 As System.Windows.Forms.CheckBox
+    Friend WithEvents EditConfig_29 As NorleNix.EditConfig_
+    Friend WithEvents CheckBox14 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents EditConfig_28 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_30 As NorleNix.EditConfig_
+    Friend WithEvents CheckBox17 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents EditConfig_33 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_34 As NorleNix.EditConfig_
+    Friend WithEvents CheckBox16 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents EditConfig_31 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_32 As NorleNix.EditConfig_
+    Friend WithEvents CheckBox18 As System.Windows.Forms.CheckBox
+    Friend WithEvents EditConfig_35 As NorleNix.EditConfig_
+    Friend WithEvents CheckBox19 As System.Windows.Forms.CheckBox
+    Friend WithEvents EditConfig_36 As NorleNix.EditConfig_
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents EditConfig_37 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_38 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_39 As NorleNix.EditConfig_
+    Friend WithEvents CheckBox20 As System.Windows.Forms.CheckBox
+
+    ''' <summary>
+    ''' Sets every visible caption from NorleNix.Common.Language. EditConfig_ controls take their
+    ''' caption through CName, and plain WinForms controls take it through Text.
+    ''' </summary>
+    Private Sub Linguister()
+        ' Simplified Chinese is used for 固定 and traditional Chinese for 繁体. Every other Language
+        ' value falls through to English. A control given text in one branch must get text in all
+        ' three; otherwise it keeps its designer text or the text from an earlier call.
+        If NorleNix.Common.Language = NorleNix.Common._Language.固定 Then
+            Me.GroupBox1.Text = "发动机选项"
+            Me.CheckBox1.Text = "ECU报警停机使能"
+            Me.Label1.Text = "发动机类型"
+            Me.Label2.Text = "发动机齿数"
+            Me.EditConfig_1.CName = "额定转速"
+            Me.EditConfig_6.CName = "发动机怠速设置"
+            Me.EditConfig_7.CName = "发动机卸荷转速"
+            Me.GroupBox2.Text = "起动"
+            Me.Label3.Text = "起动次数"
+            ' The 1-10 range appears here only as label text, and it is repeated in all three
+            ' branches. If the limit changes, all three strings must change together.
+            Me.Label4.Text = "(1-10)次"
+            Me.GroupBox3.Text = "起动成功条件内容"
+            Me.EditConfig_4.CName = "转速"
+            Me.EditConfig_5.CName = "油压"
+            Me.GroupBox4.Text = "空压机设置"
+            Me.Label6.Text = "速度信号来源"
+            Me.Label7.Text = "W/L变比"
+            Me.Label10.Text = "W/L频率"
+            Me.GroupBox7.Text = "调速设置"
+            Me.CheckBox5.Text = "加载阀自动控制使能"
+            Me.EditConfig_3.CName = "额定压力"
+            Me.EditConfig_2.CName = "卸荷动作压力"
+            Me.EditConfig_8.CName = "升速速率"
+            Me.EditConfig_9.CName = "降速速率"
+            Me.CheckBox4.Text = "越控模式使能"
+            Me.EditConfig_10.CName = "带载转速"
+            Me.CheckBox6.Text = "预热关联温度"
+            ' Many fields share captions such as 设置值, 返回值 and 延时值 (Set Value, Return, Delay). Only
+            ' the group or check box beside them tells them apart, so moving a field to another
+            ' group changes what it means on screen.
+            Me.EditConfig_11.CName = "设置值"
+            Me.CheckBox7.Text = "超压自动卸载"
+            Me.EditConfig_12.CName = "设置值"
+            Me.EditConfig_13.CName = "返回值"
+            Me.EditConfig_14.CName = "延时值"
+            Me.Label5.Text = "排气温度保护范围"
+            Me.CheckBox8.Text = "开机自动加载使能"
+            Me.CheckBox9.Text = "报警使能"
+            Me.EditConfig_15.CName = "固定怠速设置"
+            Me.CheckBox10.Text = "开机怠速延时关联温度"
+            Me.EditConfig_16.CName = "设置值"
+            Me.CheckBox11.Text = "负载率过高保护"
+            Me.EditConfig_21.CName = "设置值"
+            Me.EditConfig_20.CName = "返回值"
+            Me.EditConfig_19.CName = "延时值"
+            Me.EditConfig_18.CName = "负载率过高降速速率"
+            Me.EditConfig_17.CName = "负载率过高维持转速"
+            Me.Label9.Text = "传感器关联"
+            Me.CheckBox12.Text = "空气预热"
+            Me.Label12.Text = "传感器关联"
+            Me.EditConfig_25.CName = "设置值"
+            Me.EditConfig_22.CName = "ECU源地址"
+            Me.CheckBox13.Text = "旁通阀"
+            Me.EditConfig_24.CName = "转速"
+            Me.EditConfig_26.CName = "压力"
+            Me.EditConfig_23.CName = "延时"
+            Me.EditConfig_27.CName = "运行转速"
+            Me.GroupBox17.Text = "调速设置"
+            Me.Label13.Text = "发动机调速选择"
+            Me.Label14.Text = "容调曲线"
+            Me.CheckBox15.Text = "排气压力高禁止开机"
+            Me.EditConfig_29.CName = "压力值"
+            Me.CheckBox14.Text = "自动排水阀控制"
+            Me.EditConfig_28.CName = "输出时间"
+            Me.EditConfig_30.CName = "间隔时间"
+            Me.CheckBox16.Text = "自动排水阀2控制"
+            Me.EditConfig_31.CName = "输出时间"
+            Me.EditConfig_32.CName = "间隔时间"
+            Me.CheckBox17.Text = "自动排水阀3控制"
+            Me.EditConfig_33.CName = "输出时间"
+            Me.EditConfig_34.CName = "间隔时间"
+            Me.CheckBox18.Text = "发动机水温低禁止加载"
+            Me.EditConfig_35.CName = "设置值"
+            Me.CheckBox19.Text = "排气温度低禁止加载"
+            Me.EditConfig_36.CName = "设置值"
+
+            Me.CheckBox20.Text = "智能水套预热"
+            Me.EditConfig_39.CName = "打开"
+            Me.EditConfig_38.CName = "关闭"
+            Me.EditConfig_37.CName = "最长打开时间"
+            Me.Label16.Text = "范围"
+            Me.Label15.Text = "水套预热关联设置"
+
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体 Then
+            Me.GroupBox1.Text = "發動機選項"
+            Me.CheckBox1.Text = "ECU報警停機使能"
+            Me.Label1.Text = "發動機類型"
+            Me.Label2.Text = "發動機齒數"
+            Me.EditConfig_1.CName = "額定轉速"
+            Me.EditConfig_6.CName = "發動機怠速設置"
+            Me.EditConfig_7.CName = "發動機卸荷轉速"
+            Me.GroupBox2.Text = "起動"
+            Me.Label3.Text = "起動次數"
+            Me.Label4.Text = "(1-10)次"
+            Me.GroupBox3.Text = "起動成功條件內容"
+            Me.EditConfig_4.CName = "轉速"
+            Me.EditConfig_5.CName = "油壓"
+            Me.GroupBox4.Text = "空壓機設置"
+            Me.Label6.Text = "速度信號來源"
+            Me.Label7.Text = "W/L變比"
+            Me.Label10.Text = "W/L頻率"
+            Me.GroupBox7.Text = "調速設置"
+            Me.CheckBox5.Text = "加載閥自動控制使能"
+            Me.EditConfig_3.CName = "額定壓力"
+            Me.EditConfig_2.CName = "卸荷動作壓力"
+            Me.EditConfig_8.CName = "升速速率"
+            Me.EditConfig_9.CName = "降速速率"
+            Me.CheckBox4.Text = "越控模式使能"
+            Me.EditConfig_10.CName = "帶載轉速"
+            Me.CheckBox6.Text = "預熱關聯溫度"
+            Me.EditConfig_11.CName = "設置值"
+            Me.CheckBox7.Text = "超壓自動卸載"
+            Me.EditConfig_12.CName = "設置值"
+            Me.EditConfig_13.CName = "返回值"
+            Me.EditConfig_14.CName = "延時值"
+            Me.Label5.Text = "排氣溫度保護範圍"
+            Me.CheckBox8.Text = "開機自動加載使能"
+            Me.CheckBox9.Text = "報警使能"
+            Me.EditConfig_15.CName = "固定怠速設置"
+            Me.CheckBox10.Text = "開機怠速延時關聯溫度"
+            Me.EditConfig_16.CName = "設置值"
+            Me.CheckBox11.Text = "負載率過高保護"
+            Me.EditConfig_21.CName = "設置值"
+            Me.EditConfig_20.CName = "返回值"
+            Me.EditConfig_19.CName = "延時值"
+            Me.EditConfig_18.CName = "負載率過高降速速率"
+            Me.EditConfig_17.CName = "負載率過高維持轉速"
+            Me.Label9.Text = "傳感器關聯"
+            Me.CheckBox12.Text = "空氣預熱"
+            Me.Label12.Text = "傳感器關聯"
+            Me.EditConfig_25.CName = "設置值"
+            Me.EditConfig_22.CName = "ECU源地址"
+            Me.CheckBox13.Text = "旁通閥"
+            Me.EditConfig_24.CName = "轉速"
+            Me.EditConfig_26.CName = "壓力"
+            Me.EditConfig_23.CName = "延時"
+            Me.EditConfig_27.CName = "運行轉速"
+            Me.GroupBox17.Text = "調速設置"
+            Me.Label13.Text = "發動機調速選擇"
+            Me.Label14.Text = "容調曲線"
+            Me.CheckBox15.Text = "排氣壓力高禁止開機"
+            Me.EditConfig_29.CName = "壓力值"
+            Me.CheckBox14.Text = "自動排水閥控制"
+            Me.EditConfig_28.CName = "輸出時間"
+            Me.EditConfig_30.CName = "間隔時間"
+            Me.CheckBox16.Text = "自動排水閥2控制"
+            Me.EditConfig_31.CName = "輸出時間"
+            Me.EditConfig_32.CName = "間隔時間"
+            Me.CheckBox17.Text = "自動排水閥3控制"
+            Me.EditConfig_33.CName = "輸出時間"
+            Me.EditConfig_34.CName = "間隔時間"
+            Me.CheckBox18.Text = "發動機水溫低禁止加載"
+            Me.EditConfig_35.CName = "設置值"
+            Me.CheckBox19.Text = "排氣溫度低禁止加載"
+            Me.EditConfig_36.CName = "設置值"
+            Me.CheckBox20.Text = "智能水套預熱"
+            Me.EditConfig_39.CName = "打開"
+            Me.EditConfig_38.CName = "關閉"
+            Me.EditConfig_37.CName = "最長打開時間"
+            Me.Label16.Text = "範圍"
+            Me.Label15.Text = "水套預熱關聯設置"
+        Else
+            Me.GroupBox1.Text = "Engine Options"
+            Me.CheckBox1.Text = "Enable ECU Shutdown"
+            Me.Label1.Text = "Engine Type"
+            Me.Label2.Text = "Flywheel Teeth"
+            Me.EditConfig_1.CName = "Rated Speed"
+            Me.EditConfig_6.CName = "Engine Idle"
+            Me.EditConfig_7.CName = "EngineUnloadSpeed"
+            Me.GroupBox2.Text = "Cranking"
+            Me.Label3.Text = "Start Attempts"
+            Me.Label4.Text = "(1-10)times"
+            Me.GroupBox3.Text = "Crank Disconnect Conditions"
+            Me.EditConfig_4.CName = "Speed"
+            Me.EditConfig_5.CName = "Oil Pressure"
+            Me.GroupBox4.Text = "Air Compressor"
+            Me.Label6.Text = "Source Of Speed Signal"
+            Me.Label7.Text = "W/L Ratio"
+            Me.Label10.Text = "W/L Frequency"
+            Me.GroupBox7.Text = "Adjust Speed Set"
+            Me.CheckBox5.Text = "Auto Load Control Enable"
+            Me.EditConfig_3.CName = "Rated Pressure"
+            Me.EditConfig_2.CName = "UnloadActPress"
+            Me.EditConfig_8.CName = "Raise Speed Rate"
+            Me.EditConfig_9.CName = "Drop Speed Rate"
+            Me.CheckBox4.Text = "Override Mode Enable"
+            Me.EditConfig_10.CName = "Load Speed"
+            Me.CheckBox6.Text = "PreHeatLinkTemp"
+            Me.EditConfig_11.CName = "Set Value"
+            Me.CheckBox7.Text = "OverPressUnloading"
+            Me.EditConfig_12.CName = "Set Value"
+            Me.EditConfig_13.CName = "Return"
+            Me.EditConfig_14.CName = "Delay"
+            Me.Label5.Text = "DischargeTemp Protect"
+            Me.CheckBox8.Text = "Startup Auto Load"
+            Me.CheckBox9.Text = "Alarm Enable"
+            Me.EditConfig_15.CName = "Fixed Idle Speed"
+            Me.CheckBox10.Text = "IdleDelay Corre.Temp"
+            Me.EditConfig_16.CName = "Set Value"
+            Me.CheckBox11.Text = "Overload Protect"
+            Me.EditConfig_21.CName = "Set Value"
+            Me.EditConfig_20.CName = "Return"
+            Me.EditConfig_19.CName = "Delay"
+            Me.EditConfig_18.CName = "Overload Drop Speed"
+            Me.EditConfig_17.CName = "Overload Keep Speed"
+            Me.Label9.Text = "Sensor Correlate"
+            Me.CheckBox12.Text = "Air Preheat"
+            Me.Label12.Text = "Sensor Correlate"
+            Me.EditConfig_25.CName = "Set Value"
+            Me.EditConfig_22.CName = "ECU Source Addr"
+            Me.CheckBox13.Text = "Bypass Value Control"
+            Me.EditConfig_24.CName = "Speed"
+            Me.EditConfig_26.CName = "Pressure "
+            Me.EditConfig_23.CName = "Delay"
+            Me.EditConfig_27.CName = "Run Speed"
+            Me.GroupBox17.Text = "Adjust Set"
+            Me.Label13.Text = "EngSpeed control"
+            Me.Label14.Text = "CapacityAdj.Curve"
+            Me.CheckBox15.Text = "High Press Inhibit Start"
+            Me.EditConfig_29.CName = "Set Value"
+            Me.CheckBox14.Text = "Auto DrainControl Set"
+            Me.EditConfig_28.CName = "Output Time"
+            Me.EditConfig_30.CName = "Rest Time"
+            Me.CheckBox16.Text = "Auto DrainControl Set 2"
+            Me.EditConfig_31.CName = "Output Time"
+            Me.EditConfig_32.CName = "Rest Time"
+            Me.CheckBox17.Text = "Auto DrainControl Set 3"
+            Me.EditConfig_33.CName = "Output Time"
+            Me.EditConfig_34.CName = "Rest Time"
+            Me.CheckBox18.Text = "WaterUnderInhibitLoad"
+            Me.EditConfig_35.CName = "Set Value"
+            Me.CheckBox19.Text = "LowTempInhibitLoad"
+            Me.EditConfig_36.CName = "Set Value"
+            Me.CheckBox20.Text = "Smart Water Preheat"
+            Me.EditConfig_39.CName = "Open"
+            Me.EditConfig_38.CName = "Close"
+            Me.EditConfig_37.CName = "Max On Time"
+            Me.Label16.Text = "Arming"
+            Me.Label15.Text = "Water Preheat Corr"
+        End If
+    End Sub
+    ''' <summary>
+    ''' CheckedChanged fires only when Checked actually changes. If loading a setting leaves a box
+    ''' at its designer value, this handler does not run, and the field keeps its designer Enabled
+    ''' state. Any code that sets a box's Checked value must leave the dependent fields in step when
+    ''' the value is unchanged.
+    ''' </summary>
+    Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Only the single value field follows CheckBox6. No panel is involved, so a second field
+        ' for this option would need its own line here.
+        Me.EditConfig_11.Enabled = Me.CheckBox6.Checked
+    End Sub
+    Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Disabling a Panel disables every control inside it, so one assignment covers all the
+        ' over-pressure fields placed in Panel4. A field moved out of the panel stops following
+        ' the box, and one moved into it starts following it.
+        Me.Panel4.Enabled = Me.CheckBox7.Checked
+    End Sub
+
+    Private Sub Frm_Engine_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Moving focus to CheckBox5 takes focus away from whichever control held it, so that
+        ' control's Leave and Validating events run as soon as the pointer enters the form.
+        Me.CheckBox5.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' All three controls follow the box: the value, its label and the sensor combo box. A new
+    ''' control that belongs to this option must be added here as well.
+    ''' </summary>
+    Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.EditConfig_16.Enabled = Me.CheckBox10.Checked
+        Me.Label9.Enabled = Me.CheckBox10.Checked
+        Me.ComboBox4.Enabled = Me.CheckBox10.Checked
+    End Sub
+
+    Private Sub EditConfig_19_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub EditConfig_18_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub CheckBox11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Every control inside Panel8 follows CheckBox11, so the overload set, return and delay
+        ' values and the drop and keep speeds are enabled only while their fields sit in that
+        ' panel.
+        Me.Panel8.Enabled = Me.CheckBox11.Checked
+
+    End Sub
+
+    Private Sub CheckBox12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Panel7.Enabled = Me.CheckBox12.Checked
+
+    End Sub
+
+    Private Sub CheckBox13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The bypass valve's speed, pressure, delay and run speed fields follow CheckBox13 only
+        ' while they are placed inside Panel9.
+        Me.Panel9.Enabled = Me.CheckBox13.Checked
+    End Sub
+
+    ''' <summary>
+    ''' The dialog is modal, so ShowDialog blocks and this form cannot be edited until the curve
+    ''' window closes.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim dig As New Frm_RDCurve
+        ' The value 0 is passed to Frm_RDCurve through Tag. What that value selects is decided
+        ' inside that form.
+        dig.Tag = 0
+        dig.ShowDialog()
+        dig.Close()
+
+    End Sub
+
+    Private Sub CheckBox15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The pressure limit that blocks starting is editable only while CheckBox15 is ticked.
+        Me.EditConfig_29.Enabled = Me.CheckBox15.Checked
+    End Sub
+
+    ''' <summary>
+    ''' The three drain valves are CheckBox14 with Panel10, CheckBox16 with Panel11, and CheckBox17
+    ''' with Panel12. The numbers do not run in step, so check these pairings when adding or moving
+    ''' a valve.
+    ''' </summary>
+    Private Sub CheckBox14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Panel10.Enabled = Me.CheckBox14.Checked
+    End Sub
+
+    Private Sub CheckBox16_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Panel11.Enabled = Me.CheckBox16.Checked
+    End Sub
+
+    Private Sub CheckBox17_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Panel12.Enabled = Me.CheckBox17.Checked
+    End Sub
+
+    Private Sub CheckBox18_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.EditConfig_35.Enabled = Me.CheckBox18.Checked
+    End Sub
+
+    Private Sub CheckBox19_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.EditConfig_36.Enabled = Me.CheckBox19.Checked
+    End Sub
+
+    Private Sub CheckBox20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The water jacket preheat open, close and maximum-time fields follow CheckBox20 only
+        ' while they are placed inside Panel13.
+        Me.Panel13.Enabled = Me.CheckBox20.Checked
+    End Sub
+End Class

@@ -1,0 +1,62 @@
+Partial Class Frm_GensState
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Btn_32 As System.Windows.Forms.Button
+    Friend WithEvents Btn_22 As System.Windows.Forms.Button
+    Friend WithEvents LblC_Start As System.Windows.Forms.Label
+    Friend WithEvents Btn_12 As System.Windows.Forms.Button
+    Friend WithEvents Btn_81 As System.Windows.Forms.Button
+    Friend WithEvents Btn_71 As System.Windows.Forms.Button
+    Friend WithEvents Btn_61 As System.Windows.Forms.Button
+    Friend WithEvents Pic_Start As System.Windows.Forms.PictureBox
+    Friend WithEvents Btn_51 As System.Windows.Forms.Button
+    Friend WithEvents Btn_41 As System.Windows.Forms.Button
+    Friend WithEvents Btn_31 As System.Windows.Forms.Button
+    Friend WithEvents Btn_21 As System.Windows.Forms.Button
+    Friend WithEvents Btn_11 As System.Windows.Forms.Button
+    Friend WithEvents Panel_Output As System.Windows.Forms.Panel
+    Friend WithEvents Pic_Output10 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output9 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output4 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output5 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output8 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output7 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output6 As System.Windows.Forms.PictureBox
+    Friend WithEvents LblC_88 As System.Windows.Forms.Label
+    Friend WithEvents LblC_87 As System.Windows.Forms.Label
+    Friend WithEvents LblC_86 As System.Windows.Forms.Label
+    Friend WithEvents LblC_85 As System.Windows.Forms.Label
+    Friend WithEvents LblC_84 As System.Windows.Forms.Label
+    Friend WithEvents LblC_83 As System.Windows.Forms.Label
+    Friend WithEvents LblC_81 As System.Windows.Forms.Label
+    Friend WithEvents LblC_82 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents LblC_102 As System.Windows.Forms.Label
+    Friend WithEvents LblV_102 As System.Windows.Forms.Label
+    Friend WithEvents LblC_101 As System.Windows.Forms.Label
+    Friend WithEvents LblV_101 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents LblC_53 As System.Windows.Forms.Label
+    Friend WithEvents LblC_51 As System.Windows.Forms.Label
+    Friend WithEvents LblC_52 As System.Windows.Forms.Label
+    Friend WithEvents LblV_53 As System.Windows.Forms.Label
+    Friend WithEvents LblV_51 As System.Windows.Forms.Label
+    Friend WithEvents LblV_52 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox14 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox13 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+
+End Class
