@@ -1,6 +1,7 @@
 Imports System.Xml
 Imports System.IO
-Public Class Common
+Partial Public Class Common
+    Inherits SharedFun
     Public Shared isLoadPicture7200 As Boolean
     Public Shared isLoadPicture As Boolean
     Public Shared ModName As String
@@ -245,17 +246,6 @@ Public Class Common
         Return GetMonitorValue(LevelValue) & " %"
     End Function
     ''' <summary>
-    ''' Reads the word as two's complement, so 0x8000..0xFFFF maps to -32768..-1. For example,
-    ''' 0xFFFF gives -1.
-    ''' </summary>
-    Public Shared Function Cint16(ByVal Data As UInt16) As Int16
-        If Data < &H8000 Then
-            Return CInt(Data)
-        Else
-            Return Data - &H10000
-        End If
-    End Function
-    ''' <summary>
     ''' The inverse of Cint16: -1 gives 65535.
     ''' </summary>
     Public Shared Function Cuint16(ByVal Data As Int16) As UInt16
@@ -274,38 +264,6 @@ Public Class Common
         Else
             Return Data - &H100000000
         End If
-    End Function
-    ''' <summary>
-    ''' H16 is the high half. For example, H16=1 and L16=2 gives 65538. 0x7FFFFFFF and 0x7FFFFFFE
-    ''' are the same "++++" and "####" markers as in the 16-bit case.
-    ''' </summary>
-    Public Shared Function CU16toInt32(ByVal H16 As UInt16, ByVal L16 As UInt16) As String
-        If (CInt(H16) << 16) + L16 = Int32.MaxValue Then
-            Return "++++"
-        ElseIf (CInt(H16) << 16) + L16 = 2147483646 Then
-            Return "####"
-        Else
-            Return CStr((CInt(H16) << 16) + L16)
-        End If
-    End Function
-    ''' <summary>
-    ''' When Index is 1 and a user text is given, that text wins over every language. A missing
-    ''' array or an out-of-range Index falls into the Catch and gives "******".
-    ''' </summary>
-    Public Shared Function GetLanString(ByVal Index As UInt16, ByVal Str_C() As String, ByVal Str_TW() As String, ByVal Str_E() As String, Optional ByVal UserString As String = "") As String
-        Try
-            If Index = 1 And UserString <> "" Then '用户段
-                Return UserString
-            ElseIf Language = _Language.简体中文 Then '中文
-                Return Str_C(Index)
-            ElseIf Language = _Language.繁体中文 Then '台湾
-                Return Str_TW(Index)
-            Else '英文
-                Return Str_E(Index)
-            End If
-        Catch ex As Exception
-            Return "******"
-        End Try
     End Function
     Public Shared Function BitByteN(ByVal D As UInt16, ByVal d1 As UInt16) As Boolean
         ' Only the low 4 bits of d1 pick the bit, so d1=17 tests bit 1. For example, D=&H0004 with
@@ -362,7 +320,7 @@ Public Class Common
     End Sub
 
     '提供调试菜单的 16进制字符串改变函数
-    Public Function ByteArray2HexString(ByVal data() As Byte) As String
+    Public Shared Function ByteArray2HexString(ByVal data() As Byte) As String
         Dim str As String = ""
         Dim str2 As String = ""
         Dim b As Byte
