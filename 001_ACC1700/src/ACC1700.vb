@@ -37,7 +37,7 @@ Public Class ACC1700
         ' TreeViewEvents switches on the key, so a key renamed in one branch stops that page
         ' from opening in that language.
         Select Case Common.Language
-            Case _Language.CHINESE
+            Case _Language.简体中文
                 TV.Nodes.Add("Config", "模块配置")
                 With TV.Nodes.Item("Config").Nodes
                     .Add("Module", "模块设置")
@@ -110,7 +110,7 @@ Public Class ACC1700
                 With TV.Nodes.Item("Adjust").Nodes
                     .Add("TimeAdjust", "累计数据")
                 End With
-            Case _Language.TRADITIONAL_CHINESE
+            Case _Language.繁体中文
                 TV.Nodes.Add("Config", "模塊配置")
                 With TV.Nodes.Item("Config").Nodes
                     .Add("Module", "模塊設置")

@@ -538,9 +538,9 @@ Module Common_ACC1700
         If inftxt = info_Text.写入数据失败 Then
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "写配置失败##############################################", False)
         End If
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
             Return info_Text_C(inftxt)
-        ElseIf Language = _Language.Chinese_Taiwan Then
+        ElseIf Language = _Language.繁体中文 Then
             Return info_Text_TW(inftxt)
         Else
             Return info_Text_E(inftxt)
@@ -552,9 +552,9 @@ Module Common_ACC1700
         ' duplicate entries.
         Combo.Items.Clear()
 
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
             Combo.Items.AddRange(Str_C)
-        ElseIf Language = _Language.Chinese_Taiwan Then
+        ElseIf Language = _Language.繁体中文 Then
             Combo.Items.AddRange(Str_TW)
         Else
             Combo.Items.AddRange(Str_E)
@@ -988,9 +988,9 @@ Module Common_ACC1700
         If Index > Str_C.Length - 1 Then
             Return "******"
         Else
-            If Language = _Language.Chinese Then
+            If Language = _Language.简体中文 Then
                 Return Str_C(Index)
-            ElseIf Language = _Language.Chinese_Taiwan Then
+            ElseIf Language = _Language.繁体中文 Then
                 Return Str_TW(Index)
             Else
                 Return Str_E(Index)

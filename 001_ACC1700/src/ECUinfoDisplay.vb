@@ -1,5 +1,6 @@
 Imports System.Windows.Forms.Form
 Imports NorleNix
+Imports NorleNix.Common
 
 Public Class ECUinfoDisplay
     Dim sucessIndex As Byte
@@ -71,7 +72,7 @@ Public Class ECUinfoDisplay
     ''' Any language other than the two Chinese ones gets English labels.
     ''' </summary>
     Private Sub Linguister()
-        If Language = _Language.SimpleChinese Then
+        If Language = _Language.简体中文 Then
 
             Me.CheckBox0.Text = "ECU信息智能显示"
             Me.CheckBox2.Text = "机油温度"
@@ -89,7 +90,7 @@ Public Class ECUinfoDisplay
             Me.CheckBox14.Text = "燃油中有水"
             Me.CheckBox15.Text = "灰分百分比"
 
-        ElseIf Language = _Language.TraChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             Me.CheckBox0.Text = "ECU資訊智能顯示"
             Me.CheckBox2.Text = "機油溫度"
             Me.CheckBox3.Text = "燃油溫度"

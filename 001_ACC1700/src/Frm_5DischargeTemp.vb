@@ -89,7 +89,7 @@ Public Class Frm_5DischargeTemp
     End Sub
 
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.CHS Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             Me.GroupBox1.Text = "排气温度传感器设置"
             Me.Label3.Text = "信号来源"
             Me.GroupBox2.Text = "螺杆油冷却器控制"
@@ -104,7 +104,7 @@ Public Class Frm_5DischargeTemp
             Me.EditConfig_6.CName = "打开"
             Me.EditConfig_7.CName = "关闭"
             Me.EditConfig_8.CName = "最长打开时间"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.CHT Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             Me.GroupBox1.Text = "排氣溫度傳感器設置"
             Me.Label3.Text = "信號來源"
             Me.GroupBox2.Text = "螺杆油冷卻器控制"

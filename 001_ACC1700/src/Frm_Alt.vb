@@ -68,7 +68,7 @@ Public Class Frm_Alt
     End Sub
 
     Private Sub Linguister()
-        If Common.Language = Common._Language.中文 Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.Text = "选择性配置" & (index + 1)
             Me.GroupBox2.Text = "发动机"
             Me.GroupBox3.Text = "空压机"
@@ -80,7 +80,7 @@ Public Class Frm_Alt
             Me.EditConfig_6.CName = "发动机怠速"
             Me.GroupBox4.Text = "负载率过高"
             Me.EditConfig_7.CName = "维持转速"
-        ElseIf Common.Language = Common._Language.繁体字 Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.Text = "選擇性配置" & (index + 1)
             Me.GroupBox2.Text = "發動機"
             Me.GroupBox3.Text = "空壓機"

@@ -1,4 +1,5 @@
 Imports NorleNix
+Imports NorleNix.Common
 Public Class Frm_Calibrate_DateTime
     Private Sub Frm_Calibrate_DateTime_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Stop polling once the form is closed so Tick no longer writes to its labels.
@@ -117,7 +118,7 @@ Public Class Frm_Calibrate_DateTime
     End Sub
     Private Sub Linguister()
         ' Any language other than the two Chinese ones falls back to English.
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
             Groupbox11.Text = "日期/时间"
             Groupbox12.Text = "设置模块日期/时间"
             Groupbox13.Text = "当前模块"
@@ -139,7 +140,7 @@ Public Class Frm_Calibrate_DateTime
             RuntimeSet_Command.Text = "设置"
             RunNumSet_Command.Text = "设置"
 
-        ElseIf Language = _Language.Taiwanese Then
+        ElseIf Language = _Language.繁体中文 Then
             Groupbox11.Text = "日期/時間"
             Groupbox12.Text = "設置模塊日期/時間"
             Groupbox13.Text = "當前模塊"

@@ -353,7 +353,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     Private Sub Linguister()
 
         ' Any language other than the two Chinese options falls through to English.
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
 
             GroupBox1.Text = "传感器值系数"
 
@@ -427,7 +427,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             Button_s3.Text = "设置"
             Button_s4.Text = "设置"
 
-        ElseIf Language = _Language.TraditionalChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox1.Text = "傳感器值係數"
 
             '可编程传感器1

@@ -244,7 +244,7 @@ Public Class Frm_Engine
     ''' falls through to English.
     ''' </summary>
     Private Sub Linguister()
-        If Language = _Language.Chinese Then '翻译成中文
+        If Language = _Language.简体中文 Then '翻译成中文
             GroupBox1.Text = "发动机选项"
             CheckBox1.Text = "ECU报警停机使能"
             Label1.Text = "发动机类型"
@@ -308,7 +308,7 @@ Public Class Frm_Engine
             Label9.Text = "传感器关联"
 
 
-        ElseIf Language = _Language.Traditional Then  '翻译成繁体
+        ElseIf Language = _Language.繁体中文 Then  '翻译成繁体
             GroupBox1.Text = "發動機選項"
             CheckBox1.Text = "ECU報警停機使能"
             Label1.Text = "發動機類型"

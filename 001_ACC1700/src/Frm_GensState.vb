@@ -360,9 +360,9 @@ Partial Public Class Frm_GensState
             If BitDataN(BitData(43), 8) = True Then
                 '怠速运行指示
                 '**********怠速运行指示*****************
-                If Language = _Language.C Then
+                If Language = _Language.简体中文 Then
                     LblV_111.Text = "怠速运行"
-                ElseIf Language = _Language.TW Then
+                ElseIf Language = _Language.繁体中文 Then
                     LblV_111.Text = "怠速運行"
                 Else
                     LblV_111.Text = "Idle Runing"
@@ -374,7 +374,7 @@ Partial Public Class Frm_GensState
                 ' priority. The C, TW and English chains must keep the same order and conditions.
                 ' Otherwise the languages show different states for the same data.
                 If RealTimeData(46) = 0 Then
-                    If Language = _Language.C Then
+                    If Language = _Language.简体中文 Then
                         '手动预热指示
                         If BitDataN(BitData(0), 14) = True Then
                             LblV_111.Text = "手动预热"
@@ -405,7 +405,7 @@ Partial Public Class Frm_GensState
                         Else
                             LblV_111.Text = GensState_C(RealTimeData(46))
                         End If
-                    ElseIf Language = _Language.TW Then
+                    ElseIf Language = _Language.繁体中文 Then
                         '手动预热指示
                         If BitDataN(BitData(0), 14) Then
                             LblV_111.Text = "手動預熱"
@@ -473,18 +473,18 @@ Partial Public Class Frm_GensState
                 ElseIf (RealTimeData(46) = 5 And RealTimeData(47) = 0 And BitDataN(BitData(44), 15)) Then
                     '机组状态为暖机,减载等待时间=0,且远控模式下再生进行中
                     If BitDataN(BitData(44), 3) = True Then
-                        If Language = _Language.C Then
+                        If Language = _Language.简体中文 Then
                             LblV_111.Text = "正在再生"
-                        ElseIf Language = _Language.TW Then
+                        ElseIf Language = _Language.繁体中文 Then
                             LblV_111.Text = "正在再生"
                         Else
                             LblV_111.Text = "Regenerating"
                         End If
                     Else
                         '暖机时减载等待时间为零，则提示请手动再生
-                        If Language = _Language.C Then
+                        If Language = _Language.简体中文 Then
                             LblV_111.Text = "请手动再生"
-                        ElseIf Language = _Language.TW Then
+                        ElseIf Language = _Language.繁体中文 Then
                             LblV_111.Text = "請手動再生"
                         Else
                             LblV_111.Text = "Manual Regen Required"
@@ -493,9 +493,9 @@ Partial Public Class Frm_GensState
                     LblC_112.Visible = False
                     LblV_112.Visible = False
                 Else
-                    If Language = _Language.C Then
+                    If Language = _Language.简体中文 Then
                         LblV_111.Text = GensState_C(RealTimeData(46))
-                    ElseIf Language = _Language.TW Then
+                    ElseIf Language = _Language.繁体中文 Then
                         LblV_111.Text = GensState_TW(RealTimeData(46))
                     Else
                         LblV_111.Text = GensState_E(RealTimeData(46))
@@ -659,11 +659,11 @@ Partial Public Class Frm_GensState
             Dim StrLstChar As Byte = 0
             Common_ACC1700.InitUserCustomStringInArray()
             Dim Stop_Strs(95) As String
-            If Language = _Language.C Then
+            If Language = _Language.简体中文 Then
                 For i As UInt16 = 0 To UBound(Stop_Strs)
                     Stop_Strs(i) = ShutDown_C_real(i)
                 Next
-            ElseIf Language = _Language.TW Then
+            ElseIf Language = _Language.繁体中文 Then
                 For i As UInt16 = 0 To UBound(Stop_Strs)
                     Stop_Strs(i) = ShutDown_TW_real(i)
                 Next
@@ -717,11 +717,11 @@ Partial Public Class Frm_GensState
             End If
 
             Dim Warn_Strs(95) As String
-            If Language = _Language.C Then
+            If Language = _Language.简体中文 Then
                 For i As UInt16 = 0 To UBound(Warn_Strs)
                     Warn_Strs(i) = Warn_C_real(i)
                 Next
-            ElseIf Language = _Language.TW Then
+            ElseIf Language = _Language.繁体中文 Then
                 For i As UInt16 = 0 To UBound(Warn_Strs)
                     Warn_Strs(i) = Warn_TW_real(i)
                 Next
@@ -778,11 +778,11 @@ Partial Public Class Frm_GensState
             End If
 
             Dim ChangeSystem_Strs(63) As String
-            If Language = _Language.C Then
+            If Language = _Language.简体中文 Then
                 For i As UInt16 = 0 To UBound(ChangeSystem_Strs)
                     ChangeSystem_Strs(i) = Indicate_C_real(i)
                 Next
-            ElseIf Language = _Language.TW Then
+            ElseIf Language = _Language.繁体中文 Then
                 For i As UInt16 = 0 To UBound(ChangeSystem_Strs)
                     ChangeSystem_Strs(i) = Indicate_TW_real(i)
                 Next

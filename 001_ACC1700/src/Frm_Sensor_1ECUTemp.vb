@@ -144,7 +144,7 @@ Partial Public Class Frm_Sensor_1ECUTemp
     ''' Any language other than the two Chinese variants falls through to English.
     ''' </summary>
     Private Sub Linguister()
-        If Common.Language = Common._Language.SimpChines Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox1.Text = "温度传感器设置"
             Me.Label3.Text = "信号来源"
 
@@ -172,7 +172,7 @@ Partial Public Class Frm_Sensor_1ECUTemp
             Me.EditConfig_13.CName = "关闭"
             Me.EditConfig_14.CName = "最长打开时间"
 
-        ElseIf Common.Language = Common._Language.TradChines Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.GroupBox1.Text = "溫度傳感器設置"
             Me.Label3.Text = "信號來源"
 

@@ -75,7 +75,7 @@ Public Class Frm_Sensor_4DischargePressure
         End With
     End Sub
     Private Sub Linguister()
-        If Language = NorleNix.Common._Language.ZH_CN Then
+        If Language = NorleNix.Common._Language.简体中文 Then
             '中文简体
             Me.GroupBox1.Text = "排气压力传感器设置"
             Me.Label3.Text = "信号来源"
@@ -86,7 +86,7 @@ Public Class Frm_Sensor_4DischargePressure
             Me.EditConfig_13.CName = "设置值"
             Me.EditConfig_14.CName = "返回值"
             Me.EditConfig_15.CName = "延时值"
-        ElseIf Language = NorleNix.Common._Language.ZH_TW Then
+        ElseIf Language = NorleNix.Common._Language.繁体中文 Then
             '中文繁体
             Me.GroupBox1.Text = "排氣壓力傳感器設置"
             Me.Label3.Text = "信號來源"

@@ -1,4 +1,5 @@
 Imports NorleNix
+Imports NorleNix.Common
 ''' <summary>
 ''' Polling state machine for the ACC1700 controller. WorkNum holds the step that ran last, and each
 ''' call adds one to it, so setting WorkNum to N makes the next call run Case N + 1.
@@ -38,7 +39,7 @@ Module WorkMain_ACC1700
                 ComCmd.ClrEventLog = False
                 ComCmd.WritePicture = False
 
-                AlarmType = _AlarmType.OK
+                AlarmType = _AlarmType.无报警
                 ProgressBar.Visible = False
                 ProgressBar.Value = 0
                 ' Com_Refresh is raised only while there is no communication error.
@@ -80,15 +81,15 @@ Module WorkMain_ACC1700
                 ' Only the first set bit among bits 1 to 4 of BitData(0) decides the alarm, in the
                 ' order FFS, MFI, SD, NP. When none is set the alarm is OK.
                 If (BitByteN(BitData(0), 1)) Then
-                    AlarmType = _AlarmType.FFS
+                    AlarmType = _AlarmType.停机报警
                 ElseIf (BitByteN(BitData(0), 2)) Then
-                    AlarmType = _AlarmType.MFI
+                    AlarmType = _AlarmType.警告报警
                 ElseIf (BitByteN(BitData(0), 3)) Then
-                    AlarmType = _AlarmType.SD
+                    AlarmType = _AlarmType.公共散热停机报警
                 ElseIf (BitByteN(BitData(0), 4)) Then
-                    AlarmType = _AlarmType.NP
+                    AlarmType = _AlarmType.公共故障怠速报警
                 Else
-                    AlarmType = _AlarmType.OK
+                    AlarmType = _AlarmType.无报警
                 End If
                 If ComCmd.ReadJZData Then
                     ' 0x19 = 25 registers, which matches JZSJData(0) to JZSJData(&H18).
@@ -271,12 +272,12 @@ Module WorkMain_ACC1700
                 ' A password error or a cancel clears WConfig and ends the step before anything is
                 ' written.
                 Select Case ReadModulePassword()
-                    Case Common_ACC1700.ReadPWResult.PasswordError
+                    Case Common_ACC1700.ReadPWResult.通讯失败
                         ComCmd.WConfig = False
                         MsgBox(Info(ParaSet_ACC1700.info_Text.写入数据失败), vbInformation, Info(ParaSet_ACC1700.info_Text.提示))
                         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "写配置失败", False)
                         Return
-                    Case Common_ACC1700.ReadPWResult.Cancel
+                    Case Common_ACC1700.ReadPWResult.密码错误
                         ComCmd.WConfig = False
                         ProgressBar.Visible = False
                         Return
@@ -565,11 +566,11 @@ WriteDone:
                 ' Same password gate as the configuration write. An error or a cancel clears
                 ' ClrEventLog and ends the step.
                 Select Case ReadModulePassword()
-                    Case Common_ACC1700.ReadPWResult.PasswordError
+                    Case Common_ACC1700.ReadPWResult.通讯失败
                         ComCmd.ClrEventLog = False
                         MsgBox(Info(ParaSet_ACC1700.info_Text.清除历史记录失败), vbInformation, Info(ParaSet_ACC1700.info_Text.提示))
                         Return
-                    Case Common_ACC1700.ReadPWResult.Cancel
+                    Case Common_ACC1700.ReadPWResult.密码错误
                         ComCmd.ClrEventLog = False
                         ProgressBar.Visible = False
                         Return
@@ -590,11 +591,11 @@ WriteDone:
                 ' gives no message on success or on a failed register write.
                 If Not WriteModemFlag Then
                     Select Case ReadModulePassword()
-                        Case Common_ACC1700.ReadPWResult.PasswordError
+                        Case Common_ACC1700.ReadPWResult.通讯失败
                             ComCmd.WriteJZData = 0
                             MsgBox(Info(ParaSet_ACC1700.info_Text.写入数据失败), vbInformation, Info(ParaSet_ACC1700.info_Text.提示))
                             Return
-                        Case Common_ACC1700.ReadPWResult.Cancel
+                        Case Common_ACC1700.ReadPWResult.密码错误
                             ComCmd.WriteJZData = 0
                             ProgressBar.Visible = False
                             Return
@@ -602,11 +603,11 @@ WriteDone:
                     End Select
                 Else
                     Select Case ReadModulePassword_YM()
-                        Case Common_ACC1700.ReadPWResult.PasswordError
+                        Case Common_ACC1700.ReadPWResult.通讯失败
                             ComCmd.WriteJZData = 0
                             MsgBox(Info(ParaSet_ACC1700.info_Text.写入数据失败), vbInformation, Info(ParaSet_ACC1700.info_Text.提示))
                             Return
-                        Case Common_ACC1700.ReadPWResult.Cancel
+                        Case Common_ACC1700.ReadPWResult.密码错误
                             ComCmd.WriteJZData = 0
                             ProgressBar.Visible = False
                             Return

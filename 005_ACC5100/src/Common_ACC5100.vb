@@ -464,9 +464,9 @@ L1:
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "写配置失败##############################################", False)
         End If
         ' Any language other than CN or TW falls back to English.
-        If NorleNix.Common.Language = Common._Language.CN Then
+        If NorleNix.Common.Language = Common._Language.简体中文 Then
             Return ParaSet_ACC5100.info_Text_C(inftxt)
-        ElseIf NorleNix.Common.Language = Common._Language.TW Then
+        ElseIf NorleNix.Common.Language = Common._Language.繁体中文 Then
             Return ParaSet_ACC5100.info_Text_TW(inftxt)
         Else
             Return ParaSet_ACC5100.info_Text_E(inftxt)
@@ -482,9 +482,9 @@ L1:
     Public Sub AddComboItem(ByRef Combo As ComboBox, ByVal Str_C() As String, ByVal Str_TW() As String, ByVal Str_E() As String)
         ' Items are replaced, not appended.
         Combo.Items.Clear()
-        If Language = Common._Language.CN Then
+        If Language = Common._Language.简体中文 Then
             Combo.Items.AddRange(Str_C)
-        ElseIf Language = Common._Language.TW Then
+        ElseIf Language = Common._Language.繁体中文 Then
             Combo.Items.AddRange(Str_TW)
         Else
             Combo.Items.AddRange(Str_E)
@@ -931,9 +931,9 @@ L1:
         If Index > Str_C.Length - 1 Then
             Return "******"
         Else
-            If Language = Common._Language.CN Then
+            If Language = Common._Language.简体中文 Then
                 Return Str_C(Index)
-            ElseIf Language = Common._Language.TW Then
+            ElseIf Language = Common._Language.繁体中文 Then
                 Return Str_TW(Index)
             Else
                 Return Str_E(Index)

@@ -77,7 +77,7 @@ Public Class Frm_10EngineOPCorrelate
     End Sub
 
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.Chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             Me.GroupBox1.Text = "发动机油压关联设置"
             Me.Label1.Text = "关联传感器设置"
             Me.Label3.Text = "显示单位"
@@ -89,7 +89,7 @@ Public Class Frm_10EngineOPCorrelate
             Me.EditConfig_4.CName = "返回值"
             Me.EditConfig_5.CName = "延时值"
 
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TW Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             Me.GroupBox1.Text = "發動機油壓關聯設置"
             Me.Label1.Text = "關聯傳感器設置"
             Me.Label3.Text = "顯示單位"

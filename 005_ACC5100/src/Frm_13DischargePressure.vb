@@ -66,7 +66,7 @@ Public Class Frm_13DischargePressure
         End Try
     End Sub
     Private Sub Linguister()
-        If Language = _Language.Language_Chinese Then
+        If Language = _Language.简体中文 Then
             Me.GroupBox1.Text = "排气压力关联设置"
             Me.Label1.Text = "关联传感器设置"
             Me.CheckBox5.Text = "过高停机目标百分比"
@@ -76,7 +76,7 @@ Public Class Frm_13DischargePressure
             Me.EditConfig_13.CName = "设置值"
             Me.EditConfig_14.CName = "返回值"
             Me.EditConfig_15.CName = "延时值"
-        ElseIf Language = _Language.Language_Taiwanese Then
+        ElseIf Language = _Language.繁体中文 Then
             Me.GroupBox1.Text = "排氣壓力關聯設置"
             Me.Label1.Text = "關聯傳感器設置"
             Me.CheckBox5.Text = "過高停機目標百分比"

@@ -99,7 +99,7 @@ Public Class Frm_13OilDiffP
 
     Private Sub Linguister()
 
-        If NorleNix.Common.Language = NorleNix.Common._Language.CN Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
 
             CheckBox1.Text = "油分压差使能"
             Label1.Text = "油分前传感器选择"
@@ -116,7 +116,7 @@ Public Class Frm_13OilDiffP
             GroupBox2.Text = "压差有效检测范围"
 
 
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.BIG5 Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
 
             CheckBox1.Text = "油分壓差使能"
             Label1.Text = "油分前傳感器選擇"

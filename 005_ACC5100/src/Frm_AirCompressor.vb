@@ -29,7 +29,7 @@ Public Class Frm_AirCompressor
     ''' </summary>
     Private Sub Frm_Engine_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Common_ACC5100.AddComboItem(ComboBox2, ParaSet_ACC5100.TempProtect_C, ParaSet_ACC5100.TempProtect_TW, ParaSet_ACC5100.TempProtect_E)
-        Common_ACC5100.AddComboItem(ComboBox4, ParaSet_ACC5100.CorrelateSensorSet_Temp_C, ParaSet_ACC5100.CorrelateSensorSet2_Temp_TW, ParaSet_ACC5100.CorrelateSensorSet2_Temp_E)
+        Common_ACC5100.AddComboItem(ComboBox4, ParaSet_ACC5100.CorrelateSensorSet2_C, ParaSet_ACC5100.CorrelateSensorSet2_TW, ParaSet_ACC5100.CorrelateSensorSet2_E)
         Common_ACC5100.AddComboItem(ComboBox1, ParaSet_ACC5100.CorrelateSensorSet_Air_C, ParaSet_ACC5100.CorrelateSensorSet_Air_TW, ParaSet_ACC5100.CorrelateSensorSet_Air_E)
         ' When BitDataN(BitData(0), 15) is true, the high-pressure speed row is hidden. Linguister
         ' then labels EditConfig_22 as the single on-load speed.
@@ -134,7 +134,7 @@ Public Class Frm_AirCompressor
     ''' Chinese.
     ''' </summary>
     Private Sub Linguister()
-        If Language = _Language.C Then '简体中文
+        If Language = _Language.简体中文 Then '简体中文
             CheckBox5.Text = "加载阀自动控制使能"
             EditConfig_3.CName = "最大目标压力"
             EditConfig_2.CName = "卸荷动作压力"
@@ -177,7 +177,7 @@ Public Class Frm_AirCompressor
             EditConfig_23.CName = "高压带载转速"
             GroupBox17.Text = "调速设置"
             Label2.Text = "发动机调速选择"
-        ElseIf Language = _Language.TW Then '繁体中文
+        ElseIf Language = _Language.繁体中文 Then '繁体中文
             GroupBox4.Text = "空壓機設置"
             CheckBox5.Text = "加載閥自動控制使能"
             EditConfig_3.CName = "最大目標壓力"

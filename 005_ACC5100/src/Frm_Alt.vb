@@ -64,7 +64,7 @@ Public Class Frm_Alt
     End Sub
 
     Private Sub Linguister()
-        If Common.Language = Common._Language.Chinese Then '中文设置
+        If Common.Language = Common._Language.简体中文 Then '中文设置
             ' Addition binds tighter than &, so the title shows the one-based number.
             Me.Text = "选择性配置" & index + 1
             GroupBox2.Text = "发动机"
@@ -78,7 +78,7 @@ Public Class Frm_Alt
             EditConfig_7.CName = "维持转速"
             GroupBox5.Text = "容调曲线设置"
             Label3.Text = "容调曲线"
-        ElseIf Common.Language = Common._Language.TChinese Then '繁体
+        ElseIf Common.Language = Common._Language.繁体中文 Then '繁体
             Me.Text = "選擇性配置" & index + 1
             GroupBox2.Text = "發動機"
             GroupBox3.Text = "空壓機"

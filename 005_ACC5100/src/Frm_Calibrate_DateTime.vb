@@ -159,7 +159,7 @@ Public Class Frm_Calibrate_DateTime
     Private Sub Linguister()
 
         ' Any language other than the two Chinese ones falls back to English.
-        If Language = _Language.SChina Then
+        If Language = _Language.简体中文 Then
             Groupbox11.Text = "日期/时间"
             Groupbox12.Text = "设置模块日期/时间"
             Groupbox13.Text = "当前模块"
@@ -181,7 +181,7 @@ Public Class Frm_Calibrate_DateTime
             RuntimeSet_Command.Text = "设置"
             RunNumSet_Command.Text = "设置"
 
-        ElseIf Language = _Language.TChina Then
+        ElseIf Language = _Language.繁体中文 Then
             Groupbox11.Text = "日期/時間"
             Groupbox12.Text = "設置模塊日期/時間"
             Groupbox13.Text = "當前模塊"

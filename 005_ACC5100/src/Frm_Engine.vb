@@ -37,7 +37,7 @@ Public Class Frm_Engine
         ComboBox1.SelectedIndex = BigConfig_Engine.ConfigList(0).IndataValue
         CheckBox1.Checked = IIf(BigConfig_Engine.ConfigList(41).IndataValue = 1, True, False)
         ' This value belongs to the module configuration, not the engine list.
-        CheckBox4.Checked = IIf(ACC5100.BigConfig_Module.ConfigList(8).IndataValue = 1, True, False)
+        CheckBox4.Checked = IIf(Define_ACC5100.BigConfig_Module.ConfigList(8).IndataValue = 1, True, False)
         ' The teeth count is stored times ten, so 1180 shows as 118.0. A stored value below 10 or
         ' above 3000 falls outside the control's range, and setting Value then throws.
         NumericUpDown1.Value = BigConfig_Engine.ConfigList(3).IndataValue / 10
@@ -65,7 +65,7 @@ Public Class Frm_Engine
     Private Sub WriteValue()
         BigConfig_Engine.ConfigList(0).IndataValue = ComboBox1.SelectedIndex
         BigConfig_Engine.ConfigList(41).IndataValue = IIf(CheckBox1.Checked = True, 1, 0)
-        ACC5100.BigConfig_Module.ConfigList(8).IndataValue = IIf(CheckBox4.Checked = True, 1, 0)
+        Define_ACC5100.BigConfig_Module.ConfigList(8).IndataValue = IIf(CheckBox4.Checked = True, 1, 0)
         ' Scaled back by ten, so 118.0 is stored as 1180.
         BigConfig_Engine.ConfigList(3).IndataValue = NumericUpDown1.Value * 10
         BigConfig_Engine.ConfigList(4).IndataValue = EditConfig_1.CValue
@@ -180,7 +180,7 @@ Public Class Frm_Engine
     Private Sub Linguister()
         ' Simplified and Traditional Chinese return early, and any other language falls through to
         ' English.
-        If Language = _Language.C Then
+        If Language = _Language.简体中文 Then
             GroupBox1.Text = "发动机选项"
             CheckBox1.Text = "ECU报警停机使能"
             Label1.Text = "发动机类型"
@@ -210,7 +210,7 @@ Public Class Frm_Engine
             EditConfig_16.CName = "设置值"
             Return
         End If
-        If Language = _Language.TW Then
+        If Language = _Language.繁体中文 Then
             GroupBox1.Text = "發動機選項"
             CheckBox1.Text = "ECU報警停機使能"
             Label1.Text = "發動機類型"

@@ -560,9 +560,9 @@ Partial Public Class Frm_GensState
                 If BitDataN(BitData(43), 8) Then
                     ' Bit 8 of BitData(43) overrides every other state text and always hides
                     ' the countdown.
-                    If Language = _Language.CN Then
+                    If Language = _Language.简体中文 Then
                         LblV_111.Text = "怠速运行"
-                    ElseIf Language = _Language.TW Then
+                    ElseIf Language = _Language.繁体中文 Then
                         LblV_111.Text = "怠速運行"
                     Else
                         LblV_111.Text = "Idle Runing"
@@ -576,7 +576,7 @@ Partial Public Class Frm_GensState
                         ' The first matching flag wins. The order of these checks sets which
                         ' mode text has priority, and it must stay the same in the CN, TW and
                         ' English branches. The state table is used only when no flag is set.
-                        If Language = _Language.CN Then
+                        If Language = _Language.简体中文 Then
                             If BitDataN(BitData(0), 14) Then
                                 LblV_111.Text = "手动预热"
                             ElseIf BitDataN(BitData(43), 9) Then '停机模式报警顺序
@@ -606,7 +606,7 @@ Partial Public Class Frm_GensState
                             Else
                                 LblV_111.Text = GensState_C(RealTimeData(46))
                             End If
-                        ElseIf Language = _Language.TW Then
+                        ElseIf Language = _Language.繁体中文 Then
 
                             If BitDataN(BitData(0), 14) Then
                                 LblV_111.Text = "手動預熱"
@@ -680,17 +680,17 @@ Partial Public Class Frm_GensState
                         ' BitData(44) set. Bit 3 of BitData(44) then selects regenerating or
                         ' manual-regeneration text.
                         If BitDataN(BitData(44), 3) Then
-                            If Language = _Language.CN Then
+                            If Language = _Language.简体中文 Then
                                 LblV_111.Text = "正在再生"
-                            ElseIf Language = _Language.TW Then
+                            ElseIf Language = _Language.繁体中文 Then
                                 LblV_111.Text = "正在再生"
                             Else
                                 LblV_111.Text = "Regenerating"
                             End If
                         Else
-                            If Language = _Language.CN Then
+                            If Language = _Language.简体中文 Then
                                 LblV_111.Text = "请手动再生"
-                            ElseIf Language = _Language.TW Then
+                            ElseIf Language = _Language.繁体中文 Then
                                 LblV_111.Text = "請手動再生"
                             Else
                                 LblV_111.Text = "Manual Regen Required"
@@ -702,9 +702,9 @@ Partial Public Class Frm_GensState
 
                     Else
 
-                        If Language = _Language.CN Then
+                        If Language = _Language.简体中文 Then
                             LblV_111.Text = GensState_C(RealTimeData(46))
-                        ElseIf Language = _Language.TW Then
+                        ElseIf Language = _Language.繁体中文 Then
                             LblV_111.Text = GensState_TW(RealTimeData(46))
                         Else
                             LblV_111.Text = GensState_E(RealTimeData(46))
@@ -877,11 +877,11 @@ Partial Public Class Frm_GensState
                 ' There are 96 slots: six 16-bit words times 16 bits. Text index = word offset
                 ' * 16 + bit. For example, bit 3 of BitData(2) gives 1*16+3 = 19.
                 Dim ALarmStr(95) As String
-                If Language = _Language.CN Then
+                If Language = _Language.简体中文 Then
                     For i As UShort = 0 To UBound(ALarmStr)
                         ALarmStr(i) = ShutDown_C_real(i)
                     Next
-                ElseIf Language = _Language.TW Then
+                ElseIf Language = _Language.繁体中文 Then
                     For i As UShort = 0 To UBound(ALarmStr)
                         ALarmStr(i) = ShutDown_TW_real(i)
                     Next
@@ -947,11 +947,11 @@ Partial Public Class Frm_GensState
                 '----------警告
                 ReDim ALarmStr(95)
 
-                If Language = _Language.CN Then
+                If Language = _Language.简体中文 Then
                     For i As UShort = 0 To UBound(ALarmStr)
                         ALarmStr(i) = Warn_C_real(i)
                     Next
-                ElseIf Language = _Language.TW Then
+                ElseIf Language = _Language.繁体中文 Then
                     For i As UShort = 0 To UBound(ALarmStr)
                         ALarmStr(i) = Warn_TW_real(i)
                     Next
@@ -1014,11 +1014,11 @@ Partial Public Class Frm_GensState
                 ' ----指示-------------------------------------------
 
                 ReDim ALarmStr(63)
-                If Language = _Language.CN Then
+                If Language = _Language.简体中文 Then
                     For i As UShort = 0 To UBound(ALarmStr)
                         ALarmStr(i) = Indicate_C_real(i)
                     Next
-                ElseIf Language = _Language.TW Then
+                ElseIf Language = _Language.繁体中文 Then
                     For i As UShort = 0 To UBound(ALarmStr)
                         ALarmStr(i) = Indicate_TW_real(i)
                     Next

@@ -371,7 +371,7 @@ Public Class Frm_RDCurve
     End Function
 
     Private Sub Linguister()
-        If (NorleNix.Common.Language = NorleNix.Common._Language.CH) Then
+        If (NorleNix.Common.Language = NorleNix.Common._Language.简体中文) Then
             ' A tag above 0, or bit 15 of BitData(0), gives the generic title. Otherwise RDIndex
             ' chooses the low- or high-pressure title.
             If ((frmTagStr > 0)) Then Me.Text = "容调曲线设置" _
@@ -385,7 +385,7 @@ Public Class Frm_RDCurve
             GroupBox2.Text = "坐标值"
             Label1.Text = "注：X代表压力 Y代表转速，从第0个点开始设，压力依次递增"
             AxTChart1.Header.Text.ControlDefault(0) = "压力-转速"
-        ElseIf (NorleNix.Common.Language = NorleNix.Common._Language.CHT) Then
+        ElseIf (NorleNix.Common.Language = NorleNix.Common._Language.繁体中文) Then
             If ((frmTagStr > 0)) Then Me.Text = "容調曲線設置" _
             Else If Common_ACC5100.BitDataN(Define_ACC5100.BitData(0), 15) Then Me.Text = "容調曲線設置" _
             Else If (Define_ACC5100.RDIndex = 0) Then Me.Text = "低壓容調曲線設置" _

@@ -59,7 +59,7 @@ Public Class Frm_UserConfig
         BigConfig_Compressor.ConfigList(52).IndataValue = CUShort(EditConfig_8.CValue)
     End Sub
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.Chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             Me.GroupBox4.Text = "用户参数设置"
             ' In single-stage mode the low-pressure group loses its title, and the curve label
             ' drops its stage name.
@@ -83,7 +83,7 @@ Public Class Frm_UserConfig
             Me.EditConfig_6.CName = "额定转速"
             Me.EditConfig_8.CName = "卸荷转速"
             Me.EditConfig_10.CName = "带载转速"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.Taiwan Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             Me.GroupBox4.Text = "用戶參數設置"
             If BitDataN(BitData(0), 15) Then
                 Me.GroupBox1.Text = ""

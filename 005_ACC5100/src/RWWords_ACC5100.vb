@@ -538,7 +538,7 @@ Lab1:
         Do
             ' Over USB the address byte is replaced by a rolling sequence code from 1 to 255,
             ' never 0.
-            If ComStyle = _ComType.USB_HID Then
+            If ComStyle = _ComType.USB Then
                 If YzCode = 255 Then YzCode = 0
                 YzCode = YzCode + 1
                 Addr = YzCode
@@ -620,7 +620,7 @@ Lab1:
 
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu" & IIf(USB_Com, "USB", "COM") & "发送数据" & vbTab & ByteArray2HexString(SendBytes), False)
 
-            If ComStyle = _ComType.USB_HID Then
+            If ComStyle = _ComType.USB Then
                 If USB_HID_ACC5100.WriteReport(SendBytes) = False Then
                     debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKuUSB发送数据失败", False)
                     GoTo Lab1
@@ -644,7 +644,7 @@ Lab1:
             End If
             ' USB waits up to 300 ms for a report and serial up to 1000 ms for the full reply,
             ' both until Tmr_Rxd_Flag is set. DoEvents keeps the form responsive meanwhile.
-            If ComStyle = _ComType.USB_HID Then
+            If ComStyle = _ComType.USB Then
                 Tmr_Rxd_Flag = False
                 Tmr_Rxd.Interval = 300
                 Tmr_Rxd.Enabled = True

@@ -43,7 +43,7 @@ Module WorkMain_ACC5100
                 ComCmd.ClrEventLog = False
                 ComCmd.WritePicture = False
 
-                AlarmType = _AlarmType.Stop
+                AlarmType = _AlarmType.无报警
                 ProgressBar.Visible = False
                 ProgressBar.Value = 0
                 ' A refresh is requested only when Com_Err is not set.
@@ -100,15 +100,15 @@ Module WorkMain_ACC5100
                 ' Only the first set bit counts, in the order Shutdown, Trip, TripAndStop,
                 ' Warning. If none of bits 1 to 4 is set, the state is Stop.
                 If BitByteN(BitData(0), 1) Then
-                    AlarmType = _AlarmType.Shutdown
+                    AlarmType = _AlarmType.停机报警
                 ElseIf BitByteN(BitData(0), 2) Then
-                    AlarmType = _AlarmType.Trip
+                    AlarmType = _AlarmType.公共故障怠速报警
                 ElseIf BitByteN(BitData(0), 3) Then
-                    AlarmType = _AlarmType.TripAndStop
+                    AlarmType = _AlarmType.公共散热停机报警
                 ElseIf BitByteN(BitData(0), 4) Then
-                    AlarmType = _AlarmType.Warning
+                    AlarmType = _AlarmType.警告报警
                 Else
-                    AlarmType = _AlarmType.Stop
+                    AlarmType = _AlarmType.无报警
                 End If
 
                 If ComCmd.ReadJZData Then

@@ -1,6 +1,7 @@
 Imports System.Text
 Imports System.Xml
 Imports NorleNix
+Imports NorleNix.PicDefine
 
 
 ''' <summary>

@@ -1,6 +1,7 @@
 Imports System
 Imports System.Windows.Forms
 Imports NorleNix
+Imports NorleNix.Common
 Imports NorleNix.SharedFun
 Imports ThoughtWorks.QRCode.Codec
 

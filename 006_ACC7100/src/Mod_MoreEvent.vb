@@ -1,6 +1,7 @@
 Imports NorleNix.Communication.ModbusRTU
 Imports NorleNix.Communication.ModbusCommon
 Imports NorleNix
+Imports NorleNix.Common
 
 Imports ACC7100.Define_ACC7100
 Imports ACC7100.Common_ACC7100

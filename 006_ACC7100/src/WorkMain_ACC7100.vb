@@ -2,6 +2,7 @@ Imports System.IO.Ports
 Imports System.Math
 Imports System.Net.Sockets
 Imports NorleNix
+Imports NorleNix.Common
 ''' <summary>
 ''' Each call of Main_BigCycle runs one step of a cyclic state machine; WorkNum keeps the step
 ''' between calls.

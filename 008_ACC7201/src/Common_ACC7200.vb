@@ -453,9 +453,9 @@ L1:
 
     Public Function Info(ByVal inftxt As info_Text) As String
         If inftxt = info_Text.写入数据失败 Then debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "写配置失败##############################################")
-        If Language = _Language.ZH_CN Then
+        If Language = _Language.简体中文 Then
             Return info_Text_C(inftxt)
-        ElseIf Language = _Language.ZH_TW Then
+        ElseIf Language = _Language.繁体中文 Then
             Return info_Text_TW(inftxt)
         Else
             Return info_Text_E(inftxt)
@@ -464,9 +464,9 @@ L1:
 
     Public Sub AddComboItem(ByRef Combo As ComboBox, ByVal Str_C() As String, ByVal Str_TW() As String, ByVal Str_E() As String)
         Combo.Items.Clear()
-        If Language = _Language.ZH_CN Then
+        If Language = _Language.简体中文 Then
             Combo.Items.AddRange(Str_C)
-        ElseIf Language = _Language.ZH_TW Then
+        ElseIf Language = _Language.繁体中文 Then
             Combo.Items.AddRange(Str_TW)
         Else
             Combo.Items.AddRange(Str_E)
@@ -785,9 +785,9 @@ L1:
     Public Function GetDisplayStr(ByVal Str_C() As String, ByVal Str_TW() As String, ByVal Str_E() As String, ByVal Index As Integer)
         If Index > Str_C.Length - 1 Then Return "******"
 
-        If Language = _Language.ZH_CN Then
+        If Language = _Language.简体中文 Then
             Return Str_C(Index)
-        ElseIf Language = _Language.ZH_TW Then
+        ElseIf Language = _Language.繁体中文 Then
             Return Str_TW(Index)
         Else
             Return Str_E(Index)

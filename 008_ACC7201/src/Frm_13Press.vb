@@ -72,7 +72,7 @@ Public Class Frm_13Press
         Panel7.Enabled = CheckBox6.Checked
     End Sub
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.LANG_CH Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             GroupBox1.Text = "排气压力关联设置"
             Label1.Text = "关联传感器设置"
 
@@ -84,7 +84,7 @@ Public Class Frm_13Press
             EditConfig_13.CName = "设置值"
             EditConfig_14.CName = "返回值"
             EditConfig_15.CName = "延时值"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.LANG_TW Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             GroupBox1.Text = "排氣壓力關聯設置"
             Label1.Text = "關聯傳感器設置"
 

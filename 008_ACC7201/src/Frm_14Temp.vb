@@ -72,7 +72,7 @@ Public Class Frm_14Temp
     End Sub
 
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.CN Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             GroupBox1.Text = "排气温度关联设置"
             Label1.Text = "关联传感器设置"
             CheckBox5.Text = "螺杆油压冷却控制1"
@@ -85,7 +85,7 @@ Public Class Frm_14Temp
             EditConfig_13.CName = "打开"
             EditConfig_14.CName = "关闭"
             EditConfig_15.CName = "最长打开时间"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.Tw Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             GroupBox1.Text = "排氣溫度關聯設置"
             Label1.Text = "關聯傳感器設置"
             CheckBox5.Text = "螺杆油壓冷却控制1"

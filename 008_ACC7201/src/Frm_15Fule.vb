@@ -73,7 +73,7 @@ Public Class Frm_15Fule
     End Sub
 
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.C Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             GroupBox1.Text = "燃油位关联设置"
             Label1.Text = "关联传感器设置"
             CheckBox3.Text = "燃油泵控制"
@@ -83,7 +83,7 @@ Public Class Frm_15Fule
             CheckBox4.Text = "油箱容积设置"
             EditConfig_9.CName = "油箱容积"
 
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TW Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             GroupBox1.Text = "燃油位關聯設置"
             Label1.Text = "關聯傳感器設置"
             CheckBox3.Text = "燃油泵控制"

@@ -62,10 +62,10 @@ Public Class Frm_AIN8_2Set
     End Sub
 
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.C Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             Me.Label1.Text = "通讯失败动作"
             Me.CheckBox1.Text = "扩展AIN8模块"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TW Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             Me.Label1.Text = "通訊失敗動作"
             Me.CheckBox1.Text = "擴展AIN8模塊"
         Else

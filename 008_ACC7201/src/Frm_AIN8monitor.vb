@@ -20,7 +20,7 @@ Public Class Frm_AIN8monitor
     ''' than CHN and CHT gets English.
     ''' </summary>
     Private Sub Linguister()
-        If Common.Language = Common._Language.CHN Then
+        If Common.Language = Common._Language.简体中文 Then
             Label1.Text = "可编程传感器1"
             Label2.Text = "可编程传感器2"
             Label3.Text = "可编程传感器3"
@@ -53,7 +53,7 @@ Public Class Frm_AIN8monitor
             ConfigSensorStr(13) = "可编程传感器6"
             ConfigSensorStr(14) = "可编程传感器7"
             ConfigSensorStr(15) = "可编程传感器8"
-        ElseIf Common.Language = Common._Language.CHT Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Label1.Text = "可編程傳感器1"
             Label2.Text = "可編程傳感器2"
             Label3.Text = "可編程傳感器3"
@@ -211,7 +211,7 @@ Public Class Frm_AIN8monitor
                     LblV_8.Text = "---"
                     ' These defaults read Common.Language on every tick, whereas ConfigSensorStr
                     ' was fixed when the form loaded.
-                    If Common.Language = Common._Language.CHN Then
+                    If Common.Language = Common._Language.简体中文 Then
                         Label1.Text = "可编程传感器1"
                         Label2.Text = "可编程传感器2"
                         Label3.Text = "可编程传感器3"
@@ -220,7 +220,7 @@ Public Class Frm_AIN8monitor
                         Label6.Text = "可编程传感器6"
                         Label7.Text = "可编程传感器7"
                         Label8.Text = "可编程传感器8"
-                    ElseIf Common.Language = Common._Language.CHT Then
+                    ElseIf Common.Language = Common._Language.繁体中文 Then
                         Label1.Text = "可編程傳感器1"
                         Label2.Text = "可編程傳感器2"
                         Label3.Text = "可編程傳感器3"
@@ -306,7 +306,7 @@ Public Class Frm_AIN8monitor
                     LblV_14.Text = "---"
                     LblV_15.Text = "---"
                     LblV_16.Text = "---"
-                    If Common.Language = Common._Language.CHN Then
+                    If Common.Language = Common._Language.简体中文 Then
                         Label9.Text = "可编程传感器1"
                         Label10.Text = "可编程传感器2"
                         Label11.Text = "可编程传感器3"
@@ -315,7 +315,7 @@ Public Class Frm_AIN8monitor
                         Label14.Text = "可编程传感器6"
                         Label15.Text = "可编程传感器7"
                         Label16.Text = "可编程传感器8"
-                    ElseIf Common.Language = Common._Language.CHT Then
+                    ElseIf Common.Language = Common._Language.繁体中文 Then
                         Label9.Text = "可編程傳感器1"
                         Label10.Text = "可編程傳感器2"
                         Label11.Text = "可編程傳感器3"

@@ -110,7 +110,7 @@ Public Class Frm_Alt
     'Language
     Private Sub Linguister()
         ' Any language other than the two Chinese ones falls back to English.
-        If NorleNix.Common.Language = _Language.C_Chinese Then
+        If NorleNix.Common.Language = _Language.简体中文 Then
             ' Titles show index + 1, so set 0 appears as 1.
             Me.Text = "选择性配置" & CStr(index + 1)
             Me.Label1.Text = "加载输出选择"
@@ -141,7 +141,7 @@ Public Class Frm_Alt
             Me.CheckBox4.Text = "气压高停机"
             Me.EditConfig_19.CName = "设置值"
             Me.EditConfig_14.CName = "延时值"
-        ElseIf NorleNix.Common.Language = _Language.C_TraditionalChinese Then
+        ElseIf NorleNix.Common.Language = _Language.繁体中文 Then
             Me.Text = "選擇性配置" & CStr(index + 1)
             Me.Label1.Text = "加載輸出選項"
             Me.Label3.Text = "發動機額定轉速："

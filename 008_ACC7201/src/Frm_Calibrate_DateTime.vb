@@ -166,7 +166,7 @@ Public Class Frm_Calibrate_DateTime
 #Region "语言切换"
     Private Sub Linguister()
 
-        If Language = _Language.SimpChinese Then
+        If Language = _Language.简体中文 Then
             '----------------------------------------------
             Groupbox11.Text = "日期/时间"
             Groupbox12.Text = "设置模块日期/时间"
@@ -198,7 +198,7 @@ Public Class Frm_Calibrate_DateTime
             GroupBox1.Text = "锁机"
             Label1.Text = "锁机密码"
             Label2.Text = "锁机设置"
-        ElseIf Language = _Language.TradChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             Groupbox11.Text = "日期/時間"
             Groupbox12.Text = "設置模塊日期/時間"
             Groupbox13.Text = "當前模塊"

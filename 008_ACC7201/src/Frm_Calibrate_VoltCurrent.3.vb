@@ -255,12 +255,12 @@ Partial Public Class Frm_Calibrate_VoltCurrent
 
             ' With no Else branch, any other language leaves this label's previous text unchanged.
             ' The LblV_61 block below falls back to English instead.
-            If Language = _Language.Chinese Then
+            If Language = _Language.简体中文 Then
 
                 LblV_31.Text = DeadlineAction_C(JZSJData(36))
-            ElseIf Language = _Language.Tw Then
+            ElseIf Language = _Language.繁体中文 Then
                 LblV_31.Text = DeadlineAction_TW(JZSJData(36))
-            ElseIf Language = _Language.English Then
+            ElseIf Language = _Language.英文 Then
                 LblV_31.Text = DeadlineAction_E(JZSJData(36))
 
             End If
@@ -347,10 +347,10 @@ Partial Public Class Frm_Calibrate_VoltCurrent
 
             '参数-配置-系统
 
-            If Language = _Language.Chinese Then
+            If Language = _Language.简体中文 Then
 
                 LblV_61.Text = Enable_C(JZSJData(48))
-            ElseIf Language = _Language.Tw Then
+            ElseIf Language = _Language.繁体中文 Then
                 LblV_61.Text = Enable_TW(JZSJData(48))
             Else
                 LblV_61.Text = Enable_E(JZSJData(48))

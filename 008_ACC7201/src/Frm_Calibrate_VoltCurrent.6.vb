@@ -27,7 +27,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
 
         ' Any language other than simplified or traditional Chinese falls through to English. A
         ' new control needs its text in all three branches.
-        If Common.Language = _Language.Language_CN Then       '中文
+        If Common.Language = _Language.简体中文 Then       '中文
             Me.GroupBox1.Text = "传感器值系数"
             Me.LblC_11.Text = "可编程传感器1"
             Me.LblC_12.Text = "可编程传感器2"
@@ -98,7 +98,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             Me.Btn_62.Text = "设置"
             Me.GroupBox22.Text = "运行时间"
             RuntimeSet_Command.Text = "设置"
-        ElseIf Common.Language = _Language.Language_TW Then     '繁体
+        ElseIf Common.Language = _Language.繁体中文 Then     '繁体
             Me.GroupBox1.Text = "傳感器值係數"
             Me.LblC_11.Text = "可編程傳感器1"
             Me.LblC_12.Text = "可編程傳感器2"

@@ -127,7 +127,7 @@ Public Class Frm_Cloud
     ''' Any language other than CHN or CHT falls through to English.
     ''' </summary>
     Sub Linguister()
-        If Common.Language = Common._Language.CHN Then
+        If Common.Language = Common._Language.简体中文 Then
             GroupBox1.Text = "云服务设置"
 
 
@@ -142,7 +142,7 @@ Public Class Frm_Cloud
             EditConfig_2.CName = "历史数据间隔"
             EditConfig_3.CName = "海拔"
 
-        ElseIf Common.Language = Common._Language.CHT Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             GroupBox1.Text = "雲服務設置"
 
             Label2.Text = "模塊密碼"

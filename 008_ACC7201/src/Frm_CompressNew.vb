@@ -144,7 +144,7 @@ Public Class Frm_CompressNew
     ''' Any language other than simplified or traditional Chinese gets the English text.
     ''' </summary>
     Private Sub Linguister()
-        If (NorleNix.Common.Language = NorleNix.Common._Language._Chinese) Then
+        If (NorleNix.Common.Language = NorleNix.Common._Language.简体中文) Then
 
             CheckBox12.Text = "停机压力检测设置"
             EditConfig_23.CName = "压力值"
@@ -173,7 +173,7 @@ Public Class Frm_CompressNew
 
             Label4.Text = "关联设置"
 
-        ElseIf (NorleNix.Common.Language = NorleNix.Common._Language._ChineseTW) Then
+        ElseIf (NorleNix.Common.Language = NorleNix.Common._Language.繁体中文) Then
             CheckBox12.Text = "停機壓力檢測設置"
             EditConfig_23.CName = "壓力值"
 

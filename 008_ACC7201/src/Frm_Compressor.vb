@@ -172,7 +172,7 @@ Public Class Frm_Compressor
     ''' in the designer.
     ''' </summary>
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.zh_CN Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             GroupBox1.Text = "空压机选项"
             GroupBox7.Text = "调速设置"
             CheckBox1.Text = "加载阀自动控制使能"
@@ -225,7 +225,7 @@ Public Class Frm_Compressor
             Label3.Text = "传感器关联"
             GroupBox14.Text = "ECO参考压力关联设置"
             Label4.Text = "关联设置"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.zh_TW Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             GroupBox1.Text = "空壓機選項"
             GroupBox7.Text = "調速設置"
             CheckBox1.Text = "加載閥自動控制使能"

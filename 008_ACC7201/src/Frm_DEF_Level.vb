@@ -81,7 +81,7 @@ Public Class Frm_DEF_Level
     End Sub
 
     Private Sub Linguister()
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             GroupBox1.Text = "尿素液位设置"
             CheckBox1.Text = "过低停机设置"
             EditConfig_1.CName = "设置值"
@@ -94,7 +94,7 @@ Public Class Frm_DEF_Level
 
             EditConfig_3.CName = "检测延时"
 
-        ElseIf Common.Language = Common._Language.Taiwanese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             GroupBox1.Text = "尿素液位設置"
             CheckBox1.Text = "過低停機設置"
             EditConfig_1.CName = "設置值"

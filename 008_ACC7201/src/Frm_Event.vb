@@ -64,7 +64,7 @@ Public Class Frm_Event
             End If
 
             Dim sfd As New SaveFileDialog
-            If Common.Language = Common._Language.中文 Then
+            If Common.Language = Common._Language.简体中文 Then
                 sfd.Filter = "文本文件(.txt)|*.txt"
             ElseIf Common.Language = Common._Language.繁体中文 Then
                 sfd.Filter = "文本文件(.txt)|*.txt"
@@ -155,7 +155,7 @@ Public Class Frm_Event
             If RealTimeData(65) > 0 Then
                 Label13.Text = ModName
             Else
-                If Common.Language = Common._Language.中文 Then
+                If Common.Language = Common._Language.简体中文 Then
                     Label13.Text = "型号检测中"
                 ElseIf Common.Language = Common._Language.繁体中文 Then
                     Label13.Text = "型號檢測中"
@@ -231,7 +231,7 @@ Public Class Frm_Event
     End Sub
 
     Private Sub Linguister()
-        If Common.Language = Common._Language.中文 Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox1.Text = "控制器信息"
             Me.Label1.Text = "控制器型号"
             Me.Label2.Text = "硬件版本"

@@ -34,7 +34,7 @@ Public Class Frm_GSM
         ' ReadValue runs before MaxLength is set. The truncation inside ReadValue therefore keeps
         ' the loaded text within the limit.
         ReadValue()
-        If Common.Language = Common._Language.vbEnglish Then
+        If Common.Language = Common._Language.英文 Then
             TextBox6.MaxLength = 38
         Else
             TextBox6.MaxLength = 19
@@ -85,7 +85,7 @@ Public Class Frm_GSM
             TextBox5.Text = AsciiToChar(BigConfig_GSM.ConfigList, 20, 46)
             '站点信息
             TextBox6.Text = Config_string.GSM站点信息
-            If Common.Language = Common._Language.vbEnglish Then
+            If Common.Language = Common._Language.英文 Then
                 ' MaxLength does not trim text set from code, so the stored description is cut
                 ' here to the same 38 or 19 limit that init sets.
                 If Len(TextBox6.Text) > 38 Then
@@ -331,7 +331,7 @@ Public Class Frm_GSM
         Return Temp
     End Function
     Sub Linguister()
-        If Common.Language = Common._Language.vbChinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.CheckBox9.Text = "SGE02-4G使能"
             Me.CheckBox8.Text = "SMS使能"
 
@@ -351,7 +351,7 @@ Public Class Frm_GSM
             Me.Label6.Text = "纬度"
 
             Me.EditConfig_3.CName = "海拔"
-        ElseIf Common.Language = Common._Language.vbChineseTraditional Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.CheckBox9.Text = "SGE02-4G使能"
             Me.CheckBox8.Text = "SMS使能"
 

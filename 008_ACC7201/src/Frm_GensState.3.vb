@@ -474,9 +474,9 @@ Partial Public Class Frm_GensState
                 End If
                 '调速状态
                 If BitDataN(BitData(0), 12) Then
-                    If Language = _Language.C Then
+                    If Language = _Language.简体中文 Then
                         LblV_111.Text = "ECU测试模式"
-                    ElseIf Language = _Language.TW Then
+                    ElseIf Language = _Language.繁体中文 Then
                         LblV_111.Text = "ECU測試模式"
                     Else
                         LblV_111.Text = "ECU Test Mode"
@@ -484,9 +484,9 @@ Partial Public Class Frm_GensState
                     LblC_112.Visible = False
                     LblV_112.Visible = False
                 ElseIf BitDataN(BitData(41), 8) Then
-                    If Language = _Language.C Then
+                    If Language = _Language.简体中文 Then
                         LblV_111.Text = "怠速运行"
-                    ElseIf Language = _Language.TW Then
+                    ElseIf Language = _Language.繁体中文 Then
                         LblV_111.Text = "怠速運行"
                     Else
                         LblV_111.Text = "Idle Runing"
@@ -496,7 +496,7 @@ Partial Public Class Frm_GensState
                 ElseIf RealTimeData(46) = 0 Then
                     ' The three language chains must list their conditions in the same order, or
                     ' the same unit state would read differently per language.
-                    If Language = _Language.C Then
+                    If Language = _Language.简体中文 Then
                         If BitDataN(BitData(0), 15) Then
                             LblV_111.Text = "信用管控,请联系服务商"
                         ElseIf BitDataN(BitData(0), 13) Then
@@ -526,7 +526,7 @@ Partial Public Class Frm_GensState
                         Else
                             LblV_111.Text = GensState_C(RealTimeData(46))
                         End If
-                    ElseIf Language = _Language.TW Then
+                    ElseIf Language = _Language.繁体中文 Then
                         If BitDataN(BitData(0), 15) Then
                             LblV_111.Text = "信用管控,請聯繫服務商"
                         ElseIf BitDataN(BitData(0), 13) Then
@@ -594,52 +594,52 @@ Partial Public Class Frm_GensState
                     ' chooses between "regenerating" and asking for manual regeneration.
                     If RealTimeData(46) = 5 And BitDataN(BitData(41), 3) And RealTimeData(47) = 0 Then
                         If BitDataN(BitData(44), 3) Then
-                            If Language = _Language.C Then
+                            If Language = _Language.简体中文 Then
                                 LblV_111.Text = "正在再生"
-                            ElseIf Language = _Language.TW Then
+                            ElseIf Language = _Language.繁体中文 Then
                                 LblV_111.Text = "正在再生"
                             Else
                                 LblV_111.Text = "Regenerating"
                             End If
                         Else
-                            If Language = _Language.C Then
+                            If Language = _Language.简体中文 Then
                                 LblV_111.Text = "请手动再生"
-                            ElseIf Language = _Language.TW Then
+                            ElseIf Language = _Language.繁体中文 Then
                                 LblV_111.Text = "請手動再生"
                             Else
                                 LblV_111.Text = "Please Regenerate"
                             End If
                         End If
                     ElseIf RealTimeData(46) = 9 And Not BitDataN(BitData(41), 0) And BitDataN(BitData(41), 1) Then
-                        If Language = _Language.C Then
+                        If Language = _Language.简体中文 Then
                             LblV_111.Text = "等待带载"
-                        ElseIf Language = _Language.TW Then
+                        ElseIf Language = _Language.繁体中文 Then
                             LblV_111.Text = "等待帶載"
                         Else
                             LblV_111.Text = "Wait Load"
                         End If
                     ElseIf RealTimeData(46) = 11 Then
                         If NorleNix.Common.BitByteN(BitData(42), 4) Then
-                            If Language = _Language.C Then
+                            If Language = _Language.简体中文 Then
                                 LblV_111.Text = "等待排气压力降低停机"
-                            ElseIf Language = _Language.TW Then
+                            ElseIf Language = _Language.繁体中文 Then
                                 LblV_111.Text = "等待排氣壓力降低停機"
                             Else
                                 LblV_111.Text = "Wait Low-PressDowntime"
                             End If
                         Else
-                            If Language = _Language.C Then
+                            If Language = _Language.简体中文 Then
                                 LblV_111.Text = GensState_C(RealTimeData(46))
-                            ElseIf Language = _Language.TW Then
+                            ElseIf Language = _Language.繁体中文 Then
                                 LblV_111.Text = GensState_TW(RealTimeData(46))
                             Else
                                 LblV_111.Text = GensState_E(RealTimeData(46))
                             End If
                         End If
                     Else
-                        If Language = _Language.C Then
+                        If Language = _Language.简体中文 Then
                             LblV_111.Text = GensState_C(RealTimeData(46))
-                        ElseIf Language = _Language.TW Then
+                        ElseIf Language = _Language.繁体中文 Then
                             LblV_111.Text = GensState_TW(RealTimeData(46))
                         Else
                             LblV_111.Text = GensState_E(RealTimeData(46))
@@ -667,18 +667,18 @@ Partial Public Class Frm_GensState
                 ' A non-zero remote start state is looked up in the language table. At 0, only bit
                 ' 11 of word 41 decides between "Remote Start" and "  - - -".
                 If Not RealTimeData(48) = 0 Then
-                    If Language = _Language.C Then
+                    If Language = _Language.简体中文 Then
                         LblV_113.Text = RemoteStartState_C(RealTimeData(48))
-                    ElseIf Language = _Language.TW Then
+                    ElseIf Language = _Language.繁体中文 Then
                         LblV_113.Text = RemoteStartState_TW(RealTimeData(48))
                     Else
                         LblV_113.Text = RemoteStartState_E(RealTimeData(48))
                     End If
                 Else
                     If BitDataN(BitData(41), 11) Then
-                        If Language = _Language.C Then
+                        If Language = _Language.简体中文 Then
                             LblV_113.Text = "远程开机"
-                        ElseIf Language = _Language.TW Then
+                        ElseIf Language = _Language.繁体中文 Then
                             LblV_113.Text = "遠程開機"
                         Else
                             LblV_113.Text = "Remote Start"
@@ -707,7 +707,7 @@ Partial Public Class Frm_GensState
 
                 ' Load state comes from bits 1 and 0 of word 41. Bit 1 clear means unloaded
                 ' whatever bit 0 holds.
-                If Language = _Language.C Then
+                If Language = _Language.简体中文 Then
                     If BitDataN(BitData(41), 1) Then
                         If BitDataN(BitData(41), 0) Then
                             LblV_115.Text = "手动加载"
@@ -717,7 +717,7 @@ Partial Public Class Frm_GensState
                     Else
                         LblV_115.Text = "未带载 "
                     End If
-                ElseIf Language = _Language.TW Then
+                ElseIf Language = _Language.繁体中文 Then
                     If BitDataN(BitData(41), 1) Then
                         If BitDataN(BitData(41), 0) Then
                             LblV_115.Text = "手動加載"
@@ -856,11 +856,11 @@ Partial Public Class Frm_GensState
                 Dim sAlarmStr(175) As String
 
                 '报警信息初始化
-                If Language = _Language.C Then
+                If Language = _Language.简体中文 Then
                     For i As Ushort = 0 To UBound(sAlarmStr)
                         sAlarmStr(i) = ParaSet_ACC7200.ShutDown_C_real(i)
                     Next
-                ElseIf Language = _Language.TW Then
+                ElseIf Language = _Language.繁体中文 Then
                     For i As Ushort = 0 To UBound(sAlarmStr)
                         sAlarmStr(i) = ParaSet_ACC7200.ShutDown_TW_real(i)
                     Next
@@ -957,11 +957,11 @@ Partial Public Class Frm_GensState
                 ' ReDim allocates a fresh 176-entry array, so no shutdown text carries over into
                 ' the warning lookup.
                 ReDim sAlarmStr(175)
-                If Language = _Language.C Then
+                If Language = _Language.简体中文 Then
                     For i As Ushort = 0 To UBound(sAlarmStr)
                         sAlarmStr(i) = ParaSet_ACC7200.Warn_C_real(i)
                     Next
-                ElseIf Language = _Language.TW Then
+                ElseIf Language = _Language.繁体中文 Then
                     For i As Ushort = 0 To UBound(sAlarmStr)
                         sAlarmStr(i) = ParaSet_ACC7200.Warn_TW_real(i)
                     Next
@@ -1053,11 +1053,11 @@ Partial Public Class Frm_GensState
                 ReDim sAlarmStr(63)
 
                 '警报信息
-                If Language = _Language.C Then
+                If Language = _Language.简体中文 Then
                     For i As Ushort = 0 To UBound(sAlarmStr)
                         sAlarmStr(i) = ParaSet_ACC7200.Indicate_C_real(i)
                     Next
-                ElseIf Language = _Language.TW Then
+                ElseIf Language = _Language.繁体中文 Then
                     For i As Ushort = 0 To UBound(sAlarmStr)
                         sAlarmStr(i) = ParaSet_ACC7200.Indicate_TW_real(i)
                     Next

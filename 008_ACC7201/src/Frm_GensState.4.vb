@@ -11,9 +11,9 @@ Partial Public Class Frm_GensState
     Private Function GetInputString(ByVal Index As Config_Input, ByVal MonitorStr As String, ByVal ID As Byte) As String
         Dim tmpStr As String
 
-        If Common.Language = _Language.Chinese Then
+        If Common.Language = _Language.简体中文 Then
             tmpStr = Input_C(BigConfig_Input.ConfigList(Index).ModValue)
-        ElseIf Common.Language = _Language.tw Then
+        ElseIf Common.Language = _Language.繁体中文 Then
             tmpStr = Input_TW(BigConfig_Input.ConfigList(Index).ModValue)
         Else
             tmpStr = Input_E(BigConfig_Input.ConfigList(Index).ModValue)
@@ -34,9 +34,9 @@ Partial Public Class Frm_GensState
     Private Function GetOutputString(ByVal Index As Config_Output, ByVal ID As Byte) As String
         Dim tmpStr As String
 
-        If Common.Language = _Language.Chinese Then
+        If Common.Language = _Language.简体中文 Then
             tmpStr = Output_C(BigConfig_Output.ConfigList(Index).ModValue)
-        ElseIf Common.Language = _Language.tw Then
+        ElseIf Common.Language = _Language.繁体中文 Then
             tmpStr = Output_TW(BigConfig_Output.ConfigList(Index).ModValue)
         Else
             tmpStr = Output_E(BigConfig_Output.ConfigList(Index).ModValue)
@@ -474,9 +474,9 @@ PictureBox13.MouseDown, PictureBox14.MouseDown, PictureBox8.MouseDown
     ''' Any language other than Chinese and tw gets the English tip.
     ''' </summary>
     Private Sub SetTip(ByRef pic As PictureBox, ByVal str_C As String, ByVal str_TW As String, ByVal str_E As String)
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
             ToolTip1.SetToolTip(pic, str_C)
-        ElseIf Language = _Language.tw Then
+        ElseIf Language = _Language.繁体中文 Then
             ToolTip1.SetToolTip(pic, str_TW)
         Else
             ToolTip1.SetToolTip(pic, str_E)

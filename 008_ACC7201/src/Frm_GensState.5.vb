@@ -11,7 +11,7 @@ Partial Public Class Frm_GensState
     Private Sub Linguister()
         ' Only the Chinese and TraditionalChinese values get their own branch. Any other value of
         ' Common.Language falls through to the English captions.
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             GroupBox1.Text = "发动机信息"
             LblC_11.Text = "发动机转速"
             LblC_12.Text = "充电机电压"
@@ -156,7 +156,7 @@ Partial Public Class Frm_GensState
 
             Label4.Text = "油分压差"
 
-        ElseIf Common.Language = Common._Language.TraditionalChinese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             ' Traditional Chinese branch. It must assign the same controls as the Simplified
             ' Chinese branch above and the English branch below, or switching language leaves
             ' stale captions behind.

@@ -76,7 +76,7 @@ Public Class Frm_Lock
         PictureBox2.BackColor = TextBox2.BackColor
     End Sub
     Private Sub Linguister()
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox1.Text = "锁机"
             Me.CheckBox2.Text = "限速设置"
             Me.Label3.Text = "锁机密码"
@@ -86,7 +86,7 @@ Public Class Frm_Lock
             Me.EditConfig_2.CName = "选择性配置2最大转速"
             Me.EditConfig_4.CName = "选择性配置3最大转速"
             Me.CheckBox4.Text = "云猫心跳监测"
-        ElseIf Common.Language = Common._Language.TraditionalChinese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.GroupBox1.Text = "鎖機"
             Me.CheckBox2.Text = "限速設置"
             Me.Label2.Text = "鎖機設置"

@@ -211,7 +211,7 @@ Public Class Frm_Module
 
     Private Sub Linguister()
         '--1 Chinese
-        If NorleNix.Common.Language = NorleNix.Common._Language.Chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             Button1.Text = "开机界面"
             GroupBox1.Text = "模块选项"
             EditConfig_1.CName = "通信地址"
@@ -233,7 +233,7 @@ Public Class Frm_Module
             CheckBox3.Text = "主界面尿素显示使能"
             EditConfig_5.CName = "开机界面时间"
             '--2 TW
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TWchinese Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             Button1.Text = "開機界面"
             GroupBox1.Text = "模塊選項"
             EditConfig_1.CName = "通信地址"

@@ -432,7 +432,7 @@ Public Class Frm_PressCurve
     ''' Sets the texts for the current language; runs on load before any values are shown.
     ''' </summary>
     Private Sub Linguister()
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.Text = "升压曲线设置"
             Button1.Text = "确定"
             Button2.Text = "取消"
@@ -440,7 +440,7 @@ Public Class Frm_PressCurve
             Label1.Text = "注：X代表压力 Y代表转速，从第6个点开始设，压力依次递减，第6个点小于卸荷动作压力"
             AxTChart1.Header.Text.ControlDefault(0) = "压力-转速"
 
-        ElseIf Common.Language = Common._Language.Taiwan Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.Text = "升壓曲線設置"
             Button1.Text = "確定"
             Button2.Text = "取消"

@@ -28,9 +28,9 @@ Public Class Frm_ReadLog
         DisplayData = CType(Me.Tag, Double(,))  'Get Data
         Add_Item(ListView1)
 
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.Text = "曲线分析"
-        ElseIf Common.Language = Common._Language.Tw Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.Text = "曲線分析"
         Else
             Me.Text = "Curve Anlysis"
@@ -108,9 +108,9 @@ Public Class Frm_ReadLog
         '防止选中3个以上
         If ListView1.CheckedItems.Count >= 4 Then
             e.Item.Checked = False
-            If Common.Language = Common._Language.Chinese Then
+            If Common.Language = Common._Language.简体中文 Then
                 MsgBox("最多选择3项", MsgBoxStyle.Information, "提示")
-            ElseIf Common.Language = Common._Language.Tw Then
+            ElseIf Common.Language = Common._Language.繁体中文 Then
                 MsgBox("最多選擇3項", MsgBoxStyle.Information, "提示")
             Else
                 MsgBox("Choose no more than 3 options", MsgBoxStyle.Information, "Information")
@@ -236,9 +236,9 @@ Public Class Frm_ReadLog
         Dim ItemText() As String
         Dim Info As Item_Info
 
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             ItemText = Mod_MoreEvent.Display_Item_C
-        ElseIf Common.Language = Common._Language.Tw Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             ItemText = Mod_MoreEvent.Display_Item_TW
         Else
             ItemText = Mod_MoreEvent.Display_Item_E

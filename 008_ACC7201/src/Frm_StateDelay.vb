@@ -80,7 +80,7 @@ Public Class Frm_StateDelay
 
     Private Sub Linguister()
         ' Chinese and Taiwan get their own labels; every other language falls back to English.
-        If NorleNix.Common.Language = NorleNix.Common._Language.Chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             GroupBox1.Text = "开机定时器"
             EditConfig_1.CName = "开机延时"
             EditConfig_8.CName = "停机延时"
@@ -101,7 +101,7 @@ Public Class Frm_StateDelay
             EditConfig_15.CName = "间隔时间"
             EditConfig_16.CName = "预供油时间"
             EditConfig_17.CName = "停机加卸载阀维持"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.Taiwan Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             GroupBox1.Text = "開機定時器"
             EditConfig_1.CName = "開機延時"
             EditConfig_8.CName = "停機延時"

@@ -40,7 +40,7 @@ Public Class Frm_WriteLanguage
     Private Sub Frm_WriteLanguage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FileDir = "\" & ModName
         ToolStripLabel2.Text = ""
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
             Me.Text = "写入语言包"
             ToolStripButton1.Text = "语言选择"
             ToolStripButton2.Text = "保存"
@@ -49,7 +49,7 @@ Public Class Frm_WriteLanguage
             DataGridView1.Columns.Item(1).HeaderText = "中文"
             DataGridView1.Columns.Item(2).HeaderText = "其他语言"
 
-        ElseIf Language = _Language.Taiwan Then
+        ElseIf Language = _Language.繁体中文 Then
             Me.Text = "寫入語言包"
             ToolStripButton1.Text = "語言選擇"
             ToolStripButton2.Text = "保存"
@@ -153,11 +153,11 @@ Public Class Frm_WriteLanguage
                 End If
 
                 '将原始的语言文件内容装载到第1列
-                If Language = _Language.Chinese Then
+                If Language = _Language.简体中文 Then
                     ' Column 1 always holds the default texts for the current UI language, loaded
                     ' before the chosen file fills column 2.
                     FillDataGridView(Application.StartupPath & "\" + modePath + "\Chinese.lang.default", 1)
-                ElseIf Language = _Language.Taiwan Then
+                ElseIf Language = _Language.繁体中文 Then
                     FillDataGridView(Application.StartupPath & "\" + modePath + "\ChineseTW.lang.default", 1)
                 Else
                     FillDataGridView(Application.StartupPath & "\" + modePath + "\English.lang.default", 1)
@@ -213,9 +213,9 @@ Public Class Frm_WriteLanguage
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         If USB_Com = False Then
-            If Language = _Language.Chinese Then
+            If Language = _Language.简体中文 Then
                 MsgBox("仅当端口通过USB连接时可用!")
-            ElseIf Language = _Language.Taiwan Then
+            ElseIf Language = _Language.繁体中文 Then
                 MsgBox("僅當端口通過USB連接時可用!")
             Else
                 MsgBox("This function is available,only when the ports via the USB connection!")

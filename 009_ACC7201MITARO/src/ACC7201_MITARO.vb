@@ -30,7 +30,7 @@ Public Class ACC7201_MITARO
         TV.Nodes.Clear()
         ' Case Else covers English and any other language value.
         Select Case (Language)
-            Case (_Language.中文)
+            Case (_Language.简体中文)
                 TV.Nodes.Add("Config", "模块配置")
                 With TV.Nodes("Config").Nodes
                     .Add("Module", "模块设置")
@@ -119,7 +119,7 @@ Public Class ACC7201_MITARO
                     .Add("TimeAdjust", "日期/时间及累计数据")
                 End With
 
-            Case (_Language.繁体)
+            Case (_Language.繁体中文)
                 TV.Nodes.Add("Config", "模塊配置")
                 With TV.Nodes("Config").Nodes
                     .Add("Module", "模塊設置")

@@ -245,11 +245,11 @@ Partial Public Class Frm_Calibrate_VoltCurrent
                 End If
                 ' LblV_31 is updated only for these three languages and keeps its old text for any
                 ' other. LblV_61 below falls back to English.
-                If Language = _Language.中文 Then
+                If Language = _Language.简体中文 Then
                     LblV_31.Text = DeadlineAction_C(JZSJData(36))
-                ElseIf Language = _Language.Turkey Then
+                ElseIf Language = _Language.繁体中文 Then
                     LblV_31.Text = DeadlineAction_TW(JZSJData(36))
-                ElseIf Language = _Language.English Then
+                ElseIf Language = _Language.英文 Then
                     LblV_31.Text = DeadlineAction_E(JZSJData(36))
                 End If
 
@@ -331,9 +331,9 @@ Partial Public Class Frm_Calibrate_VoltCurrent
                 End If
 
 
-                If Language = _Language.中文 Then
+                If Language = _Language.简体中文 Then
                     LblV_61.Text = Enable_C(JZSJData(48))
-                ElseIf Language = _Language.Turkey Then
+                ElseIf Language = _Language.繁体中文 Then
                     LblV_61.Text = Enable_TW(JZSJData(48))
                 Else
                     LblV_61.Text = Enable_E(JZSJData(48))

@@ -34,7 +34,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     ''' 12, 5, 6, 7, 13, 14 and 8 carry the captions for sensors 1 to 8.
     ''' </summary>
     Private Sub Linguister()
-        If Common.Language = Common._Language.Simplified_Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             GroupBox1.Text = "传感器值系数"
             LblC_11.Text = "可编程传感器1"
             LblC_12.Text = "可编程传感器2"
@@ -114,7 +114,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             GroupBox22.Text = "运行时间"
             RuntimeSet_Command.Text = "设置"
 
-        ElseIf Common.Language = Common._Language.Traditional_Chinese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
 
             GroupBox1.Text = "傳感器值係數" '传感器值系数
             LblC_11.Text = "可編程傳感器1" '可编程传感器1

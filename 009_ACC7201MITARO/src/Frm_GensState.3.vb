@@ -485,9 +485,9 @@ Partial Public Class Frm_GensState
             ' bit 8), then the state-based branches. In the first two, the state-time labels are
             ' hidden.
             If BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.控制模式和系统状态第01字节), 12) Then
-                If Language = _Language.CHINESE Then
+                If Language = _Language.简体中文 Then
                     Me.LblV_111.Text = "ECU测试模式"
-                ElseIf Language = _Language.CHINESE_FAN Then
+                ElseIf Language = _Language.繁体中文 Then
                     Me.LblV_111.Text = "ECU測試模式"
                 Else
                     Me.LblV_111.Text = "ECU Test Mode"
@@ -496,9 +496,9 @@ Partial Public Class Frm_GensState
                 Me.LblV_112.Visible = False
             Else
                 If BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.控制模式和系统状态第42字节), 8) Then
-                    If Language = _Language.CHINESE Then
+                    If Language = _Language.简体中文 Then
                         Me.LblV_111.Text = "怠速运行"
-                    ElseIf Language = _Language.CHINESE_FAN Then
+                    ElseIf Language = _Language.繁体中文 Then
                         Me.LblV_111.Text = "怠速運行"
                     Else
                         Me.LblV_111.Text = "Idle Runing"
@@ -510,7 +510,7 @@ Partial Public Class Frm_GensState
                     ' ElseIf branches is the display priority. The three language blocks must keep
                     ' the same order.
                     If Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.机组状态) = 0 Then
-                        If Language = _Language.CHINESE Then
+                        If Language = _Language.简体中文 Then
                             If BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.系统状态), 15) Then
                                 Me.LblV_111.Text = "信用管控,请联系服务商"
                             ElseIf BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.系统状态), 13) Then
@@ -546,7 +546,7 @@ Partial Public Class Frm_GensState
                                 Me.LblV_111.Text = GensState_C(Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.机组状态))
 
                             End If
-                        ElseIf Language = _Language.CHINESE_FAN Then
+                        ElseIf Language = _Language.繁体中文 Then
                             If BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.系统状态), 15) Then
                                 Me.LblV_111.Text = "信用管控,請聯繫服務商"
                             ElseIf BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.系统状态), 13) Then
@@ -622,26 +622,26 @@ Partial Public Class Frm_GensState
                         ' for manual regeneration.
                         If Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.机组状态) = 5 And BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.控制模式和系统状态第42字节), 3) And Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.机组状态时间) = 0 Then
                             If BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.点火模件第1字节), 3) Then
-                                If Language = _Language.CHINESE Then
+                                If Language = _Language.简体中文 Then
                                     Me.LblV_111.Text = "正在再生"
-                                ElseIf Language = _Language.CHINESE_FAN Then
+                                ElseIf Language = _Language.繁体中文 Then
                                     Me.LblV_111.Text = "正在再生"
                                 Else
                                     Me.LblV_111.Text = "Regenerating"
                                 End If
                             Else
-                                If Language = _Language.CHINESE Then
+                                If Language = _Language.简体中文 Then
                                     Me.LblV_111.Text = "请手动再生"
-                                ElseIf Language = _Language.CHINESE_FAN Then
+                                ElseIf Language = _Language.繁体中文 Then
                                     Me.LblV_111.Text = "請手動再生"
                                 Else
                                     Me.LblV_111.Text = "Please Regenerate"
                                 End If
                             End If
                         ElseIf Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.机组状态) = 9 And Not BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.控制模式和系统状态第42字节), 0) And BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.控制模式和系统状态第42字节), 1) Then
-                            If Language = _Language.CHINESE Then
+                            If Language = _Language.简体中文 Then
                                 Me.LblV_111.Text = "等待带载"
-                            ElseIf Language = _Language.CHINESE_FAN Then
+                            ElseIf Language = _Language.繁体中文 Then
                                 Me.LblV_111.Text = "等待帶載"
                             Else
                                 Me.LblV_111.Text = "Wait Load"
@@ -653,26 +653,26 @@ Partial Public Class Frm_GensState
                                     ' text. Without it, state 11 falls back to the GensState
                                     ' tables like any other state.
                                     If Common.BitByteN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.控制模式和系统状态第43字节), 4) Then
-                                        If Language = _Language.CHINESE Then
+                                        If Language = _Language.简体中文 Then
                                             Me.LblV_111.Text = "等待排气压力降低停机"
-                                        ElseIf Language = _Language.CHINESE_FAN Then
+                                        ElseIf Language = _Language.繁体中文 Then
                                             Me.LblV_111.Text = "等待排氣壓力降低停機"
                                         Else
                                             Me.LblV_111.Text = "Wait Low-PressDowntime"
                                         End If
                                     Else
-                                        If Language = _Language.CHINESE Then
+                                        If Language = _Language.简体中文 Then
                                             Me.LblV_111.Text = GensState_C(Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.机组状态))
-                                        ElseIf Language = _Language.CHINESE_FAN Then
+                                        ElseIf Language = _Language.繁体中文 Then
                                             Me.LblV_111.Text = GensState_TW(Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.机组状态))
                                         Else
                                             Me.LblV_111.Text = GensState_E(Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.机组状态))
                                         End If
                                     End If
                                 Case Else
-                                    If Language = _Language.CHINESE Then
+                                    If Language = _Language.简体中文 Then
                                         Me.LblV_111.Text = GensState_C(Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.机组状态))
-                                    ElseIf Language = _Language.CHINESE_FAN Then
+                                    ElseIf Language = _Language.繁体中文 Then
                                         Me.LblV_111.Text = GensState_TW(Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.机组状态))
                                     Else
                                         Me.LblV_111.Text = GensState_E(Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.机组状态))
@@ -701,11 +701,11 @@ Partial Public Class Frm_GensState
             End If
             '############################################
             If Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.远程开机状态) <> 0 Then
-                If Language = _Language.CHINESE Then
+                If Language = _Language.简体中文 Then
 
                     Me.LblV_113.Text = RemoteStartState_C(Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.远程开机状态))
 
-                ElseIf Language = _Language.CHINESE_FAN Then
+                ElseIf Language = _Language.繁体中文 Then
 
                     Me.LblV_113.Text = RemoteStartState_TW(Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.远程开机状态))
 
@@ -714,9 +714,9 @@ Partial Public Class Frm_GensState
                 End If
             Else
                 If BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.控制模式和系统状态第42字节), 11) Then
-                    If Language = _Language.CHINESE Then
+                    If Language = _Language.简体中文 Then
                         Me.LblV_113.Text = "远程开机"
-                    ElseIf Language = _Language.CHINESE_FAN Then
+                    ElseIf Language = _Language.繁体中文 Then
                         Me.LblV_113.Text = "遠程開機"
                     Else
                         Me.LblV_113.Text = "Remote Start"
@@ -744,7 +744,7 @@ Partial Public Class Frm_GensState
                     Me.LblV_114.Text = Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.远程开机状态时间) \ 10 & " s"
 
             End Select
-            If Language = _Language.CHINESE Then
+            If Language = _Language.简体中文 Then
 
                 ' Bit 1 set with bit 0 set shows manual onload. Bit 1 set alone shows wait load.
                 ' Bit 1 clear shows unloaded.
@@ -757,7 +757,7 @@ Partial Public Class Frm_GensState
                 Else
                     Me.LblV_115.Text = "未带载 "
                 End If
-            ElseIf Language = _Language.CHINESE_FAN Then
+            ElseIf Language = _Language.繁体中文 Then
                 If BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.控制模式和系统状态第42字节), 1) Then
                     If BitDataN(Define_ACC7201_MITARO.BitData(Mod_Enum_ACC7201_MITARO.BitData.控制模式和系统状态第42字节), 0) Then
                         Me.LblV_115.Text = "手動加載"
@@ -906,13 +906,13 @@ Partial Public Class Frm_GensState
             ' match the highest i*16+j reached by the scans below.
             Dim strArray As String() = New String(175) {}
             'Error List
-            If Language = _Language.CHINESE Then
+            If Language = _Language.简体中文 Then
 
                 For i As UInt16 = 0 To UBound(strArray)
                     strArray(i) = ShutDown_C_real(i)
                 Next i
 
-            ElseIf Language = _Language.CHINESE_FAN Then
+            ElseIf Language = _Language.繁体中文 Then
 
                 For i As UInt16 = 0 To UBound(strArray)
                     strArray(i) = ShutDown_TW_real(i)
@@ -1014,13 +1014,13 @@ Partial Public Class Frm_GensState
 
             strArray = New String(175) {}
             'Error List
-            If Language = _Language.CHINESE Then
+            If Language = _Language.简体中文 Then
 
                 For i As UInt16 = 0 To UBound(strArray)
                     strArray(i) = Warn_C_real(i)
                 Next i
 
-            ElseIf Language = _Language.CHINESE_FAN Then
+            ElseIf Language = _Language.繁体中文 Then
 
                 For i As UInt16 = 0 To UBound(strArray)
                     strArray(i) = Warn_TW_real(i)
@@ -1107,12 +1107,12 @@ Partial Public Class Frm_GensState
 
             strArray = New String(63) {}
             'Error List
-            If Language = _Language.CHINESE Then
+            If Language = _Language.简体中文 Then
                 For i As UInt16 = 0 To UBound(strArray)
                     strArray(i) = Indicate_C_real(i)
                 Next i
 
-            ElseIf Language = _Language.CHINESE_FAN Then
+            ElseIf Language = _Language.繁体中文 Then
                 For i As UInt16 = 0 To UBound(strArray)
                     strArray(i) = Indicate_TW_real(i)
                 Next i

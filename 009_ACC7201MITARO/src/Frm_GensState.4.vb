@@ -12,9 +12,9 @@ Partial Public Class Frm_GensState
 
         Dim ConfigStr As String
         ' Any language other than Language_C or Language_TW falls back to the _E table.
-        If Language = _Language.Language_C Then
+        If Language = _Language.简体中文 Then
             ConfigStr = Input_C(BigConfig_Input.ConfigList(Index).ModValue)
-        ElseIf Language = _Language.Language_TW Then
+        ElseIf Language = _Language.繁体中文 Then
             ConfigStr = Input_TW(BigConfig_Input.ConfigList(Index).ModValue)
         Else
             ConfigStr = Input_E(BigConfig_Input.ConfigList(Index).ModValue)
@@ -36,9 +36,9 @@ Partial Public Class Frm_GensState
 
     Private Function GetOutputString(ByVal Index As Config_Output, ByVal ID As Byte) As String
         Dim ConfigStr As String
-        If Language = _Language.Language_C Then
+        If Language = _Language.简体中文 Then
             ConfigStr = Output_C(BigConfig_Output.ConfigList(Index).ModValue)
-        ElseIf Language = _Language.Language_TW Then
+        ElseIf Language = _Language.繁体中文 Then
             ConfigStr = Output_TW(BigConfig_Output.ConfigList(Index).ModValue)
         Else
             ConfigStr = Output_E(BigConfig_Output.ConfigList(Index).ModValue)
@@ -447,9 +447,9 @@ Partial Public Class Frm_GensState
     ''' Any language other than Language_C or Language_TW gets str_E.
     ''' </summary>
     Private Sub SetTip(ByRef pic As PictureBox, ByVal str_C As String, ByVal str_TW As String, ByVal str_E As String)
-        If Language = _Language.Language_C Then
+        If Language = _Language.简体中文 Then
             ToolTip1.SetToolTip(pic, str_C)
-        ElseIf Language = _Language.Language_TW Then
+        ElseIf Language = _Language.繁体中文 Then
             ToolTip1.SetToolTip(pic, str_TW)
         Else
             ToolTip1.SetToolTip(pic, str_E)

@@ -40,7 +40,7 @@ Partial Public Class Frm_GensState
     ''' </summary>
     Private Sub Linguister()
         ' Simplified Chinese captions.
-        If Language = _Language.CHINESE Then
+        If Language = _Language.简体中文 Then
             Me.GroupBox1.Text = "发动机信息"
             Me.LblC_11.Text = "发动机转速"
             Me.LblC_12.Text = "充电机电压"
@@ -177,7 +177,7 @@ Partial Public Class Frm_GensState
             ' Label4 is set with the alarm captions in all three branches. It is a
             ' pressure-difference caption, not an alarm level.
             Me.Label4.Text = "油分压差"
-        ElseIf Language = _Language.TAI_WAN Then
+        ElseIf Language = _Language.繁体中文 Then
             Me.GroupBox1.Text = "發動機信息"
             Me.LblC_11.Text = "發動機轉速"
             Me.LblC_12.Text = "充電機電壓"

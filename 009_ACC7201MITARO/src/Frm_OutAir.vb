@@ -55,7 +55,7 @@ Public Class Frm_OutAir
     End Sub
 
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.Chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             GroupBox1.Text = "排气温度预警"
             CheckBox1.Text = "空载温度预警"
             EditConfig_1.CName = "设置值"
@@ -65,7 +65,7 @@ Public Class Frm_OutAir
             EditConfig_4.CName = "设置值"
             EditConfig_3.CName = "延时值"
 
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TraditionalChinese Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             GroupBox1.Text = "排氣溫度預警"
             CheckBox1.Text = "空載溫度預警"
             EditConfig_1.CName = "設置值"

@@ -1,0 +1,97 @@
+﻿' Strongly typed access to the part's images (blank placeholder PNGs in My/Resources).
+Namespace My.Resources
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
+    Friend Module Resources
+        Private resourceMan As Global.System.Resources.ResourceManager
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If resourceMan Is Nothing Then
+                    resourceMan = New Global.System.Resources.ResourceManager("ACC5100.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set(ByVal value As Global.System.Globalization.CultureInfo)
+                resourceCulture = value
+            End Set
+        End Property
+
+        Friend ReadOnly Property _stop1() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("_stop1", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property load() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("load", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property reset() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("reset", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property maint() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("maint", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property open() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("open", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property Green_Ulight() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Green_Ulight", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property LED亮() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("LED亮", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property Led_Q_gray() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Led_Q_gray", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property Led_Q_red() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Led_Q_red", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property 开关_合() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("开关_合", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property 开关_断() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("开关_断", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property 急停_合() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("急停_合", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property 急停_断() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("急停_断", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        Friend ReadOnly Property 曲线() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("曲线", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace
