@@ -2,6 +2,7 @@
 ' event pages call to draw the IMEI label's QR code. The encoding and drawing are handed on to the QRCoder
 ' package.
 
+Imports System.Collections
 Imports System.Drawing
 
 Namespace ThoughtWorks.QRCode.Codec
@@ -38,9 +39,20 @@ Namespace ThoughtWorks.QRCode.Codec
                 ' Byte mode is asked for through forceUtf8 (QRCoder picks the mode from the text otherwise).
                 Using data As Global.QRCoder.QRCodeData = gen.CreateQrCode(content, level, QRCodeEncodeMode = ENCODE_MODE.BYTE, False,
                         Global.QRCoder.QRCodeGenerator.EciMode.Default, If(QRCodeVersion = 0, -1, QRCodeVersion))
-                    Using code As New Global.QRCoder.QRCode(data)
-                        Return code.GetGraphic(QRCodeScale, QRCodeForegroundColor, QRCodeBackgroundColor, False)
+                    ' Drawn from the module matrix (QRCoder's own renderer misplaces modules at small
+                    ' scales under Mono's GDI+). The matrix holds a 4-module quiet zone on each side.
+                    Dim m As List(Of BitArray) = data.ModuleMatrix
+                    Dim n As Integer = m.Count - 8
+                    Dim bmp As New Bitmap(n * QRCodeScale, n * QRCodeScale)
+                    Using g As Graphics = Graphics.FromImage(bmp), fg As New SolidBrush(QRCodeForegroundColor)
+                        g.Clear(QRCodeBackgroundColor)
+                        For y As Integer = 0 To n - 1
+                            For x As Integer = 0 To n - 1
+                                If m(y + 4)(x + 4) Then g.FillRectangle(fg, x * QRCodeScale, y * QRCodeScale, QRCodeScale, QRCodeScale)
+                            Next
+                        Next
                     End Using
+                    Return bmp
                 End Using
             End Using
         End Function

@@ -304,9 +304,9 @@ Namespace TeeChart
         Public Property Visible As Boolean
     End Class
 
-    ''' <summary>Only the flag: the stand-in does not zoom.</summary>
+    ''' <summary>While Enable is set, a left drag down-right zooms into the box and a drag up-left undoes the zoom.</summary>
     Public Class IZoom
-        Public Property Enable As Boolean
+        Public Property Enable As Boolean = True
     End Class
 
 End Namespace
@@ -347,6 +347,10 @@ Namespace AxTeeChart
         Implements ISupportInitialize
 
         Friend ReadOnly SeriesList As New List(Of TeeChart.ISeries)
+        ' Mouse state: the zoom box (left button) and the panning start (right button).
+        Private _zoomFrom As Point, _zoomTo As Point, _zooming As Boolean
+        Private _panFrom As Point, _panning As Boolean, _panRange() As Double
+        Private _unzoomRange() As Double
 
         Public Shadows Event OnMouseDown(sender As Object, e As ITChartEvents_OnMouseDownEvent)
         Public Shadows Event OnMouseMove(sender As Object, e As ITChartEvents_OnMouseMoveEvent)
@@ -442,6 +446,12 @@ Namespace AxTeeChart
                 End If
             Next
             g.Restore(saved)
+            If _zooming Then
+                Using p As New Pen(Color.Black) With {.DashStyle = Drawing2D.DashStyle.Dash}
+                    g.DrawRectangle(p, Math.Min(_zoomFrom.X, _zoomTo.X), Math.Min(_zoomFrom.Y, _zoomTo.Y),
+                                    Math.Abs(_zoomTo.X - _zoomFrom.X), Math.Abs(_zoomTo.Y - _zoomFrom.Y))
+                End Using
+            End If
             If Legend.Visible Then
                 Dim y As Integer = r.Top
                 For Each s As TeeChart.ISeries In SeriesList
@@ -459,8 +469,8 @@ Namespace AxTeeChart
         Private Sub DrawAxis(g As Graphics, r As Rectangle, ax As TeeChart.IAxis, vertical As Boolean, f As Font)
             Dim lo As Double = ax.Minimum, hi As Double = ax.Maximum
             If Double.IsNaN(lo) OrElse Double.IsNaN(hi) OrElse Double.IsInfinity(hi - lo) OrElse hi <= lo Then Exit Sub
-            ' A round step giving about 5 to 10 labels.
-            Dim raw As Double = (hi - lo) / If(vertical, 6, 8)
+            ' The smallest round step (1, 2 or 5 times a power of ten) giving at most about 8 or 10 labels.
+            Dim raw As Double = (hi - lo) / If(vertical, 8, 10)
             Dim mag As Double = Math.Pow(10, Math.Floor(Math.Log10(raw)))
             Dim stp As Double = mag
             For Each m As Double In {2, 5, 10}
@@ -498,8 +508,23 @@ Namespace AxTeeChart
             Return s
         End Function
 
+        Private Function Ranges() As Double()
+            Return {Axis.Left.Minimum, Axis.Left.Maximum, Axis.Bottom.Minimum, Axis.Bottom.Maximum}
+        End Function
+
+        Private Sub SetRanges(r() As Double)
+            Axis.Left.SetMinMax(r(0), r(1))
+            Axis.Bottom.SetMinMax(r(2), r(3))
+        End Sub
+
         Private Sub Chart_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
             RaiseEvent OnMouseDown(Me, New ITChartEvents_OnMouseDownEvent(Button(e.Button), Shift(), e.X, e.Y))
+            ' The page's handler decides first (it turns zoom off while a point is grabbed).
+            If e.Button = MouseButtons.Left AndAlso Zoom.Enable Then
+                _zooming = True : _zoomFrom = e.Location : _zoomTo = e.Location
+            ElseIf e.Button = MouseButtons.Right Then
+                _panning = True : _panFrom = e.Location : _panRange = Ranges()
+            End If
         End Sub
 
         Private Sub Chart_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
@@ -509,10 +534,32 @@ Namespace AxTeeChart
             Next
             Cursor = If(hand, Cursors.Hand, Cursors.Default)
             RaiseEvent OnMouseMove(Me, New ITChartEvents_OnMouseMoveEvent(Shift(), e.X, e.Y))
+            Dim r As Rectangle = PlotRect
+            If _zooming Then
+                _zoomTo = e.Location
+                Invalidate()
+            ElseIf _panning Then
+                Dim dy As Double = (e.Y - _panFrom.Y) * (_panRange(1) - _panRange(0)) / r.Height
+                Dim dx As Double = (_panFrom.X - e.X) * (_panRange(3) - _panRange(2)) / r.Width
+                SetRanges({_panRange(0) + dy, _panRange(1) + dy, _panRange(2) + dx, _panRange(3) + dx})
+            End If
         End Sub
 
         Private Sub Chart_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
             RaiseEvent OnMouseUp(Me, New ITChartEvents_OnMouseUpEvent(Button(e.Button), Shift(), e.X, e.Y))
+            If _zooming Then
+                _zooming = False
+                Dim s As TeeChart.ISeries = Series(0)
+                If e.X > _zoomFrom.X + 5 AndAlso e.Y > _zoomFrom.Y + 5 Then
+                    If _unzoomRange Is Nothing Then _unzoomRange = Ranges()
+                    SetRanges({s.YScreenToValue(e.Y), s.YScreenToValue(_zoomFrom.Y), s.XScreenToValue(_zoomFrom.X), s.XScreenToValue(e.X)})
+                ElseIf (e.X < _zoomFrom.X - 5 OrElse e.Y < _zoomFrom.Y - 5) AndAlso _unzoomRange IsNot Nothing Then
+                    SetRanges(_unzoomRange)
+                    _unzoomRange = Nothing
+                End If
+                Invalidate()
+            End If
+            _panning = False
         End Sub
     End Class
 
