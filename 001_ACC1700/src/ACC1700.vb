@@ -109,6 +109,7 @@ Public Class ACC1700
                 TV.Nodes.Add("Adjust", "模块校准")
                 With TV.Nodes.Item("Adjust").Nodes
                     .Add("TimeAdjust", "累计数据")
+                    .Add("DataAdjust", "传感器校准")
                 End With
             Case _Language.繁体中文
                 TV.Nodes.Add("Config", "模塊配置")
@@ -183,6 +184,7 @@ Public Class ACC1700
                 TV.Nodes.Add("Adjust", "模塊校準")
                 With TV.Nodes.Item("Adjust").Nodes
                     .Add("TimeAdjust", "累計數據")
+                    .Add("DataAdjust", "傳感器校準")
                 End With
 
 
@@ -266,6 +268,7 @@ Public Class ACC1700
                 TV.Nodes.Add("Adjust", "Module Calibrate")
                 With TV.Nodes.Item("Adjust").Nodes
                     .Add("TimeAdjust", "Date/Time and Accumulation")
+                    .Add("DataAdjust", "Sensor Calibrate")
                 End With
                 If TV.Nodes.Item("Adjust").Nodes.Item(0).Name = " " Then
                     With TV.Nodes.Item("Adjust").Nodes
@@ -419,8 +422,8 @@ Public Class ACC1700
         ' The page caption repeats the localized node text.
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
+        ' No AutoSize: a maximized MDI child fills the client area anyway, and under Mono an
+        ' auto-sized maximized child resizes itself against the MDI layout without end.
         ' Every page is a maximized MDI child without a control box, so it is only replaced by
         ' clicking another node.
         fr.MdiParent = Frm_MDI

@@ -118,10 +118,11 @@ Public Class BigConfig
         For i = 0 To AddrCount
             'PASSWORD特别说明
             If ConfigList(i).IndataValue <> ConfigList(i).ModValue Then
-                ' Index 3 of this group is the password register. It is written only when
+                ' Indexes 3, 9, 18 and 19 of this group are passwords (RestoreInitPassword puts them
+                ' back to their defaults after every read). They are written only when
                 ' IFWriteContrPassword is set.
                 If Me Is BigConfig_Module Then '特别:modbus中第3个寄存器是密码
-                    If i = 3 And Not IFWriteContrPassword Then Continue For
+                    If (i = 3 Or i = 9 Or i = 18 Or i = 19) And Not IFWriteContrPassword Then Continue For
                 End If
                 debugPrint("写入参数地址" & ConfigList(i).Address & vbTab & "新值是" & ConfigList(i).IndataValue & vbTab & "旧值是" & ConfigList(i).ModValue, False)
                 '       查看有没有取消的消息

@@ -666,7 +666,7 @@ Module Common_ACC1700
                 ReDim EventRecord(EventSum - 1)
             End If
 
-            If ReadWriteData(ModAddr, &H3, 10002, EventSum * 6) = False Then
+            If ReadWriteData(ModAddr, &H3, 10002, EventSum * 5) = False Then
                 ReadEventlog = False
                 Exit Function
             End If

@@ -65,7 +65,7 @@ Public Class ECUinfoDisplay
         Exit Sub
     End Sub
 
-    Private Sub CheckBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.Click
         If CheckBox3.Checked = False Then CheckBox2.Checked = True
     End Sub
     ''' <summary>

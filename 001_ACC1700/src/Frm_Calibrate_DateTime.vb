@@ -54,7 +54,7 @@ Public Class Frm_Calibrate_DateTime
         RuntimeSet_Command.Enabled = True
         RunNumSet_Command.Enabled = True
     End Sub
-    Private Sub TimeSet_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TimeSet_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeSet_Command.Click
         ' A nonzero WriteJZData blocks a new request, so JZDataBuf is not refilled while it still
         ' holds an earlier one.
         If ComCmd.WriteJZData Then Return
@@ -77,7 +77,7 @@ Public Class Frm_Calibrate_DateTime
         ComCmd.WriteJZData = (0 + Mod_Enum_ACC1700.JianKongAddr + 73)
     End Sub
 
-    Private Sub PCTime_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PCTime_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PCTime_Command.Click
         If ComCmd.WriteJZData Then Return
         ReDim JZDataBuf(6)
 

@@ -92,7 +92,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
 
     Private RCurrentSensorType As ReadCurrentSensorType
 
-    Private Sub Btn_All_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_All_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_All_2.Click
 
         ' Any pending write blocks a new one, because JZDataBuf is shared and would be
         ' overwritten.
@@ -148,7 +148,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
 
     End Sub
 
-    Private Sub Btn_Init_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Init_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Init_2.Click
 
         If Not (ComCmd.WriteJZData = 0) Then
 
@@ -169,7 +169,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
 
     End Sub
 
-    Private Sub Btn_31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_31.Click
 
         If Not (ComCmd.WriteJZData = 0) Then
 
@@ -185,7 +185,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
 
     End Sub
 
-    Private Sub Btn_32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_32.Click
 
         If Not (ComCmd.WriteJZData = 0) Then
 
@@ -575,14 +575,14 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' This request does not check or set WriteJZData, so it can be raised while a calibration
         ' write is pending.
         ComCmd.ClearLabelStrWord = True
         WorkNum = 12
     End Sub
 
-    Private Sub Button_spqyl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_spqyl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_spqyl.Click
         ' This check uses > 0, while the voltage and authorization handlers refuse on any nonzero
         ' value.
         If ComCmd.WriteJZData > 0 Then Exit Sub
@@ -603,7 +603,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         End If
         ComCmd.WriteJZData = 51 + Addr_Config_Sensor
     End Sub
-    Private Sub Button_s3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_s3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_s3.Click
         If ComCmd.WriteJZData > 0 Then Exit Sub
         ReDim JZDataBuf(0)
         If RadioButton11.Checked = True Then
@@ -619,7 +619,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         End If
         ComCmd.WriteJZData = 101 + Addr_Config_Sensor
     End Sub
-    Private Sub Button_s4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_s4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_s4.Click
         If ComCmd.WriteJZData > 0 Then Exit Sub
         ReDim JZDataBuf(0)
         If RadioButton21.Checked = True Then
@@ -635,7 +635,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         End If
         ComCmd.WriteJZData = 151 + Addr_Config_Sensor
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If ComCmd.WriteJZData > 0 Then Exit Sub
         ReDim JZDataBuf(0)
         If RadioButton1.Checked = True Then
@@ -651,7 +651,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         ComCmd.WriteJZData = 201 + Addr_Config_Sensor
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If ComCmd.WriteJZData > 0 Then Exit Sub
         ReDim JZDataBuf(0)
         If RadioButton4.Checked = True Then

@@ -1196,4 +1196,36 @@ Partial Class Frm_Calibrate_VoltCurrent
 
     End Sub
 
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form 重写 Dispose，以清理组件列表。
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents LblV_31 As System.Windows.Forms.Label
+    Friend WithEvents LblV_32 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents LblV_16 As System.Windows.Forms.Label
+    Friend WithEvents LblV_15 As System.Windows.Forms.Label
+    Friend WithEvents LblV_14 As System.Windows.Forms.Label
+    Friend WithEvents LblV_13 As System.Windows.Forms.Label
+    Friend WithEvents LblV_12 As System.Windows.Forms.Label
+    Friend WithEvents LblV_11 As System.Windows.Forms.Label
+    Friend WithEvents LblV_23 As System.Windows.Forms.Label
+    Friend WithEvents LblV_21 As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
 End Class

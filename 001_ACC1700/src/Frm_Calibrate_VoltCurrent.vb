@@ -21,7 +21,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     Friend WithEvents NumericUpDown16 As System.Windows.Forms.NumericUpDown
     Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
 
-    Private Sub Btn_All_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_All_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_All_1.Click
         ' A nonzero WriteJZData means an earlier write is still pending; rebuilding JZDataBuf now
         ' would replace data that has not been sent.
         If Common.ComCmd.WriteJZData Then Exit Sub
@@ -257,7 +257,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         End Try
     End Sub
 
-    Private Sub Btn_Init_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Init_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Init_1.Click
         ' Same pending-write guard as above; the buffer must not be rebuilt while a write is
         ' queued.
         If Common.ComCmd.WriteJZData Then Exit Sub
@@ -287,7 +287,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         Common.ComCmd.WriteJZData = 0 + CompanyJZAddr
     End Sub
 
-    Private Sub Btn_21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_21.Click
         If Common.ComCmd.WriteJZData Then Exit Sub '有数据还没有发送命令
         ' A battery write carries a single entry.
         ReDim JZDataBuf(0)
@@ -316,7 +316,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         ErrorProvider1.SetError(NumericUpDown21, "")
     End Sub
 
-    Private Sub Btn_23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_23.Click
         If Common.ComCmd.WriteJZData Then Exit Sub '有数据还没有发送命令
         ReDim JZDataBuf(0)
         Try

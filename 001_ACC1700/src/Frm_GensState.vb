@@ -3,7 +3,7 @@ Partial Public Class Frm_GensState
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim iX As Byte
         Dim iY As Byte
         ' The timer stays off while the tick runs, so ticks cannot overlap. The Finally block
@@ -59,9 +59,9 @@ Partial Public Class Frm_GensState
             '***********************************************************************
             Dim g As System.Windows.Forms.Label
             ' When engine setting 0 is 0, the governor group is greyed out and all its LblV labels
-            ' show "- - -". Only its visibility still follows RealTimeData(65).
+            ' show "- - -". Only its visibility still follows the speed, RealTimeData(2).
             If BigConfig_Engine.ConfigList(0).ModValue = 0 Then
-                If RealTimeData(65) = 4000 Then 'ECU故障，转速=4000,电调A19+A20默认隐藏,
+                If RealTimeData(2) = 4000 Then 'ECU故障，转速=4000,电调A19+A20默认隐藏,
                     '保留该屏显示指定参数
                     GroupBox3.Visible = False
                 Else

@@ -750,8 +750,8 @@ Module InitValue_ACC1700
         InitValue_Config_Input(73) = 8224       '08DD；
         InitValue_Config_Input(74) = 8224       '08DE
 
-        ' Five sensor names and five input names are set here. The input count matches the five
-        ' 15-word Input groups above.
+        ' Five sensor names, five input names and the three maintenance labels are set here. The
+        ' input count matches the five 15-word Input groups above.
         Config_string.传感器1字符串 = "发动机温度"
         Config_string.传感器2字符串 = "发动机油压"
         Config_string.传感器3字符串 = "燃油位"
@@ -762,6 +762,9 @@ Module InitValue_ACC1700
         Config_string.开关量输入口3显示字符串 = ""
         Config_string.开关量输入口4显示字符串 = ""
         Config_string.开关量输入口5显示字符串 = ""
+        Config_string.维护8标签 = ""
+        Config_string.维护9标签 = ""
+        Config_string.维护10标签 = ""
         ' This is a plain string literal. It is not derived from the namespace or module name,
         ' even though the text is the same.
         Config_string.蓝牙名称 = "ACC1700"

@@ -321,7 +321,7 @@ Module WorkMain_ACC1700
                 ' When the collected characters exceed AddFontUumMax, the font is cleared and the
                 ' step returns with WConfig still set, so the write is tried again on a later
                 ' pass. Only a failed clear drops the request.
-                If Len(NewReadWriteFont.CommonStr) > NewReadWriteFont.AddFontUumMax Then 'CommonStr对于50组的客户需要重新组织CommonStr
+                If Len(NewReadWriteFont.AddFontStr) > NewReadWriteFont.AddFontUumMax Then
                     If Not NewReadWriteFont.ClearZK() Then
                         WorkNum = 0 : ComCmd.WConfig = False
                     End If

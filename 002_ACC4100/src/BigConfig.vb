@@ -1,4 +1,5 @@
 Imports NorleNix
+Imports NorleNix.Common
 
 Public Class BigConfig
     Public Property Addr As UInt32
@@ -53,8 +54,7 @@ Public Class BigConfig
         End If
         If Addr = Mod_Enum_ACC4100.Addr_Config_Compressor And RealTimeData(66) < 67 Then
             ConfigNum = 6
-        End If
-        If Addr = Mod_Enum_ACC4100.Addr_Config_Compressor And RealTimeData(66) < 70 Then
+        ElseIf Addr = Mod_Enum_ACC4100.Addr_Config_Compressor And RealTimeData(66) < 70 Then
             ConfigNum = 9
         End If
         ' The read covers ConfigNum words starting at Addr, and InData(i) is taken as the value at
@@ -94,8 +94,7 @@ Public Class BigConfig
         End If
         If Addr = Mod_Enum_ACC4100.Addr_Config_Compressor And RealTimeData(66) < 67 Then
             ConfigNum = 6
-        End If
-        If Addr = Mod_Enum_ACC4100.Addr_Config_Compressor And RealTimeData(66) < 70 Then
+        ElseIf Addr = Mod_Enum_ACC4100.Addr_Config_Compressor And RealTimeData(66) < 70 Then
             ConfigNum = 9
         End If
         If Common_ACC4100.ReadWriteData(ModAddr, 3, Addr, ConfigNum, 0) Then
@@ -137,7 +136,7 @@ Public Class BigConfig
                         GoTo NextStep
                     End If
                 End If
-                If Addr >= (Mod_Enum_ACC4100.Addr_Config_Sensor + 388) And Addr < (Mod_Enum_ACC4100.Addr_Config_Sensor + 400) And RealTimeData(66) < 28 Then
+                If ConfigList(j).Address >= (Mod_Enum_ACC4100.Addr_Config_Sensor + 388) And ConfigList(j).Address < (Mod_Enum_ACC4100.Addr_Config_Sensor + 400) And RealTimeData(66) < 28 Then
                     GoTo NextStep
                 End If
                 If Me Is BigConfig_Timer Then
@@ -166,7 +165,7 @@ Public Class BigConfig
                 debugPrint("写入参数地址" & ConfigList(j).Address & vbTab & "新值是" & ConfigList(j).IndataValue & vbTab & "旧值是" & ConfigList(j).ModValue, False)
                 If CancelFlag = False Then
                     If Common_ACC4100.ReadWriteData(0, 6, ConfigList(j).Address, ConfigList(j).IndataValue, 0) = False Then
-                        Dim MsgResult As Boolean = MsgBox(Info(ParaSet_ACC4100.info_Text.写入数据失败), MsgBoxStyle.Critical Or MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Retry
+                        Dim MsgResult As Boolean = MsgBox(Info(ParaSet_ACC4100.info_Text.写入数据失败), MsgBoxStyle.RetryCancel + MsgBoxStyle.Exclamation) = MsgBoxResult.Retry
                         If MsgResult Then
                             ' The loop adds one on the next pass, so the same entry is sent again.
                             j -= 1

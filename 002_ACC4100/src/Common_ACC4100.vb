@@ -492,9 +492,9 @@ ReadWritePic_Error:
 
         ' Chinese selects the Simplified table, Taiwan the Traditional one, and any other language
         ' English.
-        If globalRef.Language = globalRef._Language.chinese Then
+        If globalRef.Language = globalRef._Language.简体中文 Then
             Return ParaSet_ACC4100.info_Text_C(inftxt)
-        ElseIf globalRef.Language = globalRef._Language.Taiwan Then
+        ElseIf globalRef.Language = globalRef._Language.繁体中文 Then
             Return ParaSet_ACC4100.info_Text_TW(inftxt)
         Else
             Return ParaSet_ACC4100.info_Text_E(inftxt)
@@ -509,9 +509,9 @@ ReadWritePic_Error:
 
         ' Clearing first lets the combo be refilled without duplicates.
         Combo.Items.Clear()
-        If globalRef.Language = globalRef._Language.chinese Then
+        If globalRef.Language = globalRef._Language.简体中文 Then
             Combo.Items.AddRange(Str_C)
-        ElseIf globalRef.Language = globalRef._Language.Taiwan Then
+        ElseIf globalRef.Language = globalRef._Language.繁体中文 Then
             Combo.Items.AddRange(Str_TW)
         Else
             Combo.Items.AddRange(Str_E)
@@ -760,10 +760,10 @@ ReadWritePic_Error:
     ''' <summary>
     ''' 写开机界面
     ''' </summary>
-    Public Function WritePicture() As Boolean
-        ' The order is: control frames with 0 and then 1, then every PicData byte row by row, then
+    Public Function WritePicture(Optional ByVal startBar As Integer = 0, Optional ByVal stopBar As Integer = 100) As Boolean
+        ' The order is: control frames with 0 and then 1, then every PicDefine.PicData byte (the picture LoadFile decodes) row by row, then
         ' control frame 2. The first failure stops the sequence.
-        globalRef.ProgressBar.Value = 0
+        globalRef.ProgressBar.Value = startBar
         If ReadWritePic(0, &H9, 0, 0, "0") = False Then
             Return False
         End If
@@ -773,10 +773,10 @@ ReadWritePic_Error:
         Dim Sendstr As String
         Sendstr = ""
         Dim i, j As Integer
-        For i = 0 To PicData.GetLength(0) - 1
-            For j = 0 To PicData.GetLength(1) - 1
+        For i = 0 To NorleNix.PicDefine.PicData.GetLength(0) - 1
+            For j = 0 To NorleNix.PicDefine.PicData.GetLength(1) - 1
                 ' Each byte becomes two hex digits, so 5 becomes "05".
-                Sendstr = Sendstr + Microsoft.VisualBasic.Right("0" + Hex(PicData(i, j)), 2)
+                Sendstr = Sendstr + Microsoft.VisualBasic.Right("0" + Hex(NorleNix.PicDefine.PicData(i, j)), 2)
             Next
         Next
         If ReadWritePic(0, &HA, 0, Len(Sendstr) / 2, Sendstr) = False Then
@@ -786,7 +786,7 @@ ReadWritePic_Error:
         If ReadWritePic(0, &H9, 0, 2, "0") = False Then
             Return False
         End If
-        globalRef.ProgressBar.Value = 100
+        globalRef.ProgressBar.Value = stopBar
         Return True
     End Function
 #End Region
@@ -919,9 +919,9 @@ ReadWritePic_Error:
         If Index > Str_C.Length - 1 Then
             Return "******"
         End If
-        If globalRef.Language = globalRef._Language.chinese Then
+        If globalRef.Language = globalRef._Language.简体中文 Then
             Return Str_C(Index)
-        ElseIf globalRef.Language = globalRef._Language.Taiwan Then
+        ElseIf globalRef.Language = globalRef._Language.繁体中文 Then
             Return Str_TW(Index)
         Else
             Return Str_E(Index)

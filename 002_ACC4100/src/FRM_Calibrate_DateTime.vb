@@ -121,7 +121,7 @@ Public Class Frm_Calibrate_DateTime
     ''' Any language other than Cn or Tw gets English labels.
     ''' </summary>
     Private Sub Linguister()
-        If Language = _Language.Cn Then
+        If Language = _Language.简体中文 Then
             Groupbox11.Text = "日期/时间"
             Groupbox12.Text = "设置模块日期/时间"
             Groupbox13.Text = "当前模块"
@@ -141,7 +141,7 @@ Public Class Frm_Calibrate_DateTime
             LblC_25.Text = "累计开机次数"
             RuntimeSet_Command.Text = "设置"
             RunNumSet_Command.Text = "设置"
-        ElseIf Language = _Language.Tw Then
+        ElseIf Language = _Language.繁体中文 Then
             Groupbox11.Text = "日期/時間"
             Groupbox12.Text = "設置模塊日期/時間"
             Groupbox13.Text = "當前模塊"

@@ -69,7 +69,7 @@ Public Class Frm_Alt
     End Sub
 
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.Chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             Text = "选择性配置" & index + 1
             GroupBox2.Text = "发动机"
             GroupBox3.Text = "空压机"
@@ -83,7 +83,7 @@ Public Class Frm_Alt
             GroupBox5.Text = "容调曲线设置"
             Label3.Text = "容调曲线"
 
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TraditionalChinese Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             Text = "選擇性配置" & index + 1
             GroupBox2.Text = "發動機"
             GroupBox3.Text = "空壓機"

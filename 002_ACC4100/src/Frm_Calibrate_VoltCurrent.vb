@@ -253,9 +253,9 @@ Public Class Frm_Calibrate_VoltCurrent
                     LblV_23.Text = (RValue.Battery(1) / 10)
                 End If
 
-                If Language = _Language.CH_S Then LblV_31.Text = DeadlineAction_C(JZSJData(21))
-                If Language = _Language.TW Then LblV_31.Text = DeadlineAction_TW(JZSJData(21))
-                If Language = _Language.EN Then LblV_31.Text = DeadlineAction_E(JZSJData(21))
+                If Language = _Language.简体中文 Then LblV_31.Text = DeadlineAction_C(JZSJData(21))
+                If Language = _Language.繁体中文 Then LblV_31.Text = DeadlineAction_TW(JZSJData(21))
+                If Language = _Language.英文 Then LblV_31.Text = DeadlineAction_E(JZSJData(21))
 
                 LblV_32.Text = "20" & Format(JZSJData(22), "00") & "-" & Format(JZSJData(23), "00") & "-" & Format(JZSJData(24), "00")
 
@@ -920,7 +920,7 @@ Public Class Frm_Calibrate_VoltCurrent
     ''' Any language other than simplified or traditional Chinese falls back to English.
     ''' </summary>
     Private Sub Linguister()
-        If Language = _Language.CH_S Then
+        If Language = _Language.简体中文 Then
             GroupBox1.Text = "传感器值系数"
             LblC_11.Text = "燃油位传感器"
             LblC_12.Text = "排气压力传感器"
@@ -960,7 +960,7 @@ Public Class Frm_Calibrate_VoltCurrent
             Button_spqyl.Text = "设置"
             Button_s3.Text = "设置"
             Button_s4.Text = "设置"
-        ElseIf Language = _Language.TW Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox1.Text = "傳感器值係數"
             LblC_11.Text = "燃油位傳感器"
             LblC_12.Text = "排氣壓力傳感器"

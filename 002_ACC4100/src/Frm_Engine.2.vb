@@ -100,7 +100,7 @@ Partial Public Class Frm_Engine
         ' Simplified Chinese is used for 固定 and traditional Chinese for 繁体. Every other Language
         ' value falls through to English. A control given text in one branch must get text in all
         ' three; otherwise it keeps its designer text or the text from an earlier call.
-        If NorleNix.Common.Language = NorleNix.Common._Language.固定 Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             Me.GroupBox1.Text = "发动机选项"
             Me.CheckBox1.Text = "ECU报警停机使能"
             Me.Label1.Text = "发动机类型"
@@ -185,7 +185,7 @@ Partial Public Class Frm_Engine
             Me.Label16.Text = "范围"
             Me.Label15.Text = "水套预热关联设置"
 
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体 Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             Me.GroupBox1.Text = "發動機選項"
             Me.CheckBox1.Text = "ECU報警停機使能"
             Me.Label1.Text = "發動機類型"
@@ -349,19 +349,19 @@ Partial Public Class Frm_Engine
     ''' state. Any code that sets a box's Checked value must leave the dependent fields in step when
     ''' the value is unchanged.
     ''' </summary>
-    Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged
         ' Only the single value field follows CheckBox6. No panel is involved, so a second field
         ' for this option would need its own line here.
         Me.EditConfig_11.Enabled = Me.CheckBox6.Checked
     End Sub
-    Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
         ' Disabling a Panel disables every control inside it, so one assignment covers all the
         ' over-pressure fields placed in Panel4. A field moved out of the panel stops following
         ' the box, and one moved into it starts following it.
         Me.Panel4.Enabled = Me.CheckBox7.Checked
     End Sub
 
-    Private Sub Frm_Engine_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Engine_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MouseEnter
         ' Moving focus to CheckBox5 takes focus away from whichever control held it, so that
         ' control's Leave and Validating events run as soon as the pointer enters the form.
         Me.CheckBox5.Focus()
@@ -371,21 +371,21 @@ Partial Public Class Frm_Engine
     ''' All three controls follow the box: the value, its label and the sensor combo box. A new
     ''' control that belongs to this option must be added here as well.
     ''' </summary>
-    Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged
         Me.EditConfig_16.Enabled = Me.CheckBox10.Checked
         Me.Label9.Enabled = Me.CheckBox10.Checked
         Me.ComboBox4.Enabled = Me.CheckBox10.Checked
     End Sub
 
-    Private Sub EditConfig_19_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_19_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_19.Load
 
     End Sub
 
-    Private Sub EditConfig_18_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_18_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_18.Load
 
     End Sub
 
-    Private Sub CheckBox11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox11.CheckedChanged
         ' Every control inside Panel8 follows CheckBox11, so the overload set, return and delay
         ' values and the drop and keep speeds are enabled only while their fields sit in that
         ' panel.
@@ -393,12 +393,12 @@ Partial Public Class Frm_Engine
 
     End Sub
 
-    Private Sub CheckBox12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox12.CheckedChanged
         Me.Panel7.Enabled = Me.CheckBox12.Checked
 
     End Sub
 
-    Private Sub CheckBox13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox13.CheckedChanged
         ' The bypass valve's speed, pressure, delay and run speed fields follow CheckBox13 only
         ' while they are placed inside Panel9.
         Me.Panel9.Enabled = Me.CheckBox13.Checked
@@ -408,7 +408,7 @@ Partial Public Class Frm_Engine
     ''' The dialog is modal, so ShowDialog blocks and this form cannot be edited until the curve
     ''' window closes.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim dig As New Frm_RDCurve
         ' The value 0 is passed to Frm_RDCurve through Tag. What that value selects is decided
         ' inside that form.
@@ -418,7 +418,7 @@ Partial Public Class Frm_Engine
 
     End Sub
 
-    Private Sub CheckBox15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox15.CheckedChanged
         ' The pressure limit that blocks starting is editable only while CheckBox15 is ticked.
         Me.EditConfig_29.Enabled = Me.CheckBox15.Checked
     End Sub
@@ -428,27 +428,27 @@ Partial Public Class Frm_Engine
     ''' with Panel12. The numbers do not run in step, so check these pairings when adding or moving
     ''' a valve.
     ''' </summary>
-    Private Sub CheckBox14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox14.CheckedChanged
         Me.Panel10.Enabled = Me.CheckBox14.Checked
     End Sub
 
-    Private Sub CheckBox16_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox16_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox16.CheckedChanged
         Me.Panel11.Enabled = Me.CheckBox16.Checked
     End Sub
 
-    Private Sub CheckBox17_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox17_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox17.CheckedChanged
         Me.Panel12.Enabled = Me.CheckBox17.Checked
     End Sub
 
-    Private Sub CheckBox18_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox18_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox18.CheckedChanged
         Me.EditConfig_35.Enabled = Me.CheckBox18.Checked
     End Sub
 
-    Private Sub CheckBox19_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox19_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox19.CheckedChanged
         Me.EditConfig_36.Enabled = Me.CheckBox19.Checked
     End Sub
 
-    Private Sub CheckBox20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox20.CheckedChanged
         ' The water jacket preheat open, close and maximum-time fields follow CheckBox20 only
         ' while they are placed inside Panel13.
         Me.Panel13.Enabled = Me.CheckBox20.Checked

@@ -5,6 +5,43 @@ Imports ACC4100.Define_ACC4100
 
 Partial Public Class Frm_Engine
     Inherits System.Windows.Forms.Form
+    Dim sucessIndex As Byte
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub Frm_Engine_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
+        If Me.Enabled = True Then
+            If ReadValueFlag = True Then
+                ReadValue()
+            Else
+                WriteValue()
+            End If
+        End If
+    End Sub
+
+    Private Sub Frm_Engine_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Timer1.Enabled = False
+        WriteValue()
+    End Sub
+
+    ''' <summary>
+    ''' Combo items go in before ReadValue, because SelectedIndex past the item count throws.
+    ''' </summary>
+    Private Sub Frm_Engine_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Common_ACC4100.AddComboItem(ComboBox1, ParaSet_ACC4100.EngineType_C, ParaSet_ACC4100.EngineType_TW, ParaSet_ACC4100.EngineType_E)
+        Common_ACC4100.AddComboItem(ComboBox3, ParaSet_ACC4100.SpeedSignal_C, ParaSet_ACC4100.SpeedSignal_TW, ParaSet_ACC4100.SpeedSignal_E)
+        Common_ACC4100.AddComboItem(ComboBox2, ParaSet_ACC4100.TempProtect_C, ParaSet_ACC4100.TempProtect_TW, ParaSet_ACC4100.TempProtect_E)
+        Common_ACC4100.AddComboItem(ComboBox4, ParaSet_ACC4100.CorrelateSensorSet2_C, ParaSet_ACC4100.CorrelateSensorSet2_TW, ParaSet_ACC4100.CorrelateSensorSet2_E)
+        Common_ACC4100.AddComboItem(ComboBox5, ParaSet_ACC4100.CorrelateSensorSet2_C, ParaSet_ACC4100.CorrelateSensorSet2_TW, ParaSet_ACC4100.CorrelateSensorSet2_E)
+        Common_ACC4100.AddComboItem(ComboBox6, ParaSet_ACC4100.AdjSpeedType4000_C, ParaSet_ACC4100.AdjSpeedType4000_TW, ParaSet_ACC4100.AdjSpeedType4000_E)
+        Common_ACC4100.AddComboItem(ComboBox7, ParaSet_ACC4100.CorrelateSensorSet2_C, ParaSet_ACC4100.CorrelateSensorSet2_TW, ParaSet_ACC4100.CorrelateSensorSet2_E)
+        Common_ACC4100.AddComboItem(ComboBox8, ParaSet_ACC4100.SensorRanage_C, ParaSet_ACC4100.SensorRanage_TW, ParaSet_ACC4100.SensorRanage_E)
+        Call Linguister()
+        Call ReadValue()
+        Timer1.Enabled = True
+    End Sub
 
 
     Private Sub ReadValue()
@@ -251,7 +288,7 @@ Partial Public Class Frm_Engine
         EditConfig_5.Enabled = CheckBox3.Checked
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' CheckBox1 is disabled only for item 0. Its checked state is still written back by
         ' WriteValue.
         If ComboBox1.SelectedIndex = 0 Then
@@ -268,7 +305,7 @@ Partial Public Class Frm_Engine
         End If
     End Sub
 
-    Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
         ' Index 0 enables Panel6 and index 1 enables Panel5. Any other index leaves both panels as
         ' they were.
         If ComboBox3.SelectedIndex = 0 Then
@@ -280,7 +317,7 @@ Partial Public Class Frm_Engine
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' While either communication error flag is set, a placeholder is shown instead of
         ' RealTimeData(5).
         If ComData_Err Or Com_Err Then
@@ -290,7 +327,7 @@ Partial Public Class Frm_Engine
         Label11.Text = RealTimeData(5)
     End Sub
 
-    Private Sub EditConfig_4_myTrackBar1_ValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_4_myTrackBar1_ValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_4.CValueChange
         ' Shows the percentage together with the speed it gives when applied to EditConfig_1. For
         ' example, 1500 at 80% gives 1200 r/min. CLng rounds halves to the nearest even number.
         EditConfig_4.CView = EditConfig_4.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_4.CValue / 100) & "r/min)"
@@ -301,31 +338,31 @@ Partial Public Class Frm_Engine
     ''' EditConfig_1 is the base for every percentage label. When it changes, the labels of
     ''' EditConfig_4, 6, 7 and 10 are rebuilt so their r/min figures stay current.
     ''' </summary>
-    Private Sub EditConfig_1_myTrackBar1_ValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_1_myTrackBar1_ValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_1.CValueChange
         EditConfig_4.CView = EditConfig_4.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_4.CValue / 100) & "r/min)"
         EditConfig_6.CView = EditConfig_6.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_6.CValue / 100) & "r/min)"
         EditConfig_7.CView = EditConfig_7.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_7.CValue / 100) & "r/min)"
         EditConfig_10.CView = EditConfig_10.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_10.CValue / 100) & "r/min)"
     End Sub
 
-    Private Sub EditConfig_6_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_6_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_6.CValueChange
         EditConfig_6.CView = EditConfig_6.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_6.CValue / 100) & "r/min)"
     End Sub
 
-    Private Sub EditConfig_7_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_7_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_7.CValueChange
         EditConfig_7.CView = EditConfig_7.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_7.CValue / 100) & "r/min)"
     End Sub
 
-    Private Sub EditConfig_10_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_10_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_10.CValueChange
         EditConfig_10.CView = EditConfig_10.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_10.CValue / 100) & "r/min)"
     End Sub
 
-    Private Sub CheckBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.Click
         If CheckBox3.Checked = False Then CheckBox2.Checked = True
         EditConfig_4.Enabled = CheckBox2.Checked
     End Sub
 
-    Private Sub CheckBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.Click
         ' Mirror of CheckBox2_Click: CheckBox3 cannot be cleared while CheckBox2 is clear.
         If CheckBox2.Checked = False Then CheckBox3.Checked = True
         EditConfig_5.Enabled = CheckBox3.Checked

@@ -13,7 +13,7 @@ Partial Public Class Frm_GensState
     ''' exception is swallowed, so a failure part-way leaves the earlier labels updated and the
     ''' later ones stale until the next tick.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The timer stays off while this handler runs, and the Finally turns it back on. A slow
         ' tick therefore never overlaps the next one, and this holds on the Exit Sub and exception
         ' paths too.
@@ -376,7 +376,7 @@ Partial Public Class Frm_GensState
                 BigConfig_Sensor.ConfigList(272).ModValue = 2 And Not (BigConfig_Sensor.ConfigList(273).ModValue = 0) Then
                 LblC_26.Text = LblC_21.Text
             ElseIf BigConfig_Sensor.ConfigList(370).ModValue = 3 And BigConfig_Sensor.ConfigList(272).ModValue = 3 And _
-                Not (BigConfig_Sensor.ConfigList(272).ModValue = 0) Then
+                Not (BigConfig_Sensor.ConfigList(273).ModValue = 0) Then
                 LblC_26.Text = Info(ParaSet_ACC4100.info_Text.排气温度)
             Else
                 If Trim(Monitor_string.传感器7字符串) = "" Then
@@ -395,7 +395,7 @@ Partial Public Class Frm_GensState
                 BigConfig_Sensor.ConfigList(316).ModValue = 2 And Not (BigConfig_Sensor.ConfigList(317).ModValue = 0) Then
                 LblC_27.Text = LblC_21.Text
             ElseIf BigConfig_Sensor.ConfigList(370).ModValue = 4 And BigConfig_Sensor.ConfigList(316).ModValue = 3 And _
-                Not (BigConfig_Sensor.ConfigList(316).ModValue = 0) Then
+                Not (BigConfig_Sensor.ConfigList(317).ModValue = 0) Then
                 LblC_27.Text = Info(ParaSet_ACC4100.info_Text.排气温度)
             Else
                 If Trim(Monitor_string.传感器8字符串) = "" Then
@@ -458,7 +458,7 @@ Partial Public Class Frm_GensState
             If BitDataN(BitData(43), 8) Then '怠速运行标志
                 If Common.Language = Common._Language.简体中文 Then
                     Me.LblV_111.Text = "怠速运行"
-                ElseIf Common.Language = Common._Language.繁體中文 Then
+                ElseIf Common.Language = Common._Language.繁体中文 Then
                     Me.LblV_111.Text = "怠速運行"
                 Else
                     Me.LblV_111.Text = "Idle Runing"
@@ -503,7 +503,7 @@ Partial Public Class Frm_GensState
                         Else
                             LblV_111.Text = GensState_C(RealTimeData(46))
                         End If
-                    ElseIf Common.Language = Common._Language.繁體中文 Then
+                    ElseIf Common.Language = Common._Language.繁体中文 Then
                         If BitDataN(BitData(0), 14) Then
                             LblV_111.Text = "手動預熱"
                         ElseIf BitDataN(BitData(44), 6) Then
@@ -575,7 +575,7 @@ Partial Public Class Frm_GensState
                     If BitDataN(BitData(44), 3) Then
                         If Common.Language = Common._Language.简体中文 Then
                             Me.LblV_111.Text = "正在再生"
-                        ElseIf Common.Language = Common._Language.繁體中文 Then
+                        ElseIf Common.Language = Common._Language.繁体中文 Then
                             Me.LblV_111.Text = "正在再生"
                         Else
                             Me.LblV_111.Text = "Regenerating"
@@ -583,7 +583,7 @@ Partial Public Class Frm_GensState
                     Else
                         If Common.Language = Common._Language.简体中文 Then
                             Me.LblV_111.Text = "请手动再生"
-                        ElseIf Common.Language = Common._Language.繁體中文 Then
+                        ElseIf Common.Language = Common._Language.繁体中文 Then
                             Me.LblV_111.Text = "請手動再生"
                         Else
                             Me.LblV_111.Text = "Manual Regen Required"
@@ -596,7 +596,7 @@ Partial Public Class Frm_GensState
 
                     If Common.Language = Common._Language.简体中文 Then
                         LblV_111.Text = ParaSet_ACC4100.GensState_C(RealTimeData(46))
-                    ElseIf Common.Language = Common._Language.繁體中文 Then
+                    ElseIf Common.Language = Common._Language.繁体中文 Then
                         LblV_111.Text = ParaSet_ACC4100.GensState_TW(RealTimeData(46))
                     Else
                         LblV_111.Text = ParaSet_ACC4100.GensState_E(RealTimeData(46))
@@ -758,7 +758,7 @@ Partial Public Class Frm_GensState
                 For i = 0 To CUShort(UBound(AllAlarmStr))
                     AllAlarmStr(i) = ShutDown_C_real(i)
                 Next
-            ElseIf Common.Language = Common._Language.繁體中文 Then
+            ElseIf Common.Language = Common._Language.繁体中文 Then
                 For i = 0 To CUShort(UBound(AllAlarmStr))
                     AllAlarmStr(i) = ShutDown_TW_real(i)
                 Next
@@ -828,7 +828,7 @@ Partial Public Class Frm_GensState
                 For i = 0 To CUShort(UBound(AllAlarmStr))
                     AllAlarmStr(i) = ParaSet_ACC4100.Warn_C_real(i)
                 Next
-            ElseIf Common.Language = Common._Language.繁體中文 Then
+            ElseIf Common.Language = Common._Language.繁体中文 Then
                 For i = 0 To CUShort(UBound(AllAlarmStr))
                     AllAlarmStr(i) = ParaSet_ACC4100.Warn_TW_real(i)
                 Next
@@ -893,7 +893,7 @@ Partial Public Class Frm_GensState
                 For i = 0 To CUShort(UBound(AllAlarmStr))
                     AllAlarmStr(i) = ParaSet_ACC4100.Indicate_C_real(i)
                 Next
-            ElseIf Common.Language = Common._Language.繁體中文 Then
+            ElseIf Common.Language = Common._Language.繁体中文 Then
                 For i = 0 To CUShort(UBound(AllAlarmStr))
                     AllAlarmStr(i) = ParaSet_ACC4100.Indicate_TW_real(i)
                 Next

@@ -127,9 +127,9 @@ Public Class Frm_Out_Relay_Com
     ''' Only the outer group caption is translated. The other captions keep their designer text.
     ''' </summary>
     Private Sub Linguister()
-        If Common.Language = Common._Language.C Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox3.Text = "自定义组合输出配置内容"
-        ElseIf Common.Language = Common._Language.TW Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.GroupBox3.Text = "自定義組合輸出配置內容"
         Else
             Me.GroupBox3.Text = "Custom Combined"

@@ -2,6 +2,7 @@ Option Compare Text
 Imports System.IO
 Imports System.Text
 Imports NorleNix
+Imports NorleNix.Common
 
 ''' <summary>
 ''' Works on state held in ZK, Config_string and Monitor_string. The order of calls matters because
@@ -362,7 +363,7 @@ Module RWWords_ACC4100
         Com_Hold = True
 
 LabPW:
-        If ComStyle = _ComType.USBCom Then
+        If ComStyle = _ComType.USB Then
             ' On USB the address byte is a rolling sequence number from 1 to 255, and each chunk
             ' gets a new one.
             If YzCode = 255 Then
@@ -453,7 +454,7 @@ LabPW:
 
 
         Common.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu" & IIf(USB_Com, "USB", "COM") & "发送数据" & vbTab & ByteArray2HexString(writetemp), False)
-        If ComStyle = _ComType.USBCom Then
+        If ComStyle = _ComType.USB Then
             If USB_HID_ACC4100.WriteReport(writetemp) = 0 Then
                 Common.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKuUSB发送数据失败")
                 GoTo GeterrorText
@@ -474,7 +475,7 @@ LabPW:
             ' A function 10 reply is 9 bytes; a function 9 reply is 10 bytes.
             ReDim writetemp(8)
         End If
-        If ComStyle = _ComType.USBCom Then
+        If ComStyle = _ComType.USB Then
             Tmr_Rxd_Flag = False
             Tmr_Rxd.Interval = 300
             Tmr_Rxd.Enabled = True

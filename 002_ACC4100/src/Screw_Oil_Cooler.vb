@@ -91,7 +91,7 @@ Public Class Screw_Oil_Cooler
         End With
     End Sub
     Private Sub Linguister()
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
             GroupBox1.Text = "螺杆油冷却器控制"
             CheckBox2.Text = "控制1"
             EditConfig_3.CName = "打开"
@@ -103,7 +103,7 @@ Public Class Screw_Oil_Cooler
             EditConfig_7.CName = "关闭"
             EditConfig_8.CName = "最长打开时间"
 
-        ElseIf Language = _Language.TChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox1.Text = "螺杆油冷卻器控制"
             CheckBox2.Text = "控制1"
             EditConfig_3.CName = "打開"

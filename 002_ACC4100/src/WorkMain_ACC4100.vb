@@ -48,7 +48,7 @@ Module WorkMain_ACC4100
                 ComCmd.ClrEventLog = False
                 ReadUnicodeFlag = False '在读完设定数据后再读unicode串
                 ComCmd.WritePicture = False
-                AlarmType = _AlarmType.正常
+                AlarmType = _AlarmType.无报警
 
                 '需要初始化的过程变量写在此处
                 ProgressBar.Visible = False
@@ -64,7 +64,7 @@ Module WorkMain_ACC4100
                     SetMmonitorName(InData(0))
                     MonitorVersion = InData(1)
                     '如果不是ACC4100，继续读采集器型号
-                    If MonitorName <> "ACC4100" Then
+                    If MonitorName <> ModName Then
                         ' WorkNum = 1 probes again in case 2 on the next call instead of
                         ' resetting.
                         WorkNum = 1
@@ -91,21 +91,21 @@ Module WorkMain_ACC4100
 
                             ' The model is checked again from the block read. A mismatch returns
                             ' to case 2 and repeats the probe.
-                            If MonitorName <> "ACC4100" Then
+                            If MonitorName <> ModName Then
                                 WorkNum = 1
                             Else
                                 ' The first set bit among bits 1 to 4 of BitData(0) decides, in
-                                ' that priority. None set means 正常.
+                                ' that priority. None set means 无报警.
                                 If BitByteN(BitData(0), 1) Then
-                                    AlarmType = _AlarmType.关机停机
+                                    AlarmType = _AlarmType.停机报警
                                 ElseIf BitByteN(BitData(0), 2) Then
-                                    AlarmType = _AlarmType.立即停机
+                                    AlarmType = _AlarmType.警告报警
                                 ElseIf BitByteN(BitData(0), 3) Then
-                                    AlarmType = _AlarmType.延时停机
+                                    AlarmType = _AlarmType.公共散热停机报警
                                 ElseIf BitByteN(BitData(0), 4) Then
-                                    AlarmType = _AlarmType.警告
+                                    AlarmType = _AlarmType.公共故障怠速报警
                                 Else
-                                    AlarmType = _AlarmType.正常
+                                    AlarmType = _AlarmType.无报警
                                 End If
 
                                 ' The 25 calibration registers and Sensor items 141, 273 and 317

@@ -1,6 +1,7 @@
 Imports TeeChart
 Imports AxTeeChart
 Imports NorleNix
+Imports NorleNix.Common
 ''' <summary>
 ''' This dialog edits eight X/Y points of a sensor curve. It reads Curve_Type, Curve_CommBox,
 ''' DisCurve and BigConfig_Sensor, and writes back only when OK is pressed.
@@ -1200,7 +1201,7 @@ Public Class Frm_curve
     Private Sub Linguister()
         ' Any language other than the two Chinese variants gets English captions, replacing the
         ' designer text.
-        If Language = _Language.CHINESE_S Then
+        If Language = _Language.简体中文 Then
             Button1.Text = "确定"
             Button2.Text = "取消"
             Button3.Text = "单位"
@@ -1209,7 +1210,7 @@ Public Class Frm_curve
             GroupBox2.Text = "坐标值"
             Label1.Text = "注：在曲线界面按下鼠标右键，可拖动显示区域"
 
-        ElseIf Language = _Language.CHINESE_T Then
+        ElseIf Language = _Language.繁体中文 Then
             Button1.Text = "確定"
             Button2.Text = "取消"
             Button3.Text = "單位"

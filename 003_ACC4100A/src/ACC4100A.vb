@@ -15,7 +15,7 @@ Public Class ACC4100A
         ' TreeViewEvents routes on these keys.
         TV.Nodes.Clear()
         Select Case Common.Language
-            Case Common._Language.TW
+            Case Common._Language.繁体中文
                 TV.Nodes.Add("Config", "模塊配置")
                 With TV.Nodes("Config").Nodes
                     .Add("Module", "模塊設置")
@@ -83,9 +83,10 @@ Public Class ACC4100A
                 TV.Nodes.Add("Adjust", "模塊校準")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "日期/時間及累計數據")
+                    .Add("DataAdjust", "數據校準")
                 End With
 
-            Case Common._Language.CN
+            Case Common._Language.简体中文
                 TV.Nodes.Add("Config", "模块配置")
                 With TV.Nodes("Config").Nodes
                     .Add("Module", "模块设置")
@@ -153,6 +154,7 @@ Public Class ACC4100A
                 TV.Nodes.Add("Adjust", "模块校准")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "日期/时间及累计数据")
+                    .Add("DataAdjust", "数据校准")
                 End With
             ' Any language other than TW and CN falls back to English.
             Case Else                       '默认语言
@@ -223,6 +225,7 @@ Public Class ACC4100A
                 TV.Nodes.Add("Adjust", "Module Calibrate")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "Date/Time and Accumulation")
+                    .Add("DataAdjust", "Data Calibrate")
                 End With
                 If TV.Nodes("Adjust").Nodes(0).Name = " " Then
                     With TV.Nodes("Adjust").Nodes
@@ -410,7 +413,7 @@ Public Class ACC4100A
             writerObj.WriteStartElement("Info")
             ' Version is written with the file, but LoadFile does not read it back.
             writerObj.WriteElementString("Version", Application.ProductVersion)
-            writerObj.WriteElementString("ConName", Common.ContrConfigName)
+            writerObj.WriteElementString("ConName", Me.ContrConfigName)
             ' Stored as 1 or 0; LoadFile treats only a value of 1 as True.
             writerObj.WriteElementString("IFWriteContrPassword", IIf(Define_ACC4100A.IFWriteContrPassword = True, 1, 0))
             writerObj.WriteEndElement()

@@ -365,12 +365,12 @@ Module WorkMain_ACC4100A
                 ' The password is checked before every config write. Only Fail and Cancel stop it,
                 ' and both drop the request.
                 Select Case ReadModulePassword()
-                    Case ReadPWResult.Fail
+                    Case ReadPWResult.通讯失败
                         ComCmd.WConfig = False
                         MsgBox(Info(info_Text.写入数据失败), vbInformation, Info(info_Text.提示))
                         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "写配置失败", False)
                         Exit Sub
-                    Case ReadPWResult.Cancel
+                    Case ReadPWResult.密码错误
                         ComCmd.WConfig = False
                         ProgressBar.Visible = False
                         Exit Sub
@@ -646,11 +646,11 @@ Module WorkMain_ACC4100A
                 Dim ReturnNum As ReadPWResult
                 ReturnNum = ReadModulePassword()
                 Select Case ReturnNum
-                    Case ReadPWResult.Fail
+                    Case ReadPWResult.通讯失败
                         ComCmd.ClrEventLog = False
                         MsgBox(Info(info_Text.清除历史记录失败), vbInformation, Info(info_Text.提示))
                         Exit Sub
-                    Case ReadPWResult.Cancel
+                    Case ReadPWResult.密码错误
                         ComCmd.ClrEventLog = False
                         ProgressBar.Visible = False
                         Exit Sub
@@ -674,22 +674,22 @@ Module WorkMain_ACC4100A
                 ' check. Either check stops the write on Fail or Cancel.
                 If WriteModemFlag = False Then
                     Select Case ReadModulePassword()
-                        Case ReadPWResult.Fail
+                        Case ReadPWResult.通讯失败
                             ComCmd.WriteJZData = 0
                             MsgBox(Info(info_Text.写入数据失败), vbInformation, Info(info_Text.提示))
                             Exit Sub
-                        Case ReadPWResult.Cancel
+                        Case ReadPWResult.密码错误
                             ComCmd.WriteJZData = 0
                             ProgressBar.Visible = False
                             Exit Sub
                     End Select
                 Else
                     Select Case ReadModulePassword_YM()
-                        Case ReadPWResult.Fail
+                        Case ReadPWResult.通讯失败
                             ComCmd.WriteJZData = 0
                             MsgBox(Info(info_Text.写入数据失败), vbInformation, Info(info_Text.提示))
                             Exit Sub
-                        Case ReadPWResult.Cancel
+                        Case ReadPWResult.密码错误
                             ComCmd.WriteJZData = 0
                             ProgressBar.Visible = False
                             Exit Sub

@@ -106,7 +106,7 @@ Partial Public Class Frm_Engine
         ' branch. A control must be set in all three branches, or it keeps its previous caption
         ' when the language changes. EditConfig_ fields take their caption through CName, while
         ' group boxes, labels and check boxes use Text.
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox1.Text = "发动机选项"
             Me.CheckBox1.Text = "ECU报警停机使能"
             Me.Label1.Text = "发动机类型"
@@ -194,7 +194,7 @@ Partial Public Class Frm_Engine
             Me.EditConfig_37.CName = "最长打开时间"
             Me.Label16.Text = "范围"
             Me.Label15.Text = "水套预热关联设置"
-        ElseIf Common.Language = Common._Language.ChineseTraditional Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.GroupBox1.Text = "發動機選項"
             Me.CheckBox1.Text = "ECU報警停機使能"
             Me.Label1.Text = "發動機類型"
@@ -372,11 +372,11 @@ Partial Public Class Frm_Engine
     ''' box the value it already has raises no CheckedChanged, so the fields keep whatever Enabled
     ''' state they had.
     ''' </summary>
-    Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged
         Me.EditConfig_11.Enabled = Me.CheckBox6.Checked
     End Sub
 
-    Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
         ' Disabling a Panel also disables every control inside it. This single assignment
         ' therefore switches the whole group of over-pressure fields on or off.
         Me.Panel4.Enabled = Me.CheckBox7.Checked
@@ -386,7 +386,7 @@ Partial Public Class Frm_Engine
     ''' Each time the pointer enters the form, keyboard focus is moved to CheckBox5. This takes
     ''' focus away from whichever field held it, even while the user is typing there.
     ''' </summary>
-    Private Sub Frm_Engine_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Engine_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MouseEnter
         Me.CheckBox5.Focus()
     End Sub
 
@@ -394,7 +394,7 @@ Partial Public Class Frm_Engine
     ''' The sensor selector, its label and the set value are only usable while CheckBox10 is ticked.
     ''' All three must be switched together so the selector is never active on its own.
     ''' </summary>
-    Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged
         Me.EditConfig_16.Enabled = Me.CheckBox10.Checked
         Me.Label9.Enabled = Me.CheckBox10.Checked
         Me.ComboBox4.Enabled = Me.CheckBox10.Checked
@@ -407,7 +407,7 @@ Partial Public Class Frm_Engine
     ''' "700kPa(101.5psi,7.0bar,…". 700 × 0.145 = 101.5 and 700 / 100 = 7. The "0.0#" format always
     ''' shows one decimal and at most two.
     ''' </summary>
-    Private Sub EditConfig_1_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_1_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_2.CValueChange, EditConfig_3.CValueChange, EditConfig_5.CValueChange, EditConfig_23.CValueChange, EditConfig_28.CValueChange, EditConfig_29.CValueChange
         Dim x As EditConfig_ = CType(sender, EditConfig_)
         x.CView = CStr(x.CValue) & "kPa(" & Format(x.CValue * 0.145, "0.0#") & "psi," & Format(x.CValue / 100.0, "0.0#") & "bar," & Format(x.CValue / 10.0, "0.0#") & "MPa)"
     End Sub
@@ -415,11 +415,11 @@ Partial Public Class Frm_Engine
     ''' <summary>
     ''' Panel8 holds the overload-protection fields, so they all follow CheckBox11 together.
     ''' </summary>
-    Private Sub CheckBox11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox11.CheckedChanged
         Me.Panel8.Enabled = Me.CheckBox11.Checked
     End Sub
 
-    Private Sub CheckBox12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox12.CheckedChanged
         Me.EditConfig_23.Enabled = Me.CheckBox12.Checked
     End Sub
 
@@ -427,7 +427,7 @@ Partial Public Class Frm_Engine
     ''' Like CheckBox10, this enables the set value, the sensor label and ComboBox5 as one group, so
     ''' the preheat sensor can only be chosen while CheckBox13 is ticked.
     ''' </summary>
-    Private Sub CheckBox13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox13.CheckedChanged
         Me.EditConfig_24.Enabled = Me.CheckBox13.Checked
         Me.Label12.Enabled = Me.CheckBox13.Checked
         Me.ComboBox5.Enabled = Me.CheckBox13.Checked
@@ -436,14 +436,14 @@ Partial Public Class Frm_Engine
     ''' <summary>
     ''' Panel9 carries the bypass-valve fields, which are enabled as a group.
     ''' </summary>
-    Private Sub CheckBox14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox14.CheckedChanged
         Me.Panel9.Enabled = Me.CheckBox14.Checked
     End Sub
 
     ''' <summary>
     ''' This opens the curve editor as a modal dialog.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim x As Frm_RDCurve = New Frm_RDCurve()
         ' Tag is set before ShowDialog, so the value is already in place for the whole time the
         ' dialog runs.
@@ -454,7 +454,7 @@ Partial Public Class Frm_Engine
         x.Close()
     End Sub
 
-    Private Sub CheckBox15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox15.CheckedChanged
         Me.EditConfig_29.Enabled = Me.CheckBox15.Checked
     End Sub
 
@@ -462,7 +462,7 @@ Partial Public Class Frm_Engine
     ''' Panel13 groups the smart water-jacket preheat fields (open, close, maximum on time), so they
     ''' follow CheckBox20 together.
     ''' </summary>
-    Private Sub CheckBox20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox20.CheckedChanged
         Me.Panel13.Enabled = Me.CheckBox20.Checked
     End Sub
 
@@ -470,15 +470,15 @@ Partial Public Class Frm_Engine
     ''' Each drain valve has its own panel and check box. Ticking one valve does not enable the
     ''' fields of the other two.
     ''' </summary>
-    Private Sub CheckBox21_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox21_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox21.CheckedChanged
         Me.Panel10.Enabled = Me.CheckBox21.Checked
     End Sub
 
-    Private Sub CheckBox16_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox16_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox16.CheckedChanged
         Me.Panel11.Enabled = Me.CheckBox16.Checked
     End Sub
 
-    Private Sub CheckBox17_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox17_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox17.CheckedChanged
         Me.Panel12.Enabled = Me.CheckBox17.Checked
     End Sub
 
@@ -486,11 +486,11 @@ Partial Public Class Frm_Engine
     ''' CheckBox18 and CheckBox19 each guard a single set value, so they enable the field directly
     ''' instead of a panel.
     ''' </summary>
-    Private Sub CheckBox18_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox18_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox18.CheckedChanged
         Me.EditConfig_35.Enabled = Me.CheckBox18.Checked
     End Sub
 
-    Private Sub CheckBox19_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox19_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox19.CheckedChanged
         Me.EditConfig_36.Enabled = Me.CheckBox19.Checked
     End Sub
 

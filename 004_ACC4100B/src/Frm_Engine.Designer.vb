@@ -2322,5 +2322,4 @@ Partial Class Frm_Engine
     Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
-    Friend WithEvents ClientSize As System.Drawing.Size
 End Class

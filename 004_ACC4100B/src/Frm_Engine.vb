@@ -1,6 +1,43 @@
 Imports NorleNix.Common
 Partial Public Class Frm_Engine
     Inherits System.Windows.Forms.Form
+    Dim sucessIndex As Byte
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub Frm_Engine_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
+        If Me.Enabled = True Then
+            If ReadValueFlag = True Then
+                ReadValue()
+            Else
+                WriteValue()
+            End If
+        End If
+    End Sub
+
+    Private Sub Frm_Engine_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Timer1.Enabled = False
+        WriteValue()
+    End Sub
+
+    ''' <summary>
+    ''' Combo items go in before ReadValue, because SelectedIndex past the item count throws.
+    ''' </summary>
+    Private Sub Frm_Engine_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Common_ACC4100.AddComboItem(ComboBox1, ParaSet_ACC4100.EngineType_C, ParaSet_ACC4100.EngineType_TW, ParaSet_ACC4100.EngineType_E)
+        Common_ACC4100.AddComboItem(ComboBox3, ParaSet_ACC4100.SpeedSignal_C, ParaSet_ACC4100.SpeedSignal_TW, ParaSet_ACC4100.SpeedSignal_E)
+        Common_ACC4100.AddComboItem(ComboBox2, ParaSet_ACC4100.TempProtect_C, ParaSet_ACC4100.TempProtect_TW, ParaSet_ACC4100.TempProtect_E)
+        Common_ACC4100.AddComboItem(ComboBox4, ParaSet_ACC4100.CorrelateSensorSet2_C, ParaSet_ACC4100.CorrelateSensorSet2_TW, ParaSet_ACC4100.CorrelateSensorSet2_E)
+        Common_ACC4100.AddComboItem(ComboBox5, ParaSet_ACC4100.CorrelateSensorSet2_C, ParaSet_ACC4100.CorrelateSensorSet2_TW, ParaSet_ACC4100.CorrelateSensorSet2_E)
+        Common_ACC4100.AddComboItem(ComboBox6, ParaSet_ACC4100.AdjSpeedType4000_C, ParaSet_ACC4100.AdjSpeedType4000_TW, ParaSet_ACC4100.AdjSpeedType4000_E)
+        Common_ACC4100.AddComboItem(ComboBox7, ParaSet_ACC4100.CorrelateSensorSet2_C, ParaSet_ACC4100.CorrelateSensorSet2_TW, ParaSet_ACC4100.CorrelateSensorSet2_E)
+        Common_ACC4100.AddComboItem(ComboBox8, ParaSet_ACC4100.SensorRanage_C, ParaSet_ACC4100.SensorRanage_TW, ParaSet_ACC4100.SensorRanage_E)
+        Call Linguister()
+        Call ReadValue()
+        Timer1.Enabled = True
+    End Sub
 
     ''' <summary>
     ''' Copies every stored parameter into its control; each table entry read here has a matching
@@ -240,7 +277,7 @@ Partial Public Class Frm_Engine
         EditConfig_4.Enabled = CheckBox2.Checked
         EditConfig_5.Enabled = CheckBox3.Checked
     End Sub
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Engine type 0 greys out CheckBox1. Its checked state is kept and still written.
         If ComboBox1.SelectedIndex = 0 Then
             CheckBox1.Enabled = False
@@ -255,7 +292,7 @@ Partial Public Class Frm_Engine
         End If
     End Sub
 
-    Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
         ' Start-wait mode 0 and 1 switch which of the two panels is editable. Any other index
         ' leaves both panels as they were.
         If ComboBox3.SelectedIndex = 0 Then
@@ -267,7 +304,7 @@ Partial Public Class Frm_Engine
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' While either communication error flag is set, dashes replace the speed so an old reading
         ' is not shown as live.
         If ComData_Err Or Com_Err Then
@@ -278,7 +315,7 @@ Partial Public Class Frm_Engine
 
     End Sub
 
-    Private Sub EditConfig_4_myTrackBar1_ValueChange(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_4_myTrackBar1_ValueChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditConfig_4.CValueChange
         ' The label shows the percentage and its speed, taken from EditConfig_1's value: 35% of
         ' 1500 gives 525 r/min. CLng rounds to the nearest whole number, so 35% of 1234 (431.9)
         ' shows as 432.
@@ -289,7 +326,7 @@ Partial Public Class Frm_Engine
     ''' All four percentage labels use EditConfig_1 as their base, so all four are refreshed when it
     ''' changes. Each one's own handler refreshes only itself.
     ''' </summary>
-    Private Sub EditConfig_1_myTrackBar1_ValueChange(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_1_myTrackBar1_ValueChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditConfig_1.CValueChange
         EditConfig_4.CView = EditConfig_4.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_4.CValue / 100) & "r/min)"
         EditConfig_6.CView = EditConfig_6.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_6.CValue / 100) & "r/min)"
         EditConfig_7.CView = EditConfig_7.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_7.CValue / 100) & "r/min)"
@@ -299,15 +336,15 @@ Partial Public Class Frm_Engine
     ''' <summary>
     ''' Same rounding as for EditConfig_4: 20% of 1500 shows as 20%(300r/min).
     ''' </summary>
-    Private Sub EditConfig_6_CValueChange(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_6_CValueChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditConfig_6.CValueChange
         EditConfig_6.CView = EditConfig_6.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_6.CValue / 100) & "r/min)"
     End Sub
 
-    Private Sub EditConfig_7_CValueChange(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_7_CValueChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditConfig_7.CValueChange
         EditConfig_7.CView = EditConfig_7.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_7.CValue / 100) & "r/min)"
     End Sub
 
-    Private Sub EditConfig_10_CValueChange(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_10_CValueChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditConfig_10.CValueChange
         EditConfig_10.CView = EditConfig_10.CValue & "%(" & CLng(EditConfig_1.CValue * EditConfig_10.CValue / 100) & "r/min)"
     End Sub
 
@@ -315,7 +352,7 @@ Partial Public Class Frm_Engine
     ''' Clearing this box while CheckBox3 is also clear checks it again, so at least one
     ''' start-success criterion stays selected and WriteValue always gets a valid code.
     ''' </summary>
-    Private Sub CheckBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.Click
         If CheckBox3.Checked = False Then
             CheckBox2.Checked = True
         End If
@@ -325,7 +362,7 @@ Partial Public Class Frm_Engine
     ''' <summary>
     ''' Mirror of CheckBox2_Click: this box cannot be cleared while CheckBox2 is clear.
     ''' </summary>
-    Private Sub CheckBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.Click
         If CheckBox2.Checked = False Then
             CheckBox3.Checked = True
         End If

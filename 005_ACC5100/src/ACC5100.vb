@@ -50,6 +50,7 @@ Public Class ACC5100
                     .Add("Maintenance", "维护设置")
                     .Add("ECUinfoDisplay", "ECU信息显示设置")
                     .Add("UserParameters", "用户参数设置")
+                    .Add("Yun", "云设置")
                 End With
 
                 With TV.Nodes("Config").Nodes("Engine").Nodes
@@ -117,6 +118,7 @@ Public Class ACC5100
                 TV.Nodes.Add("Adjust", "模块校准")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "日期/时间及累计数据")
+                    .Add("DataAdjust", "校准数据")
                 End With
 
             Case (NorleNix.Common._Language.繁体中文)
@@ -133,6 +135,7 @@ Public Class ACC5100
                     .Add("Maintenance", "維護設置")
                     .Add("ECUinfoDisplay", "ECU信息顯示設置")
                     .Add("UserParameters", "用戶參數設置")
+                    .Add("Yun", "雲設置")
                 End With
 
                 With TV.Nodes("Config").Nodes("Engine").Nodes
@@ -200,6 +203,7 @@ Public Class ACC5100
                 TV.Nodes.Add("Adjust", "模塊校準")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "日期/時間及累計數據")
+                    .Add("DataAdjust", "校準數據")
                 End With
 
 
@@ -218,6 +222,7 @@ Public Class ACC5100
                     .Add("Maintenance", "Maintenance Set")
                     .Add("ECUinfoDisplay", "ECU Info Display Set")
                     .Add("UserParameters", "User parameters")
+                    .Add("Yun", "Cloud")
                 End With
 
                 With TV.Nodes("Config").Nodes("Engine").Nodes
@@ -285,6 +290,7 @@ Public Class ACC5100
                 TV.Nodes.Add("Adjust", "Module Calibrate")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "Date/Time and Accumulation")
+                    .Add("DataAdjust", "Calibration Data")
                 End With
                 If (TV.Nodes("Adjust").Nodes(0).Name = " ") Then
                     With TV.Nodes("Adjust").Nodes
@@ -464,8 +470,8 @@ Public Class ACC5100
         ' The window caption takes the node text, like the header.
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        ' No AutoSize: a maximized MDI child fills the client area anyway, and under Mono an
+        ' auto-sized maximized child resizes itself against the MDI layout without end.
         ' The page becomes a maximized child of Frm_MDI with no control box. It can only be left
         ' by picking another node, which closes it at the top of this sub.
         fr.MdiParent = Frm_MDI
@@ -881,7 +887,7 @@ Public Class ACC5100
                 Config_string.维护8标签 = xmlDoc.SelectSingleNode("//Maintain8Str").Attributes("Value").Value
                 Config_string.维护9标签 = xmlDoc.SelectSingleNode("//Maintain9Str").Attributes("Value").Value
                 Config_string.维护10标签 = xmlDoc.SelectSingleNode("//Maintain10Str").Attributes("Value").Value
-                Config_string.控制器描述 = xmlDoc.SelectSingleNode("//Module").Attributes("Value").Value
+                Config_string.控制器描述 = xmlDoc.SelectSingleNode("//Strs/Module").Attributes("Value").Value
 
                 ' A file with no _Other elements loads all the primary labels above and stops at
                 ' this line.

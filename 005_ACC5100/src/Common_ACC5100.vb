@@ -71,8 +71,8 @@ Module Common_ACC5100
             End If
             Do
                 Rtn = False
-                ' Com_Err is never cleared in this function, so once it is set every later call
-                ' fails here straight away.
+                ' Com_Err is not cleared in this function: once it is set every later call fails
+                ' here straight away, until WorkMain's reset state (case 1) clears it.
                 If Com_Err = True Then
                     GoTo L1
                 End If

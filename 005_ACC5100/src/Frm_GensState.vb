@@ -3,7 +3,7 @@ Imports NorleNix.Common
 Partial Public Class Frm_GensState
     Inherits System.Windows.Forms.Form
 
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         ' The timer stays stopped while the screen is rebuilt and is restarted only in
         ' Finally. The next tick is timed from the end of this one, and an exception cannot
@@ -354,9 +354,9 @@ Partial Public Class Frm_GensState
                     ' for sensors 5 to 10, shows exhaust temperature, exhaust pressure or fuel
                     ' level. The sensor's own type must also be 3, 4 or 5 respectively.
                     LblC_24.Text = Info(info_Text.排气温度)
-                ElseIf BigConfig_Sensor.ConfigList(558).ModValue = 1 And BigConfig_Sensor.ConfigList(224).ModValue = 4 And BigConfig_Sensor.ConfigList(224).ModValue <> 0 Then
+                ElseIf BigConfig_Sensor.ConfigList(558).ModValue = 1 And BigConfig_Sensor.ConfigList(224).ModValue = 4 And BigConfig_Sensor.ConfigList(225).ModValue <> 0 Then
                     LblC_24.Text = Info(info_Text.排气压力)
-                ElseIf BigConfig_Sensor.ConfigList(557).ModValue = 1 And BigConfig_Sensor.ConfigList(224).ModValue = 5 And BigConfig_Sensor.ConfigList(224).ModValue <> 0 Then
+                ElseIf BigConfig_Sensor.ConfigList(557).ModValue = 1 And BigConfig_Sensor.ConfigList(224).ModValue = 5 And BigConfig_Sensor.ConfigList(225).ModValue <> 0 Then
                     LblC_24.Text = Info(info_Text.燃油位)
                 Else
                     '用户自定义字符串 6-10
@@ -375,9 +375,9 @@ Partial Public Class Frm_GensState
                 '用户自定义传感器6
                 If BigConfig_Sensor.ConfigList(556).ModValue = 2 And BigConfig_Sensor.ConfigList(278).ModValue = 3 And BigConfig_Sensor.ConfigList(279).ModValue <> 0 Then
                     LblC_25.Text = Info(info_Text.排气温度)
-                ElseIf BigConfig_Sensor.ConfigList(558).ModValue = 2 And BigConfig_Sensor.ConfigList(278).ModValue = 4 And BigConfig_Sensor.ConfigList(278).ModValue <> 0 Then
+                ElseIf BigConfig_Sensor.ConfigList(558).ModValue = 2 And BigConfig_Sensor.ConfigList(278).ModValue = 4 And BigConfig_Sensor.ConfigList(279).ModValue <> 0 Then
                     LblC_25.Text = Info(info_Text.排气压力)
-                ElseIf BigConfig_Sensor.ConfigList(557).ModValue = 2 And BigConfig_Sensor.ConfigList(278).ModValue = 5 And BigConfig_Sensor.ConfigList(278).ModValue <> 0 Then
+                ElseIf BigConfig_Sensor.ConfigList(557).ModValue = 2 And BigConfig_Sensor.ConfigList(278).ModValue = 5 And BigConfig_Sensor.ConfigList(279).ModValue <> 0 Then
                     LblC_25.Text = Info(info_Text.燃油位)
                 Else
                     '用户自定义字符串
@@ -392,11 +392,11 @@ Partial Public Class Frm_GensState
 
 
                 '用户自定义传感器7
-                If BigConfig_Sensor.ConfigList(556).ModValue = 3 And BigConfig_Sensor.ConfigList(332).ModValue = 3 And BigConfig_Sensor.ConfigList(332).ModValue <> 0 Then
+                If BigConfig_Sensor.ConfigList(556).ModValue = 3 And BigConfig_Sensor.ConfigList(332).ModValue = 3 And BigConfig_Sensor.ConfigList(333).ModValue <> 0 Then
                     LblC_26.Text = Info(info_Text.排气温度)
-                ElseIf BigConfig_Sensor.ConfigList(558).ModValue = 3 And BigConfig_Sensor.ConfigList(332).ModValue = 4 And BigConfig_Sensor.ConfigList(332).ModValue <> 0 Then
+                ElseIf BigConfig_Sensor.ConfigList(558).ModValue = 3 And BigConfig_Sensor.ConfigList(332).ModValue = 4 And BigConfig_Sensor.ConfigList(333).ModValue <> 0 Then
                     LblC_26.Text = Info(info_Text.排气压力)
-                ElseIf BigConfig_Sensor.ConfigList(557).ModValue = 3 And BigConfig_Sensor.ConfigList(332).ModValue = 5 And BigConfig_Sensor.ConfigList(332).ModValue <> 0 Then
+                ElseIf BigConfig_Sensor.ConfigList(557).ModValue = 3 And BigConfig_Sensor.ConfigList(332).ModValue = 5 And BigConfig_Sensor.ConfigList(333).ModValue <> 0 Then
                     LblC_26.Text = Info(info_Text.燃油位)
                 Else
                     '用户自定义字符串
@@ -410,11 +410,11 @@ Partial Public Class Frm_GensState
                 ReadConfigSensor(Config_Sensor.传感器7类型, Config_Sensor.传感器7曲线类型, Config_Sensor.传感器7显示单位, JianKong.传感器7数值, LblC_26, LblV_26, False)
 
                 '用户自定义传感器8
-                If BigConfig_Sensor.ConfigList(556).ModValue = 4 And BigConfig_Sensor.ConfigList(386).ModValue = 3 And BigConfig_Sensor.ConfigList(386).ModValue <> 0 Then
+                If BigConfig_Sensor.ConfigList(556).ModValue = 4 And BigConfig_Sensor.ConfigList(386).ModValue = 3 And BigConfig_Sensor.ConfigList(387).ModValue <> 0 Then
                     LblC_27.Text = Info(info_Text.排气温度)
-                ElseIf BigConfig_Sensor.ConfigList(558).ModValue = 4 And BigConfig_Sensor.ConfigList(386).ModValue = 4 And BigConfig_Sensor.ConfigList(386).ModValue <> 0 Then
+                ElseIf BigConfig_Sensor.ConfigList(558).ModValue = 4 And BigConfig_Sensor.ConfigList(386).ModValue = 4 And BigConfig_Sensor.ConfigList(387).ModValue <> 0 Then
                     LblC_27.Text = Info(info_Text.排气压力)
-                ElseIf BigConfig_Sensor.ConfigList(557).ModValue = 4 And BigConfig_Sensor.ConfigList(386).ModValue = 5 And BigConfig_Sensor.ConfigList(386).ModValue <> 0 Then
+                ElseIf BigConfig_Sensor.ConfigList(557).ModValue = 4 And BigConfig_Sensor.ConfigList(386).ModValue = 5 And BigConfig_Sensor.ConfigList(387).ModValue <> 0 Then
                     LblC_27.Text = Info(info_Text.燃油位)
                 Else
                     '用户自定义字符串
@@ -430,11 +430,11 @@ Partial Public Class Frm_GensState
 
 
                 '用户自定义传感器9
-                If BigConfig_Sensor.ConfigList(556).ModValue = 5 And BigConfig_Sensor.ConfigList(440).ModValue = 3 And BigConfig_Sensor.ConfigList(440).ModValue <> 0 Then
+                If BigConfig_Sensor.ConfigList(556).ModValue = 5 And BigConfig_Sensor.ConfigList(440).ModValue = 3 And BigConfig_Sensor.ConfigList(441).ModValue <> 0 Then
                     Label3.Text = Info(info_Text.排气温度)
-                ElseIf BigConfig_Sensor.ConfigList(558).ModValue = 5 And BigConfig_Sensor.ConfigList(440).ModValue = 4 And BigConfig_Sensor.ConfigList(440).ModValue <> 0 Then
+                ElseIf BigConfig_Sensor.ConfigList(558).ModValue = 5 And BigConfig_Sensor.ConfigList(440).ModValue = 4 And BigConfig_Sensor.ConfigList(441).ModValue <> 0 Then
                     Label3.Text = Info(info_Text.排气压力)
-                ElseIf BigConfig_Sensor.ConfigList(557).ModValue = 5 And BigConfig_Sensor.ConfigList(440).ModValue = 5 And BigConfig_Sensor.ConfigList(440).ModValue <> 0 Then
+                ElseIf BigConfig_Sensor.ConfigList(557).ModValue = 5 And BigConfig_Sensor.ConfigList(440).ModValue = 5 And BigConfig_Sensor.ConfigList(441).ModValue <> 0 Then
                     Label3.Text = Info(info_Text.燃油位)
                 Else
                     '用户自定义字符串
@@ -449,11 +449,11 @@ Partial Public Class Frm_GensState
 
 
                 '用户自定义传感器10
-                If BigConfig_Sensor.ConfigList(556).ModValue = 6 And BigConfig_Sensor.ConfigList(494).ModValue = 3 And BigConfig_Sensor.ConfigList(494).ModValue <> 0 Then
+                If BigConfig_Sensor.ConfigList(556).ModValue = 6 And BigConfig_Sensor.ConfigList(494).ModValue = 3 And BigConfig_Sensor.ConfigList(495).ModValue <> 0 Then
                     Label5.Text = Info(info_Text.排气温度)
-                ElseIf BigConfig_Sensor.ConfigList(558).ModValue = 6 And BigConfig_Sensor.ConfigList(494).ModValue = 4 And BigConfig_Sensor.ConfigList(494).ModValue <> 0 Then
+                ElseIf BigConfig_Sensor.ConfigList(558).ModValue = 6 And BigConfig_Sensor.ConfigList(494).ModValue = 4 And BigConfig_Sensor.ConfigList(495).ModValue <> 0 Then
                     Label5.Text = Info(info_Text.排气压力)
-                ElseIf BigConfig_Sensor.ConfigList(557).ModValue = 6 And BigConfig_Sensor.ConfigList(494).ModValue = 5 And BigConfig_Sensor.ConfigList(494).ModValue <> 0 Then
+                ElseIf BigConfig_Sensor.ConfigList(557).ModValue = 6 And BigConfig_Sensor.ConfigList(494).ModValue = 5 And BigConfig_Sensor.ConfigList(495).ModValue <> 0 Then
                     Label5.Text = Info(info_Text.燃油位)
                 Else
                     '用户自定义字符串

@@ -128,7 +128,7 @@ Public Class Frm_Maintain
     Private Sub WriteStrValue(ByRef UserText As System.Windows.Forms.TextBox, inputindex As Integer) '用户自己修改的字符串内容
         Dim outStr As String
         '如果是3种语言里的固有字符，则不保存
-        If UserText.Text = info_Text_C(72) Or UserText.Text = info_Text_TW(72) Or UserText.Text = info_Text_E(72) Then
+        If UserText.Text = info_Text_C(info_Text.输入维护标签) Or UserText.Text = info_Text_TW(info_Text.输入维护标签) Or UserText.Text = info_Text_E(info_Text.输入维护标签) Then
             outStr = ""
         Else
             outStr = LTrim(UserText.Text)
@@ -154,7 +154,7 @@ Public Class Frm_Maintain
     Private Sub WriteStrValue1(ByRef UserText As System.Windows.Forms.TextBox, inputindex As Integer) '软件自带字符串内容
         Dim outStr As String
         '如果是3种语言里的固有字符，则不保存
-        If UserText.Text = info_Text_C(72) Or UserText.Text = info_Text_TW(72) Or UserText.Text = info_Text_E(72) Then
+        If UserText.Text = info_Text_C(info_Text.输入维护标签) Or UserText.Text = info_Text_TW(info_Text.输入维护标签) Or UserText.Text = info_Text_E(info_Text.输入维护标签) Then
             outStr = ""
         Else
             outStr = LTrim(UserText.Text)
@@ -257,8 +257,8 @@ Public Class Frm_Maintain
         If frmLoad = False Then Exit Sub
         Dim UserText As TextBox
         UserText = CType(sender, TextBox)
-        If Trim(UserText.Text) = "" Or UserText.Text = info_Text_C(72) Then
-            UserText.Text = info_Text_E(72)
+        If Trim(UserText.Text) = "" Or UserText.Text = info_Text_C(info_Text.输入维护标签) Then
+            UserText.Text = info_Text_E(info_Text.输入维护标签)
             UserText.ForeColor = Color.FromArgb(124, 124, 124) '画灰色
         End If
     End Sub
@@ -267,7 +267,7 @@ Public Class Frm_Maintain
         If frmLoad = False Then Exit Sub
         Dim UserText As TextBox
         UserText = CType(sender, TextBox)
-        If UserText.Text = info_Text_E(72) Then
+        If UserText.Text = info_Text_E(info_Text.输入维护标签) Then
             UserText.Text = ""
             UserText.ForeColor = Color.Black
         End If
@@ -276,7 +276,7 @@ Public Class Frm_Maintain
         If frmLoad = False Then Exit Sub
         Dim UserText As TextBox
         UserText = CType(sender, TextBox)
-        If UserText.Text <> info_Text_E(72) Then
+        If UserText.Text <> info_Text_E(info_Text.输入维护标签) Then
             ChkTxtMaxByte(UserText, 24)
         End If
     End Sub

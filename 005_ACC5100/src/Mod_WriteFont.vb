@@ -196,6 +196,9 @@ Module Mod_WriteFont
             ' Restore mode rebuilds glyphs for every character on the controller's new and ZiKu
             ' lists, so ReadAllUnicode must have filled those lists first.
             If isRestoreStandardCharDB = False Then
+                ' The labels' characters that the controller's lists lack are queued.
+                If ReadAllUnicode() = False Then Return False
+                AddStrtoUnicode()
             Else
                 Flag_WriteNewWord = True
                 Unicode_New.AddRange(Unicode_Contr_New)

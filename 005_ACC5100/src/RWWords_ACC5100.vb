@@ -22,6 +22,7 @@ Module RWWords_ACC5100
         Config_string.开关量输入口5显示字符串 = stringFromConfig(BigConfig_Input, 110, 20, False)
 
         Config_string.维护1标签 = stringFromConfig(BigConfig_Maintain, 13, 20, False)
+        Config_string.维护2标签 = stringFromConfig(BigConfig_Maintain, 46, 20, False)
         Config_string.维护3标签 = stringFromConfig(BigConfig_Maintain, 79, 20, False)
         Config_string.维护4标签 = stringFromConfig(BigConfig_Maintain, 112, 20, False)
         Config_string.维护5标签 = stringFromConfig(BigConfig_Maintain, 145, 20, False)

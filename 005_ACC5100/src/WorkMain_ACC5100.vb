@@ -48,6 +48,8 @@ Module WorkMain_ACC5100
                 ProgressBar.Value = 0
                 ' A refresh is requested only when Com_Err is not set.
                 If Com_Err = False Then Com_Refresh = True
+                ' The link is tried again from the next poll on.
+                Com_Err = False
             Case 2
                 ' Two registers, name and version, are read first so that a different controller
                 ' is rejected before the larger reads. Storing 1 repeats the poll on the next call
@@ -67,7 +69,7 @@ Module WorkMain_ACC5100
 
 
                 If ReadWriteData(ModAddr, 3, JianKongAddr + 66, 1, 0) = False Then : WorkNum = 0 : Exit Sub : End If
-                MonitorVersion = RealTimeData(66)
+                MonitorVersion = InData(0)
                 ' Version 12 and later read 203 real-time registers instead of 202.
                 ' RealTimeData(202) is refreshed only on those versions.
                 If MonitorVersion < 12 Then
@@ -220,7 +222,7 @@ Module WorkMain_ACC5100
                     WorkNum = 0
                     Exit Sub
                 End If
-                MonitorVersion = RealTimeData(66)
+                MonitorVersion = InData(0)
 
                 If BigConfig_Timer.ReadConfig() = False Then
                     WorkNum = 0
@@ -414,7 +416,7 @@ Module WorkMain_ACC5100
                     WorkNum = 0
                     Exit Sub
                 End If
-                MonitorVersion = RealTimeData(66)
+                MonitorVersion = InData(0)
                 '开始发密码  终止发密码
                 BtnCancel.Visible = True
                 ProgressBar.Visible = True

@@ -1,7 +1,6 @@
 Imports System.Text
 Imports System.Xml
 Imports NorleNix
-Imports NorleNix.PicDefine
 
 
 ''' <summary>
@@ -35,7 +34,7 @@ Public Class ACC7100 : Inherits Common
     Overrides Sub LoadTree(ByRef TV As TreeView)
         TV.Nodes.Clear()
         Select Case Language
-            Case Common._Language.Chinese
+            Case Common._Language.简体中文
                 TV.Nodes.Add("Config", "模块配置")
                 With TV.Nodes("Config").Nodes
                     .Add("Module", "模块设置")
@@ -139,9 +138,10 @@ Public Class ACC7100 : Inherits Common
                 TV.Nodes.Add("Adjust", "模块校准")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "日期/时间及累计数据")
+                    .Add("DataAdjust", "电压/电流校准")
                 End With
 
-            Case Common._Language.TurkishTR
+            Case Common._Language.繁体中文
                 TV.Nodes.Add("Config", "模塊配置")
                 With TV.Nodes("Config").Nodes
                     .Add("Module", "模塊設置")
@@ -238,6 +238,7 @@ Public Class ACC7100 : Inherits Common
                 TV.Nodes.Add("Adjust", "模塊校準")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "日期/時間及累計數據")
+                    .Add("DataAdjust", "電壓/電流校準")
                 End With
 
             Case Else
@@ -340,6 +341,7 @@ Public Class ACC7100 : Inherits Common
                 TV.Nodes.Add("Adjust", "Module Calibrate")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "Date/Time and Accumulation")
+                    .Add("DataAdjust", "Voltage/Current Calibrate")
                 End With
 
                 If (TV.Nodes("Adjust").Nodes(0).Name = " ") Then
@@ -895,7 +897,7 @@ Public Class ACC7100 : Inherits Common
             Dim str As String
             Dim temp As String
             Dim sb As New System.Text.StringBuilder
-            For Each temp In ListPicDataStr
+            For Each temp In NorleNix.PicDefine.ListPicDataStr
                 ' Each entry is written as exactly six hex digits with no separator, because
                 ' LoadFile splits the string back every 6 characters. For example, "255" becomes
                 ' Hex "FF", then "000000FF", then Right 6 gives "0000FF". Right keeps only the low
@@ -1026,7 +1028,7 @@ Public Class ACC7100 : Inherits Common
             ' The list and isLoadPicture are reset before reading. A file without PicData, or with
             ' 5000 characters or fewer, therefore leaves no picture loaded, and the next SaveFile
             ' writes an empty PicData value.
-            ListPicDataStr.Clear()
+            NorleNix.PicDefine.ListPicDataStr.Clear()
             Dim i As Integer = 0
             xn = xmlDoc.SelectSingleNode("//PicData")
             Dim PicStr As String = ""
@@ -1045,7 +1047,7 @@ Public Class ACC7100 : Inherits Common
                     ' characters long. A string of 5001 to 6335 characters makes Substring throw,
                     ' and LoadFile returns False with the settings and labels above already
                     ' applied.
-                    ListPicDataStr.Add(CType("&H" + PicStr.Substring(i * 6, 6), UInteger))
+                    NorleNix.PicDefine.ListPicDataStr.Add(CType("&H" + PicStr.Substring(i * 6, 6), UInteger))
                     i += 1
                 End While
 
@@ -1056,7 +1058,7 @@ Public Class ACC7100 : Inherits Common
                         ' Each entry must fit in a Byte (000000 to 0000FF). A larger value throws
                         ' outside the inner Try, so LoadFile returns False. PicData is filled page
                         ' by page: entry 133 (bai = 132) lands at page 1, column 0.
-                        PicData(i, k) = CType(ListPicDataStr(bai), Byte)
+                        PicData(i, k) = CType(NorleNix.PicDefine.ListPicDataStr(bai), Byte)
                         bai += 1
                     Next
                 Next

@@ -101,7 +101,7 @@ Public Class Frm_13OilDiffP
     End Sub
 
     Private Sub Linguister()
-        If (NorleNix.Common.Language = NorleNix.Common._Language.Lang_C) Then
+        If (NorleNix.Common.Language = NorleNix.Common._Language.简体中文) Then
             Me.CheckBox1.Text = "油分压差使能"
             Me.Label1.Text = "油分前传感器选择"
             Me.Label2.Text = "油分后传感器选择"
@@ -116,7 +116,7 @@ Public Class Frm_13OilDiffP
             Me.EditConfig_5.CName = "延时值"
             Me.GroupBox2.Text = "油分/油滤压差"
             Me.EditConfig_7.CName = "有效监测范围（转速下限）"
-        ElseIf (NorleNix.Common.Language = NorleNix.Common._Language.Lang_TW) Then
+        ElseIf (NorleNix.Common.Language = NorleNix.Common._Language.繁体中文) Then
             Me.CheckBox1.Text = "油分壓差使能"
             Me.Label1.Text = "油分前傳感器選擇"
             Me.Label2.Text = "油分後傳感器選擇"

@@ -21,7 +21,7 @@ Public Class Frm_AIN8monitor
     ''' Any language other than the two Chinese variants falls through to English.
     ''' </summary>
     Private Sub Linguister()
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
             Label1.Text = "可编程传感器1"
             Label2.Text = "可编程传感器2"
             Label3.Text = "可编程传感器3"
@@ -38,7 +38,7 @@ Public Class Frm_AIN8monitor
             ConfigSensorStr(5) = "可编程传感器6"
             ConfigSensorStr(6) = "可编程传感器7"
             ConfigSensorStr(7) = "可编程传感器8"
-        ElseIf Language = _Language.Traditional Then
+        ElseIf Language = _Language.繁体中文 Then
             Label1.Text = "可編程傳感器1"
             Label2.Text = "可編程傳感器2"
             Label3.Text = "可編程傳感器3"
@@ -93,12 +93,12 @@ Public Class Frm_AIN8monitor
             If ComData_Err = True Or Com_Err = True Then
                 GroupBox1.Enabled = False
             Else
-                setMonitorString()
                 ' ConfigList(0) is the module enable switch. Any value other than 1 greys out all
                 ' eight channels.
                 If BigConfig_AIN8.ConfigList(0).ModValue = 1 Then  'Enable=1
 
                     Get_Monitor_string()
+                    setMonitorString()
                     ' For each channel below, a name that is empty or only spaces (after Trim)
                     ' falls back to the localized default. The reading is then formatted by
                     ' ReadConfigSensor.

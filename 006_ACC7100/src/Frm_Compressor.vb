@@ -102,6 +102,91 @@ Partial Public Class Frm_Compressor
     ''' a disabled feature still stores whatever values its fields hold. A check box is stored as 1
     ''' when checked and 0 when not. For example, a checked CheckBox1 sets Compressor slot 5 to 1.
     ''' </summary>
+    Private Sub Frm_Compressor_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Common_ACC7100.AddComboItem(ComboBox1, ParaSet_ACC7100.CorrelateSensorSet1_C, ParaSet_ACC7100.CorrelateSensorSet1_TW, ParaSet_ACC7100.CorrelateSensorSet1_E)
+        Common_ACC7100.AddComboItem(ComboBox2, ParaSet_ACC7100.CorrelateSensorSet_C, ParaSet_ACC7100.CorrelateSensorSet_TW, ParaSet_ACC7100.CorrelateSensorSet_E)
+        Common_ACC7100.AddComboItem(ComboBox3, ParaSet_ACC7100.SelectAdjust_C, ParaSet_ACC7100.SelectAdjust_TW, ParaSet_ACC7100.SelectAdjust_E)
+        Common_ACC7100.AddComboItem(ComboBox4, ParaSet_ACC7100.CorrelateSensorSet3_C, ParaSet_ACC7100.CorrelateSensorSet3_TW, ParaSet_ACC7100.CorrelateSensorSet3_E)
+        Linguister()
+        ReadValue()
+    End Sub
+
+    Private Sub Frm_Compressor_EnabledChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
+        If Me.Enabled Then
+            If Define_ACC7100.ReadValueFlag Then ReadValue() Else WriteValue()
+        End If
+    End Sub
+
+    Private Sub Frm_Compressor_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        WriteValue()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the controls from the configuration tables, slot for slot as WriteValue stores them.
+    ''' </summary>
+    Private Sub ReadValue()
+        Me.EditConfig_1.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(0).IndataValue
+        Me.EditConfig_2.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(1).IndataValue
+        Me.EditConfig_3.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(2).IndataValue
+        Me.CheckBox1.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(5).IndataValue = 1)
+        Me.EditConfig_5.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(3).IndataValue
+        Me.EditConfig_6.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(4).IndataValue
+        Me.CheckBox2.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(8).IndataValue = 1)
+        Me.EditConfig_7.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(9).IndataValue
+        Me.EditConfig_8.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(10).IndataValue
+        Me.CheckBox3.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(13).IndataValue = 1)
+        Me.EditConfig_9.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(14).IndataValue
+        Me.EditConfig_10.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(15).IndataValue
+        Me.EditConfig_11.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(16).IndataValue
+        Me.EditConfig_4.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(17).IndataValue
+        Me.EditConfig_16.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(18).IndataValue
+        Me.CheckBox4.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(20).IndataValue = 1)
+        Me.EditConfig_12.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(21).IndataValue
+        Me.EditConfig_13.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(22).IndataValue
+        Me.EditConfig_14.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(23).IndataValue
+        Me.EditConfig_15.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(25).IndataValue
+        Me.CheckBox5.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(26).IndataValue = 1)
+        Me.EditConfig_17.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(27).IndataValue
+        Me.EditConfig_18.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(28).IndataValue
+        Me.EditConfig_37.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(48).IndataValue
+        Me.CheckBox6.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(29).IndataValue = 1)
+        Me.CheckBox7.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(30).IndataValue = 1)
+        Me.EditConfig_19.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(31).IndataValue
+        Me.CheckBox8.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(32).IndataValue = 1)
+        Me.EditConfig_20.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(33).IndataValue
+        Me.EditConfig_21.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(34).IndataValue
+        Me.CheckBox9.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(6).IndataValue = 1)
+        Me.EditConfig_22.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(7).IndataValue
+        Me.EditConfig_23.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(11).IndataValue
+        Me.CheckBox10.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(12).IndataValue = 1)
+        Me.EditConfig_24.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(19).IndataValue
+        Me.EditConfig_25.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(24).IndataValue
+        Me.CheckBox11.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(35).IndataValue = 1)
+        Me.EditConfig_26.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(36).IndataValue
+        Me.EditConfig_27.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(37).IndataValue
+        Me.EditConfig_28.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(38).IndataValue
+        Me.CheckBox12.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(39).IndataValue = 1)
+        Me.EditConfig_29.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(40).IndataValue
+        Me.EditConfig_30.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(41).IndataValue
+        If Define_ACC7100.BigConfig_Sensor.ConfigList(508).IndataValue < Me.ComboBox1.Items.Count Then Me.ComboBox1.SelectedIndex = Define_ACC7100.BigConfig_Sensor.ConfigList(508).IndataValue
+        Me.EditConfig_31.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(42).IndataValue
+        Me.CheckBox13.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(43).IndataValue = 1)
+        Me.EditConfig_34.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(44).IndataValue
+        Me.EditConfig_35.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(45).IndataValue
+        Me.EditConfig_33.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(46).IndataValue
+        Me.EditConfig_32.CValue = Define_ACC7100.BigConfig_Compressor.ConfigList(47).IndataValue
+        Me.CheckBox14.Checked = (Define_ACC7100.BigConfig_Module.ConfigList(14).IndataValue = 1)
+        Me.EditConfig_36.CValue = Define_ACC7100.BigConfig_Module.ConfigList(15).IndataValue
+        If Define_ACC7100.BigConfig_Module.ConfigList(16).IndataValue < Me.ComboBox2.Items.Count Then Me.ComboBox2.SelectedIndex = Define_ACC7100.BigConfig_Module.ConfigList(16).IndataValue
+        If Define_ACC7100.BigConfig_RDPressCurve.ConfigList(48).IndataValue < Me.ComboBox3.Items.Count Then Me.ComboBox3.SelectedIndex = Define_ACC7100.BigConfig_RDPressCurve.ConfigList(48).IndataValue
+        Me.CheckBox15.Checked = (Define_ACC7100.BigConfig_6000.ConfigList(2).IndataValue = 1)
+        Me.EditConfig_38.CValue = Define_ACC7100.BigConfig_6000.ConfigList(3).IndataValue
+        Me.CheckBox16.Checked = (Define_ACC7100.BigConfig_Compressor.ConfigList(49).IndataValue = 1)
+        Me.CheckBox17.Checked = (Define_ACC7100.BigConfig_Module.ConfigList(18).IndataValue = 1)
+        Me.EditConfig_39.CValue = Define_ACC7100.BigConfig_Module.ConfigList(19).IndataValue
+        If Define_ACC7100.BigConfig_Module.ConfigList(20).IndataValue < Me.ComboBox4.Items.Count Then Me.ComboBox4.SelectedIndex = Define_ACC7100.BigConfig_Module.ConfigList(20).IndataValue
+    End Sub
+
     Private Sub WriteValue()
         '空压机选项
         Define_ACC7100.BigConfig_Compressor.ConfigList(0).IndataValue = Me.EditConfig_1.CValue
@@ -185,7 +270,7 @@ Partial Public Class Frm_Compressor
         Define_ACC7100.BigConfig_Module.ConfigList(20).IndataValue = Me.ComboBox4.SelectedIndex
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
 
     End Sub
 
@@ -410,47 +495,47 @@ Partial Public Class Frm_Compressor
     ''' Disabling a panel keeps the values in its fields, and WriteValue still stores them.
     ''' CheckBox1, CheckBox6 and CheckBox16 have no panel tied to them here.
     ''' </summary>
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox2.CheckedChanged
         Me.Panel3.Enabled = Me.CheckBox2.Checked
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox3.CheckedChanged
         Me.Panel8.Enabled = Me.CheckBox3.Checked
     End Sub
 
-    Private Sub CheckBox4_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox4_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox4.CheckedChanged
         Me.Panel1.Enabled = Me.CheckBox4.Checked
     End Sub
 
-    Private Sub CheckBox5_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox5_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox5.CheckedChanged
         Me.Panel4.Enabled = Me.CheckBox5.Checked
     End Sub
 
-    Private Sub CheckBox7_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox7_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox7.CheckedChanged
         Me.Panel5.Enabled = Me.CheckBox7.Checked
     End Sub
 
-    Private Sub CheckBox8_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox8_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox8.CheckedChanged
         Me.Panel6.Enabled = Me.CheckBox8.Checked
     End Sub
 
-    Private Sub CheckBox9_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox9_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox9.CheckedChanged
         Me.Panel7.Enabled = Me.CheckBox9.Checked
     End Sub
 
-    Private Sub CheckBox10_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox10_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox10.CheckedChanged
         Me.Panel9.Enabled = Me.CheckBox10.Checked
     End Sub
 
-    Private Sub CheckBox11_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox11_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox11.CheckedChanged
         Me.Panel10.Enabled = Me.CheckBox11.Checked
     End Sub
 
-    Private Sub CheckBox12_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox12_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox12.CheckedChanged
         Me.Panel11.Enabled = Me.CheckBox12.Checked
     End Sub
 
-    Private Sub CheckBox13_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox13_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox13.CheckedChanged
         Me.Panel13.Enabled = Me.CheckBox13.Checked
     End Sub
 
@@ -458,14 +543,14 @@ Partial Public Class Frm_Compressor
     ''' ShowDialog blocks until the rise-pressure curve editor is closed, so this handler returns
     ''' only after editing ends.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
         Dim form As New Frm_RisePressCurve
         form.Tag = 0
         form.ShowDialog()
         form.Close()
     End Sub
 
-    Private Sub CheckBox14_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox14_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox14.CheckedChanged
         Me.Panel15.Enabled = Me.CheckBox14.Checked
     End Sub
 
@@ -473,14 +558,14 @@ Partial Public Class Frm_Compressor
     ''' ShowDialog blocks until the curve editor closes. The curve number chosen in ComboBox3 is
     ''' stored separately by WriteValue.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
         Dim form As New Frm_RDCurve
         form.Tag = 0
         form.ShowDialog()
         form.Close()
     End Sub
 
-    Private Sub CheckBox15_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox15_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox15.CheckedChanged
         Me.Panel17.Enabled = Me.CheckBox15.Checked
     End Sub
 
@@ -488,7 +573,7 @@ Partial Public Class Frm_Compressor
     ''' CheckBox17 governs Panel18. WriteValue stores its related temperature value in Module slot
     ''' 19 and its sensor choice in Module slot 20, whether or not the panel is enabled.
     ''' </summary>
-    Private Sub CheckBox17_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox17_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox17.CheckedChanged
         Me.Panel18.Enabled = Me.CheckBox17.Checked
     End Sub
 

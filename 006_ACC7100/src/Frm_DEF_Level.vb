@@ -79,7 +79,7 @@ Public Class Frm_DEF_Level
     Private Sub Linguister()
 
         ' Any language other than CHINESE or CHT falls back to English.
-        If Common.Language = Common._Language.CHINESE Then
+        If Common.Language = Common._Language.简体中文 Then
             '分组
             Me.GroupBox1.Text = "尿素液位设置"
             Me.CheckBox1.Text = "过低停机设置"
@@ -91,7 +91,7 @@ Public Class Frm_DEF_Level
             EditConfig_6.CName = "返回值"
             EditConfig_7.CName = "延时值"
 
-        ElseIf Common.Language = Common._Language.CHT Then '繁体
+        ElseIf Common.Language = Common._Language.繁体中文 Then '繁体
             Me.GroupBox1.Text = "尿素液位設置"
             Me.CheckBox1.Text = "過低停機設置"
             EditConfig_1.CName = "設置值"

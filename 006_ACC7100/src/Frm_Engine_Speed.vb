@@ -103,7 +103,7 @@ Public Class Frm_Engine_Speed
     ''' Any language other than the two Chinese ones falls through to English.
     ''' </summary>
     Private Sub Linguister()
-        If Common.Language = Common._Language.L_Ch Then  ' 简体中文
+        If Common.Language = Common._Language.简体中文 Then  ' 简体中文
             CheckBox1.Text = "超速停机设置"
             EditConfig_1.CName = "设置值"
             EditConfig_2.CName = "延时值"
@@ -120,7 +120,7 @@ Public Class Frm_Engine_Speed
             GroupBox2.Text = "设定转速值输出"
             EditConfig_3.CName = "输出值"
             EditConfig_4.CName = "断开延时"
-        ElseIf Common.Language = Common._Language.L_TW Then  ' 繁体中文
+        ElseIf Common.Language = Common._Language.繁体中文 Then  ' 繁体中文
             CheckBox1.Text = "超速停機設置"
             EditConfig_1.CName = "設置值"
             EditConfig_2.CName = "延時值"

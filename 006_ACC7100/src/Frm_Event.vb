@@ -56,9 +56,9 @@ Public Class Frm_Event
             End If
 
             Dim Save_box As New SaveFileDialog
-            If Common.Language = Common._Language.中文 Then
+            If Common.Language = Common._Language.简体中文 Then
                 Save_box.Filter = "文本文件(.txt)|*.txt"
-            ElseIf Common.Language = Common._Language.繁体 Then
+            ElseIf Common.Language = Common._Language.繁体中文 Then
                 Save_box.Filter = "文本文件(.txt)|*.txt"
             Else
                 Save_box.Filter = "File(.txt)|*.txt"
@@ -235,7 +235,7 @@ Public Class Frm_Event
     End Sub
 
     Private Sub Linguister()
-        If Common.Language = Common._Language.中文 Then
+        If Common.Language = Common._Language.简体中文 Then
             GroupBox1.Text = "控制器信息"
             Label1.Text = "控制器型号"
             Label2.Text = "硬件版本"
@@ -265,7 +265,7 @@ Public Class Frm_Event
                 .Columns(12).HeaderText = "加载"
                 .Columns(13).HeaderText = "报警值"
             End With
-        ElseIf Common.Language = Common._Language.繁体 Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             GroupBox1.Text = "控制器信息"
             Label1.Text = "控制器型號"
             Label2.Text = "模塊硬件版本"

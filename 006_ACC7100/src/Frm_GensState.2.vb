@@ -252,7 +252,7 @@ Partial Public Class Frm_GensState
         PictureBox7.Image = My.Resources.Led_Q_gray
     End Sub
 
-    Private Sub Frm_GensState_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_GensState_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CheckBox1.Focus()
         Timer1.Enabled = True
         ReadModdataCount = -1
@@ -334,7 +334,8 @@ Partial Public Class Frm_GensState
 
     '启动 停止 加载 卸载 急停 远控
     Private Sub Btn_11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
-       Btn_82.Click, Btn_72.Click, Btn_81.Click, Btn_71.Click
+       Btn_82.Click, Btn_72.Click, Btn_81.Click, Btn_71.Click, Btn_11.Click, Btn_12.Click, Btn_21.Click, Btn_22.Click, _
+       Btn_31.Click, Btn_32.Click, Btn_41.Click, Btn_42.Click, Btn_51.Click, Btn_52.Click, Btn_61.Click, Btn_62.Click
 
         Try
             Dim Btn1 As Button = CType(sender, Button)
@@ -399,7 +400,7 @@ Partial Public Class Frm_GensState
 
     '开关
     Private Sub PictureBox10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox8.Click
+        PictureBox8.Click, PictureBox10.Click, PictureBox11.Click, PictureBox12.Click, PictureBox13.Click, PictureBox14.Click
 
         Dim Pic1 As PictureBox = CType(sender, PictureBox)
 
@@ -423,7 +424,7 @@ Partial Public Class Frm_GensState
     End Sub
 
     Private Sub PictureBox10_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-        PictureBox8.MouseDown
+        PictureBox8.MouseDown, PictureBox10.MouseDown, PictureBox11.MouseDown, PictureBox12.MouseDown, PictureBox13.MouseDown, PictureBox14.MouseDown
         Dim Pic As PictureBox = CType(sender, PictureBox)
         ' The pressed state uses alpha 100, the hover state 50, and leaving the icon restores full
         ' transparency.
@@ -441,7 +442,7 @@ Partial Public Class Frm_GensState
     End Sub
 
     Private Sub PictureBox10_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox8.MouseEnter
+        PictureBox8.MouseEnter, PictureBox10.MouseEnter, PictureBox11.MouseEnter, PictureBox12.MouseEnter, PictureBox13.MouseEnter, PictureBox14.MouseEnter
 
         Dim Pic As PictureBox = CType(sender, PictureBox)
 
@@ -472,14 +473,14 @@ Partial Public Class Frm_GensState
     End Sub
 
     Private Sub PictureBox10_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-        PictureBox8.MouseLeave
+        PictureBox8.MouseLeave, PictureBox10.MouseLeave, PictureBox11.MouseLeave, PictureBox12.MouseLeave, PictureBox13.MouseLeave, PictureBox14.MouseLeave
         Dim Pic As PictureBox = CType(sender, PictureBox)
 
         Pic.BackColor = Color.Transparent
     End Sub
 
     Private Sub PictureBox10_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
-        PictureBox8.MouseUp
+        PictureBox8.MouseUp, PictureBox10.MouseUp, PictureBox11.MouseUp, PictureBox12.MouseUp, PictureBox13.MouseUp, PictureBox14.MouseUp
 
         Dim Pic As PictureBox = CType(sender, PictureBox)
         ' The pointer is still over the icon after release, so this returns to the hover shade,
@@ -488,7 +489,7 @@ Partial Public Class Frm_GensState
     End Sub
 
 #Region "控制"
-    Private Sub Frm_GenStatus_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_GenStatus_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If Me.Width > Panel1.Width Then
             ' This centres Panel1 when the form is wider than it. For example, a width of 1000 and
             ' a panel of 800 gives Left = 100. Odd halves are rounded to even when assigned to

@@ -87,7 +87,7 @@ Partial Public Class Frm_GensState
     Private Sub Linguister()
         ' CHINESE is tested before TAIWAN, and English is the fallback, so an unrecognised or
         ' newly added language value shows English rather than blank captions.
-        If Common.Language = Common._Language.CHINESE Then
+        If Common.Language = Common._Language.简体中文 Then
 
             GroupBox1.Text = ("发动机信息")
             LblC_11.Text = ("发动机转速")
@@ -212,7 +212,7 @@ Partial Public Class Frm_GensState
             LblC_29.Text = ("排气量")
             LblC_30.Text = ("油分压差")
 
-        ElseIf Common.Language = Common._Language.TAIWAN Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
 
 
             ' Traditional Chinese branch. It mirrors the simplified branch above control for
@@ -451,10 +451,9 @@ Partial Public Class Frm_GensState
     End Sub
 
     ''' <summary>
-    ''' When attached to a GroupBox1 Enter event, this moves focus straight on to CheckBox1. It has
-    ''' no Handles clause, so it runs only once attached with AddHandler.
+    ''' Entering GroupBox1 moves focus straight on to CheckBox1.
     ''' </summary>
-    Private Sub GroupBox1_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GroupBox1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupBox1.Enter
         CheckBox1.Focus()
     End Sub
 End Class

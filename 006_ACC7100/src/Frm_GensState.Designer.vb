@@ -1,5 +1,17 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Frm_GensState
     Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -1862,4 +1874,71 @@ Partial Class Frm_GensState
 
     End Sub
 
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents LblV_112 As System.Windows.Forms.Label
+    Friend WithEvents LblV_111 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox14 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox13 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents LblV_53 As System.Windows.Forms.Label
+    Friend WithEvents LblV_51 As System.Windows.Forms.Label
+    Friend WithEvents LblV_52 As System.Windows.Forms.Label
+    Friend WithEvents LblV_102 As System.Windows.Forms.Label
+    Friend WithEvents LblV_101 As System.Windows.Forms.Label
+    Friend WithEvents Pic_Start As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel_Output As System.Windows.Forms.Panel
+    Friend WithEvents Pic_Output1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output4 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output5 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Output6 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Stop As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel_Input As System.Windows.Forms.Panel
+    Friend WithEvents Pic_Input1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Input2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Input3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Input4 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Input5 As System.Windows.Forms.PictureBox
+    Friend WithEvents ListBox5 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBox4 As System.Windows.Forms.ListBox
+    Friend WithEvents LblV_36 As System.Windows.Forms.Label
+    Friend WithEvents LblV_35 As System.Windows.Forms.Label
+    Friend WithEvents LblV_34 As System.Windows.Forms.Label
+    Friend WithEvents LblV_32 As System.Windows.Forms.Label
+    Friend WithEvents LblV_33 As System.Windows.Forms.Label
+    Friend WithEvents LblV_31 As System.Windows.Forms.Label
+    Friend WithEvents LblV_37 As System.Windows.Forms.Label
+    Friend WithEvents LblV_310 As System.Windows.Forms.Label
+    Friend WithEvents LblV_39 As System.Windows.Forms.Label
+    Friend WithEvents LblV_38 As System.Windows.Forms.Label
+    Friend WithEvents LblV_20 As System.Windows.Forms.Label
+    Friend WithEvents LblV_21 As System.Windows.Forms.Label
+    Friend WithEvents LblV_24 As System.Windows.Forms.Label
+    Friend WithEvents LblV_25 As System.Windows.Forms.Label
+    Friend WithEvents LblV_26 As System.Windows.Forms.Label
+    Friend WithEvents LblV_27 As System.Windows.Forms.Label
+    Friend WithEvents LblV_1210 As System.Windows.Forms.Label
+    Friend WithEvents LblV_1209 As System.Windows.Forms.Label
+    Friend WithEvents LblV_1205 As System.Windows.Forms.Label
+    Friend WithEvents LblV_1204 As System.Windows.Forms.Label
+    Friend WithEvents LblV_1201 As System.Windows.Forms.Label
+    Friend WithEvents LblV_1202 As System.Windows.Forms.Label
+    Friend WithEvents LblV_1203 As System.Windows.Forms.Label
+    Friend WithEvents LblV_13 As System.Windows.Forms.Label
+    Friend WithEvents LblV_11 As System.Windows.Forms.Label
+    Friend WithEvents LblV_12 As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
 End Class

@@ -6,11 +6,17 @@ Imports NorleNix.SharedFun
 Partial Public Class Frm_GensState
     Inherits System.Windows.Forms.Form
 
+    Private FlexibleFlowUnit As String
+    Private Capacity As Integer
+    Private pictureBoxs() As PictureBox
+    Public Alarms1Str(20), Alarms2Str(20), Alarms3Str(20), Alarms4Str(20), Alarms5Str(20) As String
+    Private ConfigSensorStr(8), InputStr(9), OutputStr(9), WHStr(9), AlarmLbl(4) As String
+
     ''' <summary>
     ''' Each tick refreshes the whole monitoring screen from the latest data. During a communication
     ''' error it resets the view and disables the panels instead.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As EventArgs) Handles Timer1.Tick
         Dim j As UShort
 
         Dim Count1 As Byte
@@ -491,9 +497,9 @@ Partial Public Class Frm_GensState
                 ' The state text has a fixed priority. ECU test mode (word 0 bit 12) wins over
                 ' idle (word 41 bit 8), and idle wins over the state code in RealTimeData(46).
                 If (BitDataN(BitData(0), 12)) Then
-                    If Language = _Language.S202 Then
+                    If Language = _Language.简体中文 Then
                         LblV_111.Text = "ECU测试模式"
-                    ElseIf Language = _Language.TW202 Then
+                    ElseIf Language = _Language.繁体中文 Then
                         LblV_111.Text = "ECU測試模式"
                     Else
                         LblV_111.Text = "ECU Test Mode"
@@ -503,9 +509,9 @@ Partial Public Class Frm_GensState
                     LblV_112.Visible = False
                 Else
                     If (BitDataN(BitData(41), 8)) Then '怠速模式
-                        If Language = _Language.S202 Then
+                        If Language = _Language.简体中文 Then
                             LblV_111.Text = "怠速运行"
-                        ElseIf Language = _Language.TW202 Then
+                        ElseIf Language = _Language.繁体中文 Then
                             LblV_111.Text = "怠速運行"
                         Else
                             LblV_111.Text = "Idle Runing"
@@ -518,7 +524,7 @@ Partial Public Class Frm_GensState
                         ' none match is the state table used. The three language chains must keep
                         ' the same order so each language shows the same state.
                         If RealTimeData(46) = 0 Then 'GensState
-                            If Language = _Language.S202 Then
+                            If Language = _Language.简体中文 Then
                                 If (BitDataN(BitData(0), 15)) Then
                                     LblV_111.Text = "锁机模式"
                                 ElseIf (BitDataN(BitData(41), 9)) Then
@@ -545,7 +551,7 @@ Partial Public Class Frm_GensState
                                     LblV_111.Text = GensState_C(RealTimeData(46))
                                 End If
 
-                            ElseIf Language = _Language.TW202 Then
+                            ElseIf Language = _Language.繁体中文 Then
                                 If (BitDataN(BitData(0), 15)) Then
                                     LblV_111.Text = "鎖機模式"
                                 ElseIf (BitDataN(BitData(41), 9)) Then
@@ -610,18 +616,18 @@ Partial Public Class Frm_GensState
                             ' regenerating and asking for a manual regeneration.
                             If RealTimeData(46) = 5 And BitDataN(BitData(41), 3) And RealTimeData(47) = 0 Then '{5:正在再生 ;}                             ‘‘1） 进行滤清器堵塞再生提示；
                                 If (BitDataN(BitData(44), 3)) Then
-                                    If Language = _Language.S202 Then
+                                    If Language = _Language.简体中文 Then
                                         LblV_111.Text = "正在再生"
-                                    ElseIf Language = _Language.TW202 Then
+                                    ElseIf Language = _Language.繁体中文 Then
                                         LblV_111.Text = "正在再生"
                                     Else
                                         LblV_111.Text = "Regenerating"
                                     End If
 
                                 Else
-                                    If Language = _Language.S202 Then
+                                    If Language = _Language.简体中文 Then
                                         LblV_111.Text = "请手动再生"
-                                    ElseIf Language = _Language.TW202 Then
+                                    ElseIf Language = _Language.繁体中文 Then
                                         LblV_111.Text = "請手動再生"
                                     Else
                                         LblV_111.Text = "Manual Regen Required"
@@ -629,18 +635,18 @@ Partial Public Class Frm_GensState
                                 End If
 
                             ElseIf RealTimeData(46) = 9 And Not BitDataN(BitData(41), 0) And BitDataN(BitData(41), 1) Then
-                                If Language = _Language.S202 Then
+                                If Language = _Language.简体中文 Then
                                     LblV_111.Text = "等待带载"
-                                ElseIf Language = _Language.TW202 Then
+                                ElseIf Language = _Language.繁体中文 Then
                                     LblV_111.Text = "等待帶載"
                                 Else
                                     LblV_111.Text = "Wait Load"
                                 End If
 
                             Else
-                                If Language = _Language.S202 Then
+                                If Language = _Language.简体中文 Then
                                     LblV_111.Text = GensState_C(RealTimeData(46))
-                                ElseIf Language = _Language.TW202 Then
+                                ElseIf Language = _Language.繁体中文 Then
                                     LblV_111.Text = GensState_TW(RealTimeData(46))
                                 Else
                                     LblV_111.Text = GensState_E(RealTimeData(46))
@@ -676,18 +682,18 @@ Partial Public Class Frm_GensState
                 ' A nonzero RealTimeData(48) indexes the remote-start state tables. Zero falls
                 ' back to word 41 bit 11 to decide between "Remote Start" and "- - -".
                 If RealTimeData(48) <> 0 Then         ' 显示计数溢出时发生         '1）关机中、故障停机后，对启动继电器计数；
-                    If Language = _Language.S202 Then
+                    If Language = _Language.简体中文 Then
                         LblV_113.Text = RemoteStartState_C(RealTimeData(48))
-                    ElseIf Language = _Language.TW202 Then
+                    ElseIf Language = _Language.繁体中文 Then
                         LblV_113.Text = RemoteStartState_TW(RealTimeData(48))
                     Else
                         LblV_113.Text = RemoteStartState_E(RealTimeData(48))
                     End If
                 Else
                     If BitDataN(BitData(41), 11) Then
-                        If Language = _Language.S202 Then
+                        If Language = _Language.简体中文 Then
                             LblV_113.Text = "远程开机"
-                        ElseIf Language = _Language.TW202 Then
+                        ElseIf Language = _Language.繁体中文 Then
                             LblV_113.Text = "遠程開機"
                         Else
                             LblV_113.Text = "Remote Start"
@@ -717,7 +723,7 @@ Partial Public Class Frm_GensState
 
                 ' Word 41 bit 1 means a load request is present, and bit 0 means the set is on
                 ' load. With bit 1 clear, the text shows unloaded regardless of bit 0.
-                If Language = _Language.S202 Then
+                If Language = _Language.简体中文 Then
                     If BitDataN(BitData(41), 1) Then
                         If BitDataN(BitData(41), 0) Then  '1=带载
                             LblV_115.Text = "手动加载"
@@ -727,7 +733,7 @@ Partial Public Class Frm_GensState
                     Else
                         LblV_115.Text = "未带载 "
                     End If
-                ElseIf Language = _Language.TW202 Then
+                ElseIf Language = _Language.繁体中文 Then
                     If BitDataN(BitData(41), 1) Then
                         If BitDataN(BitData(41), 0) Then  '1=带载
                             LblV_115.Text = "手動加載"
@@ -749,9 +755,9 @@ Partial Public Class Frm_GensState
                     End If
                 End If
 
-                If Language = _Language.S202 Then
+                If Language = _Language.简体中文 Then
                     LblV_116.Text = LocalStartState_C(RealTimeData(51))
-                ElseIf Language = _Language.TW202 Then
+                ElseIf Language = _Language.繁体中文 Then
                     LblV_116.Text = LocalStartState_TW(RealTimeData(51))
                 Else
                     LblV_116.Text = LocalStartState_E(RealTimeData(51))
@@ -894,11 +900,11 @@ Partial Public Class Frm_GensState
                 Dim k As UShort
                 Call InitUserCustomStringInArray()
                 Dim ListTxt(127) As String
-                If Language = _Language.S202 Then
+                If Language = _Language.简体中文 Then
                     For k = 0 To UBound(ListTxt)
                         ListTxt(k) = ShutDown_C_real(k)
                     Next
-                ElseIf Language = _Language.TW202 Then
+                ElseIf Language = _Language.繁体中文 Then
                     For k = 0 To UBound(ListTxt)
                         ListTxt(k) = ShutDown_TW_real(k)
                     Next
@@ -960,11 +966,11 @@ Partial Public Class Frm_GensState
 
                 ListTxt = New String(127) {}
 
-                If Language = _Language.S202 Then
+                If Language = _Language.简体中文 Then
                     For k = 0 To UBound(ListTxt)
                         ListTxt(k) = Warn_C_real(k)
                     Next
-                ElseIf Language = _Language.TW202 Then
+                ElseIf Language = _Language.繁体中文 Then
                     For k = 0 To UBound(ListTxt)
                         ListTxt(k) = Warn_TW_real(k)
                     Next
@@ -1020,12 +1026,12 @@ Partial Public Class Frm_GensState
 
                 ListTxt = New String(63) {}
 
-                If Language = _Language.S202 Then
+                If Language = _Language.简体中文 Then
                     For k = 0 To UBound(ListTxt)
                         ListTxt(k) = Indicate_C_real(k)
                     Next
 
-                ElseIf Language = _Language.TW202 Then
+                ElseIf Language = _Language.繁体中文 Then
                     For k = 0 To UBound(ListTxt)
                         ListTxt(k) = Indicate_TW_real(k)
                     Next

@@ -255,7 +255,7 @@ Public Class Frm_Maintain
         Me.Text = Common_ACC7100.GetDisplayStr(ParaSet_ACC7100.Maintain_name_C, ParaSet_ACC7100.Maintain_name_TW, ParaSet_ACC7100.Maintain_name_E, index)
         Me.CheckBox1.Text = Common_ACC7100.GetDisplayStr(ParaSet_ACC7100.Maintain_name_C, ParaSet_ACC7100.Maintain_name_TW, ParaSet_ACC7100.Maintain_name_E, index)
         Select Case (NorleNix.Common.Language)
-            Case NorleNix.Common._Language.Chinese
+            Case NorleNix.Common._Language.简体中文
                 Me.GroupBox2.Text = "维护设置"
                 Me.GroupBox3.Text = "维护预警设置"
                 Me.CheckBox2.Text = "重置维护时间"
@@ -267,7 +267,7 @@ Public Class Frm_Maintain
 
                 Me.EditConfig_1.CName = "设置值"
                 Me.EditConfig_2.CName = "设置值"
-            Case NorleNix.Common._Language.ChineseTW
+            Case NorleNix.Common._Language.繁体中文
                 Me.GroupBox2.Text = "维护设置"
                 Me.GroupBox3.Text = "维护预警设置"
                 Me.CheckBox2.Text = "重置維護時間"

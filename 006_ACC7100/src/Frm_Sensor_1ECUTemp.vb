@@ -198,7 +198,7 @@ Public Class Frm_Sensor_1ECUTemp
     ''' Any language other than CHN or CHT falls through to English.
     ''' </summary>
     Private Sub Linguister()
-        If Language = _Language.CHN Then
+        If Language = _Language.简体中文 Then
             GroupBox1.Text = "温度传感器设置"
             Label1.Text = "曲线类型"
             Label2.Text = "开路动作"
@@ -230,7 +230,7 @@ Public Class Frm_Sensor_1ECUTemp
             EditConfig_12.CName = "打开"
             EditConfig_13.CName = "关闭"
             EditConfig_14.CName = "最长打开时间"
-        ElseIf Language = _Language.CHT Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox1.Text = "溫度傳感器設置"
             Label1.Text = "曲綫類型"
             Label2.Text = "開路動作"

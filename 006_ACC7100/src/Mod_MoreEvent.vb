@@ -99,7 +99,7 @@ Module Mod_MoreEvent
             ProgressBar.Value = 20
             ' Register 30000 holds the record count and register 30001 the position used for
             ' reordering below.
-            If Not ReadWriteData(ModAddr, ModbusCommon.ModbusType.ModbusSlaver, MoreEventAddr, 2, 0, -1, 100) Then
+            If Not ReadWriteData(ModAddr, ModbusType.ModbusSlaver, MoreEventAddr, 2, 0, -1, 100) Then
                 ReadMoreEventlog_Big = False
                 Exit Function
             End If
@@ -121,11 +121,11 @@ Module Mod_MoreEvent
             For j = 0 To CShort(nLenth - 1)
                 ' The header of record j is at 30002 + 664 * j, e.g. 30666 for j = 1. Past j = 53
                 ' the address exceeds 65535, CUShort throws, and the function returns False.
-                If Not ReadWriteData(ModAddr, ModbusCommon.ModbusType.ModbusSlaver, CUShort(MoreEventAddr + 2 + size * j), 4, 0, -1, 100) Then
+                If Not ReadWriteData(ModAddr, ModbusType.ModbusSlaver, CUShort(MoreEventAddr + 2 + size * j), 4, 0, -1, 100) Then
                     ReadMoreEventlog_Big = False
                     Exit Function
                 End If
-                ProgressBar.Value = 40 + 10 * (j + 1)
+                ProgressBar.Value = 40 + 50 * (j + 1) \ nLenth
                 Dim temp16 As UInt16, H16 As UInt16, L16 As UInt16
                 temp16 = InData(0)
                 ' A high byte of 0 picks the start/stop texts, 1 picks the shutdown texts, and any
@@ -182,7 +182,7 @@ Module Mod_MoreEvent
         Try
             ' Reads all 60 samples (660 registers) of one record in a single request, skipping its
             ' header.
-            If Not ReadWriteData(ModAddr, ModbusCommon.ModbusType.ModbusSlaver, CUShort(startAddr + 4), CUShort(MoreEventSmallNum * 60), 0, 0, 90) Then
+            If Not ReadWriteData(ModAddr, ModbusType.ModbusSlaver, CUShort(startAddr + 4), CUShort(MoreEventSmallNum * 60), 0, 0, 90) Then
                 Return False
             End If
 
@@ -224,11 +224,11 @@ Module Mod_MoreEvent
     Public Function ClearMoreEvent() As Boolean
         ' 0x7530 and 0x7531 are the count and position registers read first by
         ' ReadMoreEventlog_Big.
-        If Not ReadWriteData(0, ModbusCommon.ModbusType.WriteRegister, &H7530, 0, 0, -1, 100) Then
+        If Not ReadWriteData(0, ModbusType.WriteRegister, &H7530, 0, 0, -1, 100) Then
             Return (False)
         End If
 
-        If Not ReadWriteData(0, ModbusCommon.ModbusType.WriteRegister, &H7531, 0, 0, -1, 100) Then
+        If Not ReadWriteData(0, ModbusType.WriteRegister, &H7531, 0, 0, -1, 100) Then
             Return (False)
         End If
 

@@ -62,7 +62,7 @@ Module WorkMain_ACC7100
                 ZK_Info.Restore_BZZK = False
                 ComCmd.WriteLangString = False
                 ProgressBar.Visible = False
-                AlarmType = _AlarmType.elseAlarm
+                AlarmType = _AlarmType.无报警
                 ProgressBar.Visible = False
                 ProgressBar.Value = 0
                 If Com_Err = False Then
@@ -81,7 +81,7 @@ Module WorkMain_ACC7100
 
                 ' WorkNum = 1 sends the next call straight back to case 2 without case 1, so
                 ' queued requests stay pending until a matching device answers.
-                If MonitorName <> "ACC7100" Then
+                If MonitorName <> ModName Then
                     WorkNum = 1
                     Exit Sub
                 End If
@@ -168,17 +168,17 @@ Module WorkMain_ACC7100
                 SetMmonitorName(RealTimeData(65))
                 MonitorVersion = RealTimeData(66)
 
-                If MonitorName <> "ACC7100" Then
+                If MonitorName <> ModName Then
                     WorkNum = 1
                     Exit Sub
                 Else
                     ' When both bits are set, warning takes precedence over shutdown.
                     If BitByteN(BitData(0), 1) = True Then
-                        AlarmType = _AlarmType.warning
+                        AlarmType = _AlarmType.警告报警
                     ElseIf BitByteN(BitData(0), 2) = True Then
-                        AlarmType = _AlarmType.shutdown
+                        AlarmType = _AlarmType.停机报警
                     Else
-                        AlarmType = _AlarmType.elseAlarm
+                        AlarmType = _AlarmType.无报警
                     End If
 
                     If ComCmd.ReadJZData = True Then
@@ -1051,7 +1051,7 @@ Module WorkMain_ACC7100
                     Exit Sub
                 End If
                 '纯铂电阻
-                If (ComCmd.WriteJZData And 65535) = 10 + ACC7100.Addr_Config_Module Or (ComCmd.WriteJZData And 65535) = 11 + ACC7100.Addr_Config_Module Then
+                If (ComCmd.WriteJZData And 65535) = 10 + Mod_Enum_ACC7100.Addr_Config_Module Or (ComCmd.WriteJZData And 65535) = 11 + Mod_Enum_ACC7100.Addr_Config_Module Then
                     Select Case ReadLockPassword()
                         Case 0
                             ComCmd.WriteJZData = 0
@@ -1617,7 +1617,7 @@ Module WorkMain_ACC7100
     Public Function PD_ACC_Ver() As Boolean
         If PD_ZK_NewMethod() Then
             '比较上位机版本与读取到的版本，如果上位机版本大于等于读取到的下位机版本号，就返回True，否则，返回false
-            Dim curVer As New Version(Application.ProductVersion)
+            Dim curVer As New Version(Application.ProductVersion.Split("+"c)(0))
             Dim clientVer As New Version(CUInt(RealTimeData(25) >> 8) & "." & (RealTimeData(25) And &HFF) & "." & CUInt(RealTimeData(26) >> 8) & "." & (RealTimeData(26) And &HFF))
             Dim intRes As Integer = curVer.CompareTo(clientVer)
             If intRes >= 0 Then

@@ -1,4 +1,5 @@
 Imports NorleNix
+Imports NorleNix.Common
 
 Public Class BigConfig
 	Private _Addr As UInteger

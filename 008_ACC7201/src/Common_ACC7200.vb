@@ -620,8 +620,11 @@ L1:
     End Function
 
     Public Function ClearEvent() As Boolean
-        If Not ReadWriteData(ModAddr, &H6, &H2710, 0, 0, -1, 100) Then Return False
-        If Not ReadWriteData(ModAddr, &H6, &H2711, 0, 0, -1, 100) Then Return False
+        ' The fault log page sets ErrorRead for its clear, as for its read.
+        Dim EventStartAddr As UInt16 = If(ErrorRead, 40000, 10000)
+        ErrorRead = False
+        If Not ReadWriteData(ModAddr, &H6, EventStartAddr, 0, 0, -1, 100) Then Return False
+        If Not ReadWriteData(ModAddr, &H6, EventStartAddr + 1, 0, 0, -1, 100) Then Return False
         RaiseEvent Clear_Event()
         Return True
     End Function

@@ -224,7 +224,7 @@ Public Class Frm_Alt
    
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' The curve form receives the 1-based set number, not index.
-        Dim fr As New Frm_PressCurve1
+        Dim fr As New Frm_PressCurve
         fr.Tag = index + 1
         fr.ShowDialog()
         fr.Close()

@@ -13,15 +13,15 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     ''' whichever of them was set when it opened.
     ''' </summary>
     Private Sub Frm_Calibrate_VoltCurrent_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        ReadJZData = False
-        ReadMonitorData = False
+        ComCmd.ReadJZData = False
+        ComCmd.ReadMonitorData = False
 
     End Sub
 
     Private Sub Frm_Calibrate_VoltCurrent_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Set before Timer1 starts so the first tick already reads calibration data.
-        ReadJZData = True
+        ComCmd.ReadJZData = True
         ' Reset on every opening so counting starts over rather than continuing from an earlier
         ' session.
         ReadModdataCount = -1

@@ -159,6 +159,8 @@ Public Class Frm_Error
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If MsgBox(Common_ACC7200.Info(ParaSet_ACC7200.info_Text.清除历史记录提示), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, Common_ACC7200.Info(ParaSet_ACC7200.info_Text.警告)) = MsgBoxResult.Ok Then
             ' This only raises the request flag. The grid is emptied later, through Clear_Event.
+            ' ErrorRead makes ClearEvent clear the fault log (40000) instead of the operation log.
+            Define_ACC7200.ErrorRead = True
             NorleNix.Common.ComCmd.ClrEventLog = True
         End If
 

@@ -1,6 +1,7 @@
 Imports System.Drawing.Printing
 Imports ThoughtWorks.QRCode.Codec
 Imports NorleNix
+Imports NorleNix.Common
 
 Public Class Frm_Event
 

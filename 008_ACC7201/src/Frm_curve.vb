@@ -463,9 +463,9 @@ Public Class Frm_curve
         ' This gives exactly eight point slots, 0 to 7, discarding any earlier points.
         ReDim DisCurve.Points(7)
         Dim i As Byte
-        Dim ConfigSensor As ACC7201.Config_Sensor
+        Dim ConfigSensor As Mod_Enum_ACC7200.Config_Sensor
         Dim strConfigSensor As String
-        Dim ConfigSensorY As ACC7201.Config_Sensor
+        Dim ConfigSensorY As Mod_Enum_ACC7200.Config_Sensor
         Dim strConfigSensorY As String
 
         ' Curve_Type sets the Y unit label: 0 °C, 1 kPa or MPa, 2 ％, 3 mm/s. Button3, the unit
@@ -531,8 +531,8 @@ Public Class Frm_curve
                 ' Enum.Parse throws ArgumentException when the name is not a member of
                 ' Config_Sensor. Each parsed member starts a run of eight consecutive ConfigList
                 ' entries.
-                ConfigSensor = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensor)
-                ConfigSensorY = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensorY)
+                ConfigSensor = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensor)
+                ConfigSensorY = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensorY)
                 For i = 0 To 7
                     ' Point i is read from ConfigList(first member + i); for example, point 3 is
                     ' three entries after the sensor's first X entry.
@@ -589,8 +589,8 @@ Public Class Frm_curve
                     strConfigSensor = "传感器1第1个点X电阻"
                     strConfigSensorY = "传感器1第1个点Y值"
                 End If
-                ConfigSensor = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensor)
-                ConfigSensorY = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensorY)
+                ConfigSensor = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensor)
+                ConfigSensorY = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensorY)
                 For i = 0 To 7
                     DisCurve.Points(i).X = BigConfig_Sensor.ConfigList(0 + ConfigSensor + i).IndataValue
                     ' Only the temperature Y values pass through Cint16 when read.
@@ -642,8 +642,8 @@ Public Class Frm_curve
                     strConfigSensor = "传感器1第1个点X电阻"
                     strConfigSensorY = "传感器1第1个点Y值"
                 End If
-                ConfigSensor = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensor)
-                ConfigSensorY = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensorY)
+                ConfigSensor = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensor)
+                ConfigSensorY = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensorY)
                 For i = 0 To 7
                     DisCurve.Points(i).X = BigConfig_Sensor.ConfigList(0 + ConfigSensor + i).IndataValue
                     DisCurve.Points(i).Y = BigConfig_Sensor.ConfigList(0 + ConfigSensorY + i).IndataValue
@@ -694,8 +694,8 @@ Public Class Frm_curve
                     strConfigSensor = "传感器1第1个点X电阻"
                     strConfigSensorY = "传感器1第1个点Y值"
                 End If
-                ConfigSensor = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensor)
-                ConfigSensorY = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensorY)
+                ConfigSensor = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensor)
+                ConfigSensorY = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensorY)
                 For i = 0 To 7
                     DisCurve.Points(i).X = BigConfig_Sensor.ConfigList(0 + ConfigSensor + i).IndataValue
                     DisCurve.Points(i).Y = BigConfig_Sensor.ConfigList(0 + ConfigSensorY + i).IndataValue
@@ -729,9 +729,9 @@ Public Class Frm_curve
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim i As Byte
-        Dim ConfigSensor As ACC7201.Config_Sensor
+        Dim ConfigSensor As Mod_Enum_ACC7200.Config_Sensor
         Dim strConfigSensor As String
-        Dim ConfigSensorY As ACC7201.Config_Sensor
+        Dim ConfigSensorY As Mod_Enum_ACC7200.Config_Sensor
         Dim strConfigSensorY As String
         Dim dou As Double
         If Curve_Type = 1 Then
@@ -760,8 +760,8 @@ Public Class Frm_curve
                     End If
                 End If
 
-                ConfigSensor = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensor)
-                ConfigSensorY = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensorY)
+                ConfigSensor = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensor)
+                ConfigSensorY = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensorY)
                 For i = 0 To 7
                     If Curve_CommBox.SelectedIndex = 2 Then
                         ' For input selections 2 and 3, X is edited with one decimal and stored in
@@ -805,8 +805,8 @@ Public Class Frm_curve
                     End If
                 End If
 
-                ConfigSensor = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensor)
-                ConfigSensorY = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensorY)
+                ConfigSensor = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensor)
+                ConfigSensorY = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensorY)
                 For i = 0 To 7
                     If Curve_CommBox.SelectedIndex = 2 Then
                         BigConfig_Sensor.ConfigList(0 + ConfigSensor + i).IndataValue = XNums(i).Value * 10
@@ -840,8 +840,8 @@ Public Class Frm_curve
                     End If
                 End If
 
-                ConfigSensor = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensor)
-                ConfigSensorY = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensorY)
+                ConfigSensor = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensor)
+                ConfigSensorY = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensorY)
                 For i = 0 To 7
                     If Curve_CommBox.SelectedIndex = 2 Then
                         BigConfig_Sensor.ConfigList(0 + ConfigSensor + i).IndataValue = XNums(i).Value * 10
@@ -874,8 +874,8 @@ Public Class Frm_curve
                     End If
                 End If
 
-                ConfigSensor = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensor)
-                ConfigSensorY = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensorY)
+                ConfigSensor = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensor)
+                ConfigSensorY = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensorY)
                 For i = 0 To 7
                     If Curve_CommBox.SelectedIndex = 2 Then
                         BigConfig_Sensor.ConfigList(0 + ConfigSensor + i).IndataValue = XNums(i).Value * 10
@@ -911,8 +911,8 @@ Public Class Frm_curve
                     strConfigSensorY = "传感器1第1个点Y值"
                 End If
 
-                ConfigSensor = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensor)
-                ConfigSensorY = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensorY)
+                ConfigSensor = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensor)
+                ConfigSensorY = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensorY)
                 For i = 0 To 7
                     If Curve_CommBox.SelectedIndex = 2 Then
                         BigConfig_Sensor.ConfigList(0 + ConfigSensor + i).IndataValue = XNums(i).Value * 10
@@ -941,8 +941,8 @@ Public Class Frm_curve
                     strConfigSensorY = "传感器1第1个点Y值"
                 End If
 
-                ConfigSensor = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensor)
-                ConfigSensorY = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensorY)
+                ConfigSensor = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensor)
+                ConfigSensorY = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensorY)
                 For i = 0 To 7
                     If Curve_CommBox.SelectedIndex = 2 Then
                         BigConfig_Sensor.ConfigList(0 + ConfigSensor + i).IndataValue = XNums(i).Value * 10
@@ -971,8 +971,8 @@ Public Class Frm_curve
                 strConfigSensorY = "传感器1第1个点Y值"
             End If
 
-            ConfigSensor = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensor)
-            ConfigSensorY = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensorY)
+            ConfigSensor = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensor)
+            ConfigSensorY = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensorY)
             For i = 0 To 7
                 If Curve_CommBox.SelectedIndex = 2 Then
                     BigConfig_Sensor.ConfigList(0 + ConfigSensor + i).IndataValue = XNums(i).Value * 10
@@ -999,8 +999,8 @@ Public Class Frm_curve
                 strConfigSensorY = "传感器1第1个点Y值"
             End If
 
-            ConfigSensor = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensor)
-            ConfigSensorY = [Enum].Parse(GetType(ACC7201.Config_Sensor), strConfigSensorY)
+            ConfigSensor = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensor)
+            ConfigSensorY = [Enum].Parse(GetType(Mod_Enum_ACC7200.Config_Sensor), strConfigSensorY)
             For i = 0 To 7
                 If Curve_CommBox.SelectedIndex = 2 Then
                     BigConfig_Sensor.ConfigList(0 + ConfigSensor + i).IndataValue = XNums(i).Value * 10

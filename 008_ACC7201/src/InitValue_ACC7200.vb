@@ -1,5 +1,4 @@
 Option Explicit On
-Option Strict On
 ''' <summary>
 ''' Factory default register tables, one UInt16 per register word. The arrays are Public module
 ''' fields shared across the program, and SetInitvalue overwrites them in place rather than

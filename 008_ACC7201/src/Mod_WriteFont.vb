@@ -612,7 +612,7 @@ Module Mod_WriteFont
         On Error GoTo cexit
 
         Com_Hold = True
-        If ComStyle = _ComType.USBType Then
+        If ComStyle = _ComType.USB Then
             If FunNum = 10 Then  'USB
                 g = 96                'The number of registers that can be written at one time
             Else
@@ -768,7 +768,7 @@ Module Mod_WriteFont
                 Debug.Print("send------ : " & tmpInData(4) & "-" & tmpInData(5))
 
                 '发送数据
-                If ComStyle = _ComType.USBType Then
+                If ComStyle = _ComType.USB Then
                     If WriteReport(tmpInData) = 0 Then
                         Thread.Sleep(5)
                         If WriteReport(tmpInData) = 0 Then
@@ -795,7 +795,7 @@ Module Mod_WriteFont
                 Tmr_Rxd_Flag = False   'clear timeout reached
                 Tmr_Rxd.Interval = 3000 '新设定接收的时间，单位毫秒
                 Tmr_Rxd.Enabled = True  '启动定时器
-                If ComStyle = _ComType.USBType Then
+                If ComStyle = _ComType.USB Then
                     While Not Tmr_Rxd_Flag
                         If ReadReport(tmpInData) Then Exit While
                         Thread.Sleep(10)
@@ -876,7 +876,6 @@ Module Mod_WriteFont
             DataLeng -= g
             bys = 0
         Loop
-        If FunNum = 9 Or FunNum = 10 Then ReadWriteDataShow = True
 ' ComData_Err always ends up as the opposite of the returned value.
 cexit:
         If ReadWriteDataShow = False Then                                 'check for receive ok

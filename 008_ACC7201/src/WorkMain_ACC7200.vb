@@ -53,7 +53,7 @@ Module WorkMain_ACC7200
                 ComCmd.ClrEventLog = False
                 ReadUnicodeFlag = False
                 ComCmd.WritePicture = False
-                AlarmType = _AlarmType.未定义报警方式
+                AlarmType = _AlarmType.无报警
                 ProgressBar.Visible = False
                 ProgressBar.Value = 0
                 If Com_Err = False Then Com_Refresh = True
@@ -126,11 +126,11 @@ Module WorkMain_ACC7200
                         ' The first test wins, so when both bits are set the alarm is reported as
                         ' 停机.
                         If BitByteN(BitData(0), 1) Then
-                            AlarmType = _AlarmType.停机
+                            AlarmType = _AlarmType.停机报警
                         ElseIf BitByteN(BitData(0), 2) Then
-                            AlarmType = _AlarmType.警告
+                            AlarmType = _AlarmType.警告报警
                         Else
-                            AlarmType = _AlarmType.未定义报警方式
+                            AlarmType = _AlarmType.无报警
                         End If
 
                         '如果是读校准界面，读校准上下位
@@ -455,7 +455,7 @@ Module WorkMain_ACC7200
                                                     End If
 
                                                     If MonitorVersion >= 31 Then
-                                                        If BigConfig_Str.ReadConfig = False Then
+                                                        If BigConfig_Str.ReadConfig = False OrElse BigConfig_GSM.ReadConfig = False OrElse BigConfig_Cloud.ReadConfig = False Then
                                                             WorkNum = 0
                                                             ComCmd.RConfig = False
                                                             ProgressBar.Visible = False
@@ -503,12 +503,12 @@ Module WorkMain_ACC7200
                 result = ReadModulePassword()
                 ' A wrong password only clears the request. WorkNum is left alone, so the cycle
                 ' carries on with case 7.
-                If result = PWMatch.不符合 Then
+                If result = ReadPWResult.通讯失败 Then
                     ComCmd.WConfig = False
                     MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "写配置失败", False)
                     Exit Select
-                ElseIf result = PWMatch.取消 Then
+                ElseIf result = ReadPWResult.密码错误 Then
                     ComCmd.WConfig = False
                     ProgressBar.Visible = False
                     Exit Select
@@ -654,7 +654,7 @@ Module WorkMain_ACC7200
                     End If
                 End If
                 If MonitorVersion >= 31 Then
-                    If BigConfig_Str.ReadModValue() = False Then
+                    If BigConfig_Str.ReadModValue() = False OrElse BigConfig_GSM.ReadModValue() = False OrElse BigConfig_Cloud.ReadModValue() = False Then
                         WorkNum = 0
                         ComCmd.WConfig = False
                         ProgressBar.Visible = False
@@ -778,7 +778,7 @@ Module WorkMain_ACC7200
                     End If
                 End If
                 If MonitorVersion >= 31 Then
-                    If BigConfig_Str.WriteConfig(71, 1) = False Then
+                    If BigConfig_Str.WriteConfig(71, 1) = False OrElse BigConfig_GSM.WriteConfig(71, 1) = False OrElse BigConfig_Cloud.WriteConfig(71, 1) = False Then
                         WorkNum = 0
                         ComCmd.WConfig = False
                         ProgressBar.Visible = False
@@ -866,11 +866,11 @@ Module WorkMain_ACC7200
             Case 8 'Clear
                 If ComCmd.ClrEventLog = False Then Exit Select
                 result = ReadModulePassword()
-                If result = PWMatch.不符合 Then
+                If result = ReadPWResult.通讯失败 Then
                     ComCmd.ClrEventLog = False
                     MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Select
-                ElseIf result = PWMatch.取消 Then
+                ElseIf result = ReadPWResult.密码错误 Then
                     ComCmd.ClrEventLog = False
                     ProgressBar.Visible = False
                     Exit Select
@@ -895,11 +895,11 @@ Module WorkMain_ACC7200
                 ' password.
                 If (ComCmd.WriteJZData And &HFFFF) = Addr_Config_Module + 10 Or (ComCmd.WriteJZData And &HFFFF) = Addr_Config_Module + 11 Then
                     result = ReadLockPassword()
-                    If result = PWMatch.不符合 Then
+                    If result = ReadPWResult.通讯失败 Then
                         ComCmd.WriteJZData = 0
                         MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                         Exit Select
-                    ElseIf result = PWMatch.取消 Then
+                    ElseIf result = ReadPWResult.密码错误 Then
                         ComCmd.WriteJZData = 0
                         ProgressBar.Visible = False
                         Exit Select
@@ -908,11 +908,11 @@ Module WorkMain_ACC7200
                     End If
                 Else
                     result = ReadModulePassword()
-                    If result = PWMatch.不符合 Then
+                    If result = ReadPWResult.通讯失败 Then
                         ComCmd.WriteJZData = 0
                         MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                         Exit Select
-                    ElseIf result = PWMatch.取消 Then
+                    ElseIf result = ReadPWResult.密码错误 Then
                         ComCmd.WriteJZData = 0
                         ProgressBar.Visible = False
                         Exit Select
@@ -1050,10 +1050,10 @@ Module WorkMain_ACC7200
                 ' request. Both show the failure message.
                 ComCmd.ClrMoreEventLog = False
                 result = ReadModulePassword()
-                If result = PWMatch.不符合 Then
+                If result = ReadPWResult.通讯失败 Then
                     MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Select
-                ElseIf result = PWMatch.取消 Then
+                ElseIf result = ReadPWResult.密码错误 Then
                     ProgressBar.Visible = False
 
                     MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))

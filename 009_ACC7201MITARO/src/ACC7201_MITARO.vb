@@ -17,6 +17,8 @@ Public Class ACC7201_MITARO
         ContrMonitorName = ContrConfigName
         '初始化默认值(上位机默认值设置，即新建一个空白配置时，所显示的默认值，可改成设定好的模板文件)
         InitValue_ACC7201_MITARO.SetInitvalue()
+        ' The start-picture dialog that the module page's button opens.
+        PicDefine.warnFrm7200 = New Frm_DownLoadPic7200
         ' FontDic.initDic runs on a separate thread, and nothing here waits for it to finish.
         Dim 线程 = New Threading.Thread(AddressOf FontDic.initDic)
         线程.Start()
@@ -289,6 +291,21 @@ Public Class ACC7201_MITARO
                 Else
                 End If
         End Select
+        ' Pages that TreeViewEvents opens and the branches above add no node for.
+        With TV.Nodes("Config").Nodes
+            .Add("OilDiff", GetLanString(0, {"油分压差设置"}, {"油分壓差設置"}, {"Oil Separator Differential Pressure"}))
+            .Add("AIN8", GetLanString(0, {"扩展AIN8模块"}, {"擴展AIN8模塊"}, {"Expansion AIN8"}))
+            .Add("AIN8-2", GetLanString(0, {"扩展AIN8模块2"}, {"擴展AIN8模塊2"}, {"Expansion AIN8-2"}))
+            .Add("Lock", GetLanString(0, {"锁定设置"}, {"鎖定設置"}, {"Lock"}))
+            .Add("Deadline", GetLanString(0, {"期限设置"}, {"期限設置"}, {"Deadline"}))
+            .Add("OutAirTemp", GetLanString(0, {"出风温度设置"}, {"出風溫度設置"}, {"Outlet Air Temperature"}))
+        End With
+        For k As Integer = 1 To 8
+            TV.Nodes("Config").Nodes("AIN8").Nodes.Add("AIN8_" & k, GetLanString(0, {"AIN8传感器"}, {"AIN8傳感器"}, {"AIN8 Sensor "}) & k)
+            TV.Nodes("Config").Nodes("AIN8-2").Nodes.Add("AIN8_2_" & k, GetLanString(0, {"AIN8-2传感器"}, {"AIN8-2傳感器"}, {"AIN8-2 Sensor "}) & k)
+        Next
+        TV.Nodes("Monitor").Nodes.Add("AIN8Monitor", GetLanString(0, {"AIN8监控"}, {"AIN8監控"}, {"AIN8 Monitor"}))
+        TV.Nodes("Adjust").Nodes.Add("DataAdjust", GetLanString(0, {"数据校准"}, {"數據校準"}, {"Data Calibrate"}))
         ' Setting SelectedNode raises the tree's selection events, so the attached handler runs
         ' for the Config root. Nodes(0) always exists because every branch adds Config first.
         TV.Nodes(0).Expand()
@@ -369,25 +386,34 @@ Public Class ACC7201_MITARO
                 fr = New Frm_Input
             Case ("Output"), ("Relay Outputs")
                 fr = New Frm_Output
-            ' All six period keys open the same page and set no Tag.
+            ' The Tag picks the period (0..5) or the combined pair (0..2).
             Case ("Custom Period 1")
                 fr = New Frm_Out_Delay_User
+                fr.Tag = 0
             Case ("Custom Period 2")
                 fr = New Frm_Out_Delay_User
+                fr.Tag = 1
             Case ("Custom Period 3")
                 fr = New Frm_Out_Delay_User
+                fr.Tag = 2
             Case ("Custom Period 4")
                 fr = New Frm_Out_Delay_User
+                fr.Tag = 3
             Case ("Custom Period 5")
                 fr = New Frm_Out_Delay_User
+                fr.Tag = 4
             Case ("Custom Period 6")
                 fr = New Frm_Out_Delay_User
+                fr.Tag = 5
             Case ("Custom Combined 1-2")
                 fr = New Frm_Out_Relay_Com
+                fr.Tag = 0
             Case ("Custom Combined 3-4")
                 fr = New Frm_Out_Relay_Com
+                fr.Tag = 1
             Case ("Custom Combined 5-6")
                 fr = New Frm_Out_Relay_Com
+                fr.Tag = 2
             ' The Tag is zero-based here, from 0 to 2.
             Case ("Alt1"), ("Alt")
                 fr = New Frm_Alt
@@ -715,6 +741,25 @@ Public Class ACC7201_MITARO
             Next
             writer.WriteEndElement()
 
+            writer.WriteStartElement(BigConfig_GSM.Name)
+            cnt = 0
+            For Each item As Config In Define_ACC7201_MITARO.BigConfig_GSM.ConfigList
+                cnt += 1
+                writer.WriteStartElement("N" & Format(cnt, "0000"))
+                writer.WriteAttributeString("Value", item.IndataValue)
+                writer.WriteEndElement()
+            Next
+            writer.WriteEndElement()
+            writer.WriteStartElement(BigConfig_Cloud.Name)
+            cnt = 0
+            For Each item As Config In Define_ACC7201_MITARO.BigConfig_Cloud.ConfigList
+                cnt += 1
+                writer.WriteStartElement("N" & Format(cnt, "0000"))
+                writer.WriteAttributeString("Value", item.IndataValue)
+                writer.WriteEndElement()
+            Next
+            writer.WriteEndElement()
+
 
             ' Strs sits inside Config, and each label is stored as a Value attribute. Element
             ' names must match the XPath names in LoadFile exactly.
@@ -905,7 +950,7 @@ Public Class ACC7201_MITARO
             ' Each pixel becomes exactly 6 hex characters. For example, &HFF is padded to
             ' "0000FF". Right keeps only the low 6 digits, so any bits above &HFFFFFF are lost. An
             ' empty list writes an empty Value, which LoadFile treats as no picture.
-            For Each a As UInt32 In ListPicDataStr
+            For Each a As UInt32 In PicDefine.ListPicDataStr
                 Dim strTmp As String = Hex(Val(a))
                 strTmp = "000000" & strTmp
                 strTmp = Right(strTmp, 6)
@@ -974,6 +1019,8 @@ Public Class ACC7201_MITARO
             LoadBigConfig(BigConfig_AIN8, xmlDoc)
             LoadBigConfig(BigConfig_Exp, xmlDoc)
             LoadBigConfig(BigConfig_AIN8_2, xmlDoc)
+            LoadBigConfig(BigConfig_GSM, xmlDoc)
+            LoadBigConfig(BigConfig_Cloud, xmlDoc)
             ' Each missing string element throws and is swallowed here. Labels read before it keep
             ' the file's values, and labels after it keep their current values. The rest of the
             ' load still continues, so files lacking the later groups, such as AIN8_2 or the _Str
@@ -1049,7 +1096,7 @@ Public Class ACC7201_MITARO
             ' The picture state is cleared before parsing. A file without a usable PicData
             ' therefore ends with no loaded picture rather than the previous one.
             isLoadPicture7200 = False
-            ListPicDataStr.Clear()
+            PicDefine.ListPicDataStr.Clear()
             i = 0
             Dim xmlval As XmlNode = xmlDoc.SelectSingleNode("//PicData")
             Dim stringBuilder = ""
@@ -1068,7 +1115,7 @@ Public Class ACC7201_MITARO
                 For j As Integer = 0 To 480 * 272 - 1
                     ' "&H" turns the 6 characters into a hex literal for the conversion, e.g.
                     ' "00FF00" becomes &H00FF00 = 65280.
-                    ListPicDataStr.Add(CType("&H" & stringBuilder.Substring(j * 6, 6), UInt32))
+                    PicDefine.ListPicDataStr.Add(CType("&H" & stringBuilder.Substring(j * 6, 6), UInt32))
                 Next
                 Dim bitmap1 As Bitmap = New System.Drawing.Bitmap(480, 272)
                 Dim color1 As Color
@@ -1077,7 +1124,7 @@ Public Class ACC7201_MITARO
                         ' Shifts bind tighter than And, so each channel is (value >> n) And &HFF.
                         ' For &H12AB34 this gives R = &H12 = 18, G = &HAB = 171 and B = &H34 = 52,
                         ' with alpha 255.
-                        color1 = Color.FromArgb(ListPicDataStr(y * 480 + x) >> 16 And &HFF, ListPicDataStr(y * 480 + x) >> 8 And &HFF, ListPicDataStr(y * 480 + x) And &HFF)
+                        color1 = Color.FromArgb(PicDefine.ListPicDataStr(y * 480 + x) >> 16 And &HFF, PicDefine.ListPicDataStr(y * 480 + x) >> 8 And &HFF, PicDefine.ListPicDataStr(y * 480 + x) And &HFF)
                         bitmap1.SetPixel(x, y, color1)
                         ' PicData4300 is indexed row first, then column. It receives the 16-bit
                         ' RGB565 form of the same pixel that goes into the bitmap.

@@ -1,7 +1,7 @@
 Imports NorleNix.Language
 Imports NorleNix.Common
 Imports NorleNix.My.Resources
-Imports ACC7201_MITARO.Mod_Enum_ACC7201_MITARO
+Imports ACC7201.Mod_Enum_ACC7200
 Imports ACC7201_MITARO.Define_ACC7201_MITARO
 Imports ACC7201_MITARO.Common_ACC7201_MITARO
 Public Class Frm_AIN8monitor

@@ -487,7 +487,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
 
             ' The base 10 is the same group offset the factor was read from (JZSJData(10 + n)).
             ' Setting WriteJZData comes last, so a rejected value is never queued.
-            ComCmd.WriteJZData = 10 + CompanyJZAddr + num
+            ComCmd.WriteJZData = 10 + Mod_Enum_ACC7201_MITARO.CompanyJZAddr + num
         ElseIf RSensorType.Sensor(num) = 2 Then
             If num >= 3 Then
                 If RealTimeData(66) >= 20 Then
@@ -505,7 +505,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             End If
 
             ' The base 20 matches the type-2 factor group JZSJData(20 + n).
-            ComCmd.WriteJZData = 20 + CompanyJZAddr + num
+            ComCmd.WriteJZData = 20 + Mod_Enum_ACC7201_MITARO.CompanyJZAddr + num
         Else
             ' Offset mode: new offset = target*10 - reading + old offset. Example: target 50.0,
             ' reading 495, old offset 3 gives 500 - 495 + 3 = 8.
@@ -518,7 +518,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
 
             ' The base 0 matches the plain group JZSJData(n) used for sensors that are neither
             ' type 1 nor type 2.
-            ComCmd.WriteJZData = 0 + CompanyJZAddr + num
+            ComCmd.WriteJZData = 0 + Mod_Enum_ACC7201_MITARO.CompanyJZAddr + num
         End If
 
 

@@ -337,7 +337,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             ' Queuing happens even when some entries were rejected. Those slots go out as 65535.
             ' The nonzero value set here is what makes later presses return early until
             ' WriteJZData is cleared.
-            ComCmd.WriteJZData = 0 + CompanyJZAddr
+            ComCmd.WriteJZData = 0 + Mod_Enum_ACC7201_MITARO.CompanyJZAddr
 
         Catch ex As Exception
             ' Any failure leaves nothing queued. Icons already set stay on screen, and JZDataBuf

@@ -9,7 +9,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     Private Sub Btn_Init_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Init_1.Click
         ' A nonzero WriteJZData means a write is already queued, so the click is ignored until it
         ' is zero again.
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
 
         ' Slots 0-9, 10-19 and 20-29 each hold one entry per sensor, chosen by sensor type; slots
         ' 8, 9, 18, 19, 28 and 29 always stay 65535.
@@ -30,11 +30,11 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         Next
 
         ErrorProvider1.Clear()
-        WriteJZData = CompanyJZAddr + E7201_Form_Name.电压电流传感器
+        ComCmd.WriteJZData = Mod_Enum_ACC7201_MITARO.CompanyJZAddr + Mod_Enum_ACC7201_MITARO.E7201_Form_Name.电压电流传感器
     End Sub
 
     Private Sub Btn_21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_21.Click
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
 
         ReDim JZDataBuf(0)
         Try
@@ -58,7 +58,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             End If
         End Try
 
-        WriteJZData = CompanyJZAddr + E7201_Form_Name.油位自发
+        ComCmd.WriteJZData = Mod_Enum_ACC7201_MITARO.CompanyJZAddr + Mod_Enum_ACC7201_MITARO.E7201_Form_Name.油位自发
         ErrorProvider1.SetError(NumericUpDown21, "")
     End Sub
 #End Region
@@ -66,7 +66,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
 #Region "水自发  即在油位传感器选2，84下测自发"
 
     Private Sub Btn_23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_23.Click
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
 
 
         ReDim JZDataBuf(0)
@@ -85,7 +85,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             End If
         End Try
 
-        WriteJZData = CompanyJZAddr + E7201_Form_Name.水位自发
+        ComCmd.WriteJZData = Mod_Enum_ACC7201_MITARO.CompanyJZAddr + Mod_Enum_ACC7201_MITARO.E7201_Form_Name.水位自发
         ErrorProvider1.SetError(NumericUpDown23, "")
     End Sub
 
@@ -94,7 +94,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     ''' and its box shows an error icon, while the other slot is still sent.
     ''' </summary>
     Private Sub Btn_All_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_All_2.Click
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
         Try
             ReDim JZDataBuf(1)
 
@@ -128,7 +128,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             End If
             ' Both values go to the oil address as two consecutive entries. If anything above
             ' throws, the outer Catch leaves WriteJZData unchanged and nothing is queued.
-            WriteJZData = CompanyJZAddr + E7201_Form_Name.油位自发
+            ComCmd.WriteJZData = Mod_Enum_ACC7201_MITARO.CompanyJZAddr + Mod_Enum_ACC7201_MITARO.E7201_Form_Name.油位自发
         Catch ex As Exception
 
         End Try
@@ -136,7 +136,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     End Sub
 
     Private Sub Btn_Init_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Init_2.Click
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
 
         ReDim JZDataBuf(1)
         ' Both slots get 1000, the same value the sensor preset writes for a configured input.
@@ -144,7 +144,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         JZDataBuf(1) = 1000
 
         ErrorProvider1.Clear()
-        WriteJZData = CompanyJZAddr + E7201_Form_Name.油位自发
+        ComCmd.WriteJZData = Mod_Enum_ACC7201_MITARO.CompanyJZAddr + Mod_Enum_ACC7201_MITARO.E7201_Form_Name.油位自发
     End Sub
 #End Region
 
@@ -153,18 +153,18 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     '蓄电池类型
 
     Private Sub Btn_31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_31.Click
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
 
         ReDim JZDataBuf(0)
         ' The combo index is sent as is, so the item order must match the device's numbering. With
         ' nothing selected this is -1.
         JZDataBuf(0) = Cbo_31.SelectedIndex
 
-        WriteJZData = CompanyJZAddr + E7201_Form_Name.蓄电池类型
+        ComCmd.WriteJZData = Mod_Enum_ACC7201_MITARO.CompanyJZAddr + Mod_Enum_ACC7201_MITARO.E7201_Form_Name.蓄电池类型
     End Sub
 
     Private Sub Btn_32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_32.Click
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
 
         ReDim JZDataBuf(2)
         ' Only the last two digits of the year are kept. A year ending in 05 becomes "05", which
@@ -173,7 +173,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         JZDataBuf(1) = Dtp_31.Value.Month
         JZDataBuf(2) = Dtp_31.Value.Day
 
-        WriteJZData = CompanyJZAddr + E7201_Form_Name.出厂日期
+        ComCmd.WriteJZData = Mod_Enum_ACC7201_MITARO.CompanyJZAddr + Mod_Enum_ACC7201_MITARO.E7201_Form_Name.出厂日期
     End Sub
 #End Region
 
@@ -217,11 +217,11 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     ''' with type 0. Btn_Init_1 picks the buffer slot from this type.
     ''' </summary>
     Private Sub Config1SensorInitValue()
-        If BigConfig_Sensor.ConfigList(E7201_Config_Name.PB1输入量配置).ModValue = 2 Then
+        If BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB1输入量配置).ModValue = 2 Then
             NumericUpDown14.Value = 12
             RSensorType.Sensor(3) = 1
             SetNumerPoint(NumericUpDown14)
-        ElseIf BigConfig_Sensor.ConfigList(E7201_Config_Name.PB1输入量配置).ModValue = 3 Then
+        ElseIf BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB1输入量配置).ModValue = 3 Then
             NumericUpDown14.Value = 5
             RSensorType.Sensor(3) = 2
             SetNumerPoint(NumericUpDown14)
@@ -231,11 +231,11 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         End If
     End Sub
     Private Sub Config2SensorInitValue()
-        If BigConfig_Sensor.ConfigList(E7201_Config_Name.PB2输入量配置).ModValue = 2 Then
+        If BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB2输入量配置).ModValue = 2 Then
             NumericUpDown15.Value = 12
             RSensorType.Sensor(4) = 1
             SetNumerPoint(NumericUpDown15)
-        ElseIf BigConfig_Sensor.ConfigList(E7201_Config_Name.PB2输入量配置).ModValue = 3 Then
+        ElseIf BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB2输入量配置).ModValue = 3 Then
             NumericUpDown15.Value = 5
             RSensorType.Sensor(4) = 2
             SetNumerPoint(NumericUpDown15)
@@ -246,11 +246,11 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     End Sub
 
     Private Sub Config3SensorInitValue()
-        If BigConfig_Sensor.ConfigList(E7201_Config_Name.PB3输入量配置).ModValue = 2 Then
+        If BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB3输入量配置).ModValue = 2 Then
             NumericUpDown16.Value = 12
             RSensorType.Sensor(5) = 1
             SetNumerPoint(NumericUpDown16)
-        ElseIf BigConfig_Sensor.ConfigList(E7201_Config_Name.PB3输入量配置).ModValue = 3 Then
+        ElseIf BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB3输入量配置).ModValue = 3 Then
             NumericUpDown16.Value = 5
             RSensorType.Sensor(5) = 2
             SetNumerPoint(NumericUpDown16)
@@ -263,11 +263,11 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     End Sub
 
     Private Sub Config4SensorInitValue()
-        If BigConfig_Sensor.ConfigList(E7201_Config_Name.PB4输入量配置).ModValue = 2 Then
+        If BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB4输入量配置).ModValue = 2 Then
             NumericUpDown17.Value = 12
             RSensorType.Sensor(6) = 1
             SetNumerPoint(NumericUpDown17)
-        ElseIf BigConfig_Sensor.ConfigList(E7201_Config_Name.PB4输入量配置).ModValue = 3 Then
+        ElseIf BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB4输入量配置).ModValue = 3 Then
             NumericUpDown17.Value = 5
             RSensorType.Sensor(6) = 2
             SetNumerPoint(NumericUpDown17)
@@ -280,11 +280,11 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     End Sub
 
     Private Sub Config5SensorInitValue()
-        If BigConfig_Sensor.ConfigList(E7201_Config_Name.PB5输入量配置).ModValue = 2 Then
+        If BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB5输入量配置).ModValue = 2 Then
             NumericUpDown18.Value = 12
             RSensorType.Sensor(7) = 1
             SetNumerPoint(NumericUpDown18)
-        ElseIf BigConfig_Sensor.ConfigList(E7201_Config_Name.PB5输入量配置).ModValue = 3 Then
+        ElseIf BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB5输入量配置).ModValue = 3 Then
             NumericUpDown18.Value = 5
             RSensorType.Sensor(7) = 2
             SetNumerPoint(NumericUpDown18)
@@ -320,10 +320,10 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     ''' anything else type 0.
     ''' </summary>
     Private Sub Config1SensorCurrentValue()
-        If BigConfig_Sensor.ConfigList(E7201_Config_Name.PB1输入量配置).ModValue = 2 Then
+        If BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB1输入量配置).ModValue = 2 Then
             RCurrentSensorType.Sensor(3) = 1
             SetNumerPoint(NumericUpDown14)
-        ElseIf BigConfig_Sensor.ConfigList(E7201_Config_Name.PB1输入量配置).ModValue = 3 Then
+        ElseIf BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB1输入量配置).ModValue = 3 Then
             RCurrentSensorType.Sensor(3) = 2
             SetNumerPoint(NumericUpDown14)
         Else
@@ -333,10 +333,10 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         End If
     End Sub
     Private Sub Config2SensorCurrentValue()
-        If BigConfig_Sensor.ConfigList(E7201_Config_Name.PB2输入量配置).ModValue = 2 Then
+        If BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB2输入量配置).ModValue = 2 Then
             RCurrentSensorType.Sensor(4) = 1
             SetNumerPoint(NumericUpDown15)
-        ElseIf BigConfig_Sensor.ConfigList(E7201_Config_Name.PB2输入量配置).ModValue = 3 Then
+        ElseIf BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB2输入量配置).ModValue = 3 Then
             RCurrentSensorType.Sensor(4) = 2
             SetNumerPoint(NumericUpDown15)
         Else
@@ -347,10 +347,10 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     End Sub
 
     Private Sub Config3SensorCurrentValue()
-        If BigConfig_Sensor.ConfigList(E7201_Config_Name.PB3输入量配置).ModValue = 2 Then
+        If BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB3输入量配置).ModValue = 2 Then
             RCurrentSensorType.Sensor(5) = 1
             SetNumerPoint(NumericUpDown16)
-        ElseIf BigConfig_Sensor.ConfigList(E7201_Config_Name.PB3输入量配置).ModValue = 3 Then
+        ElseIf BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB3输入量配置).ModValue = 3 Then
             RCurrentSensorType.Sensor(5) = 2
             SetNumerPoint(NumericUpDown16)
         Else
@@ -360,10 +360,10 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         End If
     End Sub
     Private Sub Config4SensorCurrentValue()
-        If BigConfig_Sensor.ConfigList(E7201_Config_Name.PB4输入量配置).ModValue = 2 Then
+        If BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB4输入量配置).ModValue = 2 Then
             RCurrentSensorType.Sensor(6) = 1
             SetNumerPoint(NumericUpDown17)
-        ElseIf BigConfig_Sensor.ConfigList(E7201_Config_Name.PB4输入量配置).ModValue = 3 Then
+        ElseIf BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB4输入量配置).ModValue = 3 Then
             RCurrentSensorType.Sensor(6) = 2
             SetNumerPoint(NumericUpDown17)
         Else
@@ -374,10 +374,10 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     End Sub
 
     Private Sub Config5SensorCurrentValue()
-        If BigConfig_Sensor.ConfigList(E7201_Config_Name.PB5输入量配置).ModValue = 2 Then
+        If BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB5输入量配置).ModValue = 2 Then
             RCurrentSensorType.Sensor(7) = 1
             SetNumerPoint(NumericUpDown18)
-        ElseIf BigConfig_Sensor.ConfigList(E7201_Config_Name.PB5输入量配置).ModValue = 3 Then
+        ElseIf BigConfig_Sensor.ConfigList(Mod_Enum_ACC7201_MITARO.E7201_Config_Name.PB5输入量配置).ModValue = 3 Then
             RCurrentSensorType.Sensor(7) = 2
             SetNumerPoint(NumericUpDown18)
         Else

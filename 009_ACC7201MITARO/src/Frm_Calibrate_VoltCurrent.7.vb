@@ -305,7 +305,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         ' marks the write as pending. Keep that order in every handler. The eight type handlers
         ' use config indices 89, 133, 177, 221, 265, 309, 353 and 397, each 44 above the last. The
         ' same index also selects the fallback InitValue.
-        Common.ComCmd.WriteJZData = 89 + Addr_Config_Sensor
+        Common.ComCmd.WriteJZData = 89 + Mod_Enum_ACC7201_MITARO.Addr_Config_Sensor
 
     End Sub
 
@@ -325,7 +325,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         Else
             JZDataBuf(0) = BigConfig_Sensor.ConfigList(133).InitValue
         End If
-        Common.ComCmd.WriteJZData = 133 + Addr_Config_Sensor
+        Common.ComCmd.WriteJZData = 133 + Mod_Enum_ACC7201_MITARO.Addr_Config_Sensor
 
     End Sub
 
@@ -343,7 +343,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         Else
             JZDataBuf(0) = BigConfig_Sensor.ConfigList(177).InitValue
         End If
-        Common.ComCmd.WriteJZData = 177 + Addr_Config_Sensor
+        Common.ComCmd.WriteJZData = 177 + Mod_Enum_ACC7201_MITARO.Addr_Config_Sensor
 
     End Sub
 
@@ -360,7 +360,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         Else
             JZDataBuf(0) = BigConfig_Sensor.ConfigList(221).InitValue
         End If
-        Common.ComCmd.WriteJZData = 221 + Addr_Config_Sensor
+        Common.ComCmd.WriteJZData = 221 + Mod_Enum_ACC7201_MITARO.Addr_Config_Sensor
 
     End Sub
 
@@ -377,7 +377,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         Else
             JZDataBuf(0) = BigConfig_Sensor.ConfigList(265).InitValue
         End If
-        Common.ComCmd.WriteJZData = 265 + Addr_Config_Sensor
+        Common.ComCmd.WriteJZData = 265 + Mod_Enum_ACC7201_MITARO.Addr_Config_Sensor
 
     End Sub
 
@@ -398,7 +398,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         Else
             JZDataBuf(0) = BigConfig_Sensor.ConfigList(309).InitValue
         End If
-        Common.ComCmd.WriteJZData = 309 + Addr_Config_Sensor
+        Common.ComCmd.WriteJZData = 309 + Mod_Enum_ACC7201_MITARO.Addr_Config_Sensor
 
     End Sub
 
@@ -419,7 +419,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         Else
             JZDataBuf(0) = BigConfig_Sensor.ConfigList(353).InitValue
         End If
-        Common.ComCmd.WriteJZData = 353 + Addr_Config_Sensor
+        Common.ComCmd.WriteJZData = 353 + Mod_Enum_ACC7201_MITARO.Addr_Config_Sensor
 
     End Sub
 
@@ -440,7 +440,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         Else
             JZDataBuf(0) = BigConfig_Sensor.ConfigList(397).InitValue
         End If
-        Common.ComCmd.WriteJZData = 397 + Addr_Config_Sensor
+        Common.ComCmd.WriteJZData = 397 + Mod_Enum_ACC7201_MITARO.Addr_Config_Sensor
 
     End Sub
 
@@ -579,7 +579,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         ' Any error icons that ErrorProvider1 shows on this form are removed before the new write
         ' is marked pending.
         ErrorProvider1.Clear()
-        Common.ComCmd.WriteJZData = JZGPSON + CompanyJZAddr
+        Common.ComCmd.WriteJZData = Mod_Enum_ACC7201_MITARO.JZGPSON + Mod_Enum_ACC7201_MITARO.CompanyJZAddr
     End Sub
 
     Private Sub Btn_62_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_62.Click
@@ -590,7 +590,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         JZDataBuf(0) = NumericUpDown1.Value
 
         ErrorProvider1.Clear()
-        Common.ComCmd.WriteJZData = JZGPSTIME + CompanyJZAddr
+        Common.ComCmd.WriteJZData = Mod_Enum_ACC7201_MITARO.JZGPSTIME + Mod_Enum_ACC7201_MITARO.CompanyJZAddr
     End Sub
 
     ''' <summary>
@@ -615,7 +615,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         ' pending.
         JZFFFFEnable = True
 
-        Common.ComCmd.WriteJZData = JZYSZGH + JianKongAddr
+        Common.ComCmd.WriteJZData = Mod_Enum_ACC7201_MITARO.JZYSZGH + Mod_Enum_ACC7201_MITARO.JianKongAddr
     End Sub
 
 

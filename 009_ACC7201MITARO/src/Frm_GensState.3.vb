@@ -1,4 +1,5 @@
 Imports NorleNix
+Imports NorleNix.Common
 Partial Public Class Frm_GensState
     Inherits System.Windows.Forms.Form
 

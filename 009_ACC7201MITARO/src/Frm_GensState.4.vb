@@ -8,7 +8,7 @@ Imports System.Windows.Forms
 Partial Public Class Frm_GensState
     Inherits System.Windows.Forms.Form
 
-    Private Function GetInputString(ByVal Index As Config_Input, ByVal MonitorStr As String, ByVal ID As Byte) As String
+    Private Function GetInputString(ByVal Index As Mod_Enum_ACC7201_MITARO.Config_Input, ByVal MonitorStr As String, ByVal ID As Byte) As String
 
         Dim ConfigStr As String
         ' Any language other than Language_C or Language_TW falls back to the _E table.
@@ -34,7 +34,7 @@ Partial Public Class Frm_GensState
 
     End Function
 
-    Private Function GetOutputString(ByVal Index As Config_Output, ByVal ID As Byte) As String
+    Private Function GetOutputString(ByVal Index As Mod_Enum_ACC7201_MITARO.Config_Output, ByVal ID As Byte) As String
         Dim ConfigStr As String
         If Language = _Language.简体中文 Then
             ConfigStr = Output_C(BigConfig_Output.ConfigList(Index).ModValue)
@@ -48,7 +48,7 @@ Partial Public Class Frm_GensState
         Return ConfigStr
     End Function
 
-    Private Sub RemoteOutput(ByVal Index As Config_Output, ByVal btn1 As Button, ByVal btn2 As Button)
+    Private Sub RemoteOutput(ByVal Index As Mod_Enum_ACC7201_MITARO.Config_Output, ByVal btn1 As Button, ByVal btn2 As Button)
         ' Function 24 shows both remote-output buttons; every other function hides them.
         If BigConfig_Output.ConfigList(Index).ModValue = 24 Then
             btn1.Visible = True
@@ -60,7 +60,7 @@ Partial Public Class Frm_GensState
     End Sub
 
 
-    Private Sub ReadConfigSensor(ByVal SensorType As Config_Sensor, ByVal CurveType As Config_Sensor, ByVal CurveUnit As Config_Sensor, ByVal SensorValue As JianKong, ByVal LblC As Label, ByVal LblV As Label, Optional ByVal FuelFlag As Boolean = False)
+    Private Sub ReadConfigSensor(ByVal SensorType As Mod_Enum_ACC7201_MITARO.Config_Sensor, ByVal CurveType As Mod_Enum_ACC7201_MITARO.Config_Sensor, ByVal CurveUnit As Mod_Enum_ACC7201_MITARO.Config_Sensor, ByVal SensorValue As Mod_Enum_ACC7201_MITARO.JianKong, ByVal LblC As Label, ByVal LblV As Label, Optional ByVal FuelFlag As Boolean = False)
         ' A sensor type or curve of 0 leaves the row disabled with dashes. FlexibleFlowUnit is
         ' changed only for type 4 with unit 0 or 1; otherwise it keeps its previous value.
         If BigConfig_Sensor.ConfigList(SensorType).ModValue = 0 Or BigConfig_Sensor.ConfigList(CurveType).ModValue = 0 Then

@@ -1,6 +1,7 @@
 Imports System.Windows.Forms
 Imports System.IO
 Imports NorleNix
+Imports NorleNix.Common
 
 Module RWWords_ACC7201_MITARO
     Public Sub Get_Config_string(Optional fromIndata As Boolean = False)
@@ -560,7 +561,7 @@ Module RWWords_ACC7201_MITARO
         ' with Success still False.
         On Error GoTo WaitRecvExit ' 发生错误时执行
         Com_Hold = True
-        If ComStyle = Common._ComType.Software Then
+        If ComStyle = Common._ComType.USB Then
             ' Frame size is in hex digits: 104 digits (52 bytes) over USB and 52 digits (26 bytes)
             ' over serial.
             OneFrame = 104
@@ -573,7 +574,7 @@ Module RWWords_ACC7201_MITARO
             perFrameProgressLen = IIf(DataLeng <= OneFrame, 1, Math.Ceiling(DataLeng / OneFrame))
         End If
         While True
-            If ComStyle = Common._ComType.Software Then
+            If ComStyle = Common._ComType.USB Then
                 ' Over USB the address byte carries a rolling sequence number from 1 to 255; 0 is
                 ' skipped when it wraps.
                 If YzCode = 255 Then YzCode = 0
@@ -642,7 +643,7 @@ Module RWWords_ACC7201_MITARO
             End If
             NorleNix.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu" & IIf(USB_Com, "USB", "COM") & "发送数据" & vbTab & ByteArray2HexString(Buffer1), False)
 
-            If ComStyle = Common._ComType.Software Then
+            If ComStyle = Common._ComType.USB Then
                 If USB_HID_ACC7201_MITARO.WriteReport(Buffer1) = 0 Then
                     NorleNix.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKuUSB发送数据失败", False)
                     GoTo WaitRecvExit
@@ -661,7 +662,7 @@ Module RWWords_ACC7201_MITARO
                 ReDim Buffer1(6 + sendLength + 1 + 1)
                 ReDim Buffer1(8)
             End If
-            If ComStyle = Common._ComType.Software Then
+            If ComStyle = Common._ComType.USB Then
                 Tmr_Rxd_Flag = False
                 Tmr_Rxd.Interval = 300
                 Tmr_Rxd.Enabled = True

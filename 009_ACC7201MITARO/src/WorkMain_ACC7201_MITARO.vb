@@ -58,7 +58,7 @@ Module WorkMain_ACC7201_MITARO
                 Common.ComCmd.ClrEventLog = False
                 ReadUnicodeFlag = False
                 Common.ComCmd.WritePicture = False
-                Common.AlarmType = _AlarmType.Alarm_Default
+                Common.AlarmType = _AlarmType.无报警
                 Common.ProgressBar.Visible = False
                 Common.ProgressBar.Value = 0
 
@@ -143,11 +143,11 @@ Module WorkMain_ACC7201_MITARO
                 ' The test for BitByteN(BitData(0), 1) comes first, so Alarm_Mid wins when both
                 ' tested bits are set.
                 If (Common.BitByteN(Define_ACC7201_MITARO.BitData(0), 1)) Then
-                    Common.AlarmType = _AlarmType.Alarm_Mid
+                    Common.AlarmType = _AlarmType.停机报警
                 ElseIf (Common.BitByteN(Define_ACC7201_MITARO.BitData(0), 2)) Then
-                    Common.AlarmType = _AlarmType.Alarm_High
+                    Common.AlarmType = _AlarmType.警告报警
                 Else
-                    Common.AlarmType = _AlarmType.Alarm_Default
+                    Common.AlarmType = _AlarmType.无报警
                 End If
                 ' The calibration page needs these values refreshed while ReadJZData is set.
                 If Common.ComCmd.ReadJZData Then
@@ -489,7 +489,7 @@ Module WorkMain_ACC7201_MITARO
                     End If
                 End If
                 If Common.MonitorVersion >= 31 Then '#Str
-                    If Not BigConfig_Str.ReadConfig() Then
+                    If Not BigConfig_Str.ReadConfig() OrElse Not BigConfig_GSM.ReadConfig() OrElse Not BigConfig_Cloud.ReadConfig() Then
                         Define_ACC7201_MITARO.WorkNum = 0
                         Common.ComCmd.RConfig = False
                         Common.ProgressBar.Visible = False
@@ -535,16 +535,16 @@ Module WorkMain_ACC7201_MITARO
                 ' resets the machine, and in both cases nothing is written. Any other result goes
                 ' on to write.
                 Select Case ReadModulepassword()
-                    Case Common_ACC7201_MITARO.ReadPWResult.ErrPassword
+                    Case Common_ACC7201_MITARO.ReadPWResult.通讯失败
                         Common.ComCmd.WConfig = False
                         MsgBox(Common_ACC7201_MITARO.Info(info_Text.写入数据失败), MsgBoxStyle.Information, Common_ACC7201_MITARO.Info(info_Text.提示))
                         Common.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "写配置失败", False)
                         Exit Sub
-                    Case Common_ACC7201_MITARO.ReadPWResult.PasswordDisable
+                    Case Common_ACC7201_MITARO.ReadPWResult.密码错误
                         Common.ComCmd.WConfig = False
                         Common.ProgressBar.Visible = False
                         Exit Sub
-                    Case Common_ACC7201_MITARO.ReadPWResult.PasswordOk
+                    Case Common_ACC7201_MITARO.ReadPWResult.密码正确
                     Case Else
                 End Select
 
@@ -693,7 +693,7 @@ Module WorkMain_ACC7201_MITARO
                     End If
                 End If
                 If Common.MonitorVersion >= 31 Then '#Str
-                    If Not BigConfig_Str.ReadModValue() Then
+                    If Not BigConfig_Str.ReadModValue() OrElse Not BigConfig_GSM.ReadModValue() OrElse Not BigConfig_Cloud.ReadModValue() Then
                         Define_ACC7201_MITARO.WorkNum = 0
                         Common.ComCmd.WConfig = False
                         Common.ProgressBar.Visible = False
@@ -816,7 +816,7 @@ Module WorkMain_ACC7201_MITARO
                     End If
                 End If
                 If Common.MonitorVersion >= 31 Then '#Str
-                    If Not BigConfig_Str.WriteConfig(71, 1) Then
+                    If Not BigConfig_Str.WriteConfig(71, 1) OrElse Not BigConfig_GSM.WriteConfig(71, 1) OrElse Not BigConfig_Cloud.WriteConfig(71, 1) Then
                         Define_ACC7201_MITARO.WorkNum = 0
                         Common.ComCmd.WConfig = False
                         Common.ProgressBar.Visible = False
@@ -922,15 +922,15 @@ Module WorkMain_ACC7201_MITARO
                 ' Same password handling as the config write: ErrPassword reports a failure, and
                 ' PasswordDisable cancels silently.
                 Select Case ReadModulepassword()
-                    Case Common_ACC7201_MITARO.ReadPWResult.ErrPassword
+                    Case Common_ACC7201_MITARO.ReadPWResult.通讯失败
                         Common.ComCmd.ClrEventLog = False
                         MsgBox(Common_ACC7201_MITARO.Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Common_ACC7201_MITARO.Info(info_Text.提示))
                         Exit Sub
-                    Case Common_ACC7201_MITARO.ReadPWResult.PasswordDisable
+                    Case Common_ACC7201_MITARO.ReadPWResult.密码错误
                         Common.ComCmd.ClrEventLog = False
                         Common.ProgressBar.Visible = False
                         Exit Sub
-                    Case Common_ACC7201_MITARO.ReadPWResult.PasswordOk
+                    Case Common_ACC7201_MITARO.ReadPWResult.密码正确
                     Case Else
                 End Select
                 ' A failed clear is reported but does not reset the machine.
@@ -952,28 +952,28 @@ Module WorkMain_ACC7201_MITARO
                 ' password.
                 If (Common.ComCmd.WriteJZData And &HFFFF) = Mod_Enum_ACC7201_MITARO.Addr_Config_Module + 10 Or (Common.ComCmd.WriteJZData And &HFFFF) = Mod_Enum_ACC7201_MITARO.Addr_Config_Module + 11 Then
                     Select Case ReadLockPassword()
-                        Case Common_ACC7201_MITARO.ReadPWResult.ErrPassword
+                        Case Common_ACC7201_MITARO.ReadPWResult.通讯失败
                             Common.ComCmd.WriteJZData = 0
                             MsgBox(Common_ACC7201_MITARO.Info(info_Text.写入数据失败), MsgBoxStyle.Information, Common_ACC7201_MITARO.Info(info_Text.提示))
                             Exit Sub
-                        Case Common_ACC7201_MITARO.ReadPWResult.PasswordDisable
+                        Case Common_ACC7201_MITARO.ReadPWResult.密码错误
                             Common.ComCmd.WriteJZData = 0
                             Common.ProgressBar.Visible = False
                             Exit Sub
-                        Case Common_ACC7201_MITARO.ReadPWResult.PasswordOk
+                        Case Common_ACC7201_MITARO.ReadPWResult.密码正确
                         Case Else
                     End Select
                 Else
                     Select Case ReadModulepassword()
-                        Case Common_ACC7201_MITARO.ReadPWResult.ErrPassword
+                        Case Common_ACC7201_MITARO.ReadPWResult.通讯失败
                             Common.ComCmd.WriteJZData = 0
                             MsgBox(Common_ACC7201_MITARO.Info(info_Text.写入数据失败), MsgBoxStyle.Information, Common_ACC7201_MITARO.Info(info_Text.提示))
                             Exit Sub
-                        Case Common_ACC7201_MITARO.ReadPWResult.PasswordDisable
+                        Case Common_ACC7201_MITARO.ReadPWResult.密码错误
                             Common.ComCmd.WriteJZData = 0
                             Common.ProgressBar.Visible = False
                             Exit Sub
-                        Case Common_ACC7201_MITARO.ReadPWResult.PasswordOk
+                        Case Common_ACC7201_MITARO.ReadPWResult.密码正确
                         Case Else
                     End Select
                 End If
@@ -1134,16 +1134,16 @@ Module WorkMain_ACC7201_MITARO
                 ' the request.
                 Common.ComCmd.ClrMoreEventLog = False
                 Select Case ReadModulepassword()
-                    Case Common_ACC7201_MITARO.ReadPWResult.ErrPassword
+                    Case Common_ACC7201_MITARO.ReadPWResult.通讯失败
                         MsgBox(Common_ACC7201_MITARO.Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Common_ACC7201_MITARO.Info(info_Text.提示))
                         Exit Sub
-                    Case Common_ACC7201_MITARO.ReadPWResult.PasswordDisable
+                    Case Common_ACC7201_MITARO.ReadPWResult.密码错误
                         ' Unlike the event-log clear in case 8, a disabled password here still
                         ' shows the failure message.
                         Common.ProgressBar.Visible = False
                         MsgBox(Common_ACC7201_MITARO.Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Common_ACC7201_MITARO.Info(info_Text.提示))
                         Exit Sub
-                    Case Common_ACC7201_MITARO.ReadPWResult.PasswordOk
+                    Case Common_ACC7201_MITARO.ReadPWResult.密码正确
                     Case Else
                 End Select
 

@@ -25,7 +25,7 @@
 '   reply9 N / reply10 N   reply length 8..11: bytes 0-5 echo the request, then as many of 02 55 AA
 '                          as fit, then the CRC (default 8 / 8)
 '   reply11 N              0B reply cut or padded to N bytes (N-9 data bytes); 0 = n+9 (default)
-'   regs10 word|byte       09/0A to an address below &H10000 writes registers: word = the first frame's
+'   regs10 word|byte       0A to an address below &H10000 writes registers: word = the first frame's
 '                          address is the register (default); byte = byte address, register
 '                          20000 + (A - 20000) / 2. A frame that continues the previous one goes on
 '                          where it ended.
@@ -36,7 +36,7 @@
 '   ADDRESS VALUE [VALUE ...]   words from ADDRESS on
 '   coil N V                    coil N (V 0 or 1)
 '   flash ADDRESS BYTE [BYTE ...]
-'   layout / reply9 / reply10 / regs10 as above
+'   layout / reply9 / reply10 / reply11 / regs10 as above
 Imports System.Globalization
 Imports System.IO
 Imports System.IO.Ports

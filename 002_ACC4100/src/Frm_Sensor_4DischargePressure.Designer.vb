@@ -1,0 +1,502 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_Sensor_4DischargePressure
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.EditConfig_1 = New NorleNix.EditConfig_()
+        Me.EditConfig_2 = New NorleNix.EditConfig_()
+        Me.EditConfig_3 = New NorleNix.EditConfig_()
+        Me.EditConfig_4 = New NorleNix.EditConfig_()
+        Me.EditConfig_5 = New NorleNix.EditConfig_()
+        Me.EditConfig_6 = New NorleNix.EditConfig_()
+        Me.EditConfig_7 = New NorleNix.EditConfig_()
+        Me.EditConfig_8 = New NorleNix.EditConfig_()
+        Me.EditConfig_9 = New NorleNix.EditConfig_()
+        Me.EditConfig_10 = New NorleNix.EditConfig_()
+        Me.EditConfig_11 = New NorleNix.EditConfig_()
+        Me.EditConfig_12 = New NorleNix.EditConfig_()
+        Me.EditConfig_13 = New NorleNix.EditConfig_()
+        Me.EditConfig_14 = New NorleNix.EditConfig_()
+        Me.EditConfig_15 = New NorleNix.EditConfig_()
+        Me.EditConfig_16 = New NorleNix.EditConfig_()
+        Me.EditConfig_17 = New NorleNix.EditConfig_()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Panel1.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Panel1
+        '
+        Me.Panel1.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.Panel1.Controls.Add(Me.GroupBox1)
+        Me.Panel1.Location = New System.Drawing.Point(15, 9)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(730, 666)
+        Me.Panel1.TabIndex = 0
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.ComboBox1)
+        Me.GroupBox1.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_1)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_2)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_3)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_4)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_5)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_6)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_7)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_8)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_9)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_10)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_11)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_12)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_13)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_14)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_15)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_16)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_17)
+        Me.GroupBox1.Controls.Add(Me.TextBox1)
+        Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Controls.Add(Me.Button1)
+        Me.GroupBox1.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.GroupBox1.ForeColor = System.Drawing.Color.Blue
+        Me.GroupBox1.Location = New System.Drawing.Point(12, 3)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(700, 656)
+        Me.GroupBox1.TabIndex = 0
+        Me.GroupBox1.TabStop = False
+        '
+        'ComboBox1
+        '
+        Me.Label1.ForeColor = System.Drawing.Color.Black
+        Me.Label1.Location = New System.Drawing.Point(14, 29)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(200, 20)
+        Me.Label1.Text = "信号类型"
+        Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox1.Location = New System.Drawing.Point(220, 25)
+        Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Size = New System.Drawing.Size(300, 22)
+        Me.ComboBox1.TabIndex = 1
+        '
+        'EditConfig_1
+        '
+        Me.EditConfig_1.CName = "传感器参数140"
+        Me.EditConfig_1.CNTScale = CType(1, Long)
+        Me.EditConfig_1.CNumIncrement = 1.0R
+        Me.EditConfig_1.CNumMax = 65535.0R
+        Me.EditConfig_1.CNumMin = 0.0R
+        Me.EditConfig_1.CNumPoint = 0.0R
+        Me.EditConfig_1.CRange = "(0-65535)"
+        Me.EditConfig_1.CTrackMax = 65535.0R
+        Me.EditConfig_1.CTrackMin = 0.0R
+        Me.EditConfig_1.CUnit = ""
+        Me.EditConfig_1.CValue = CType(0, Long)
+        Me.EditConfig_1.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_1.Location = New System.Drawing.Point(10, 55)
+        Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_1.Name = "EditConfig_1"
+        Me.EditConfig_1.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_1.TabIndex = 2
+        '
+        'EditConfig_2
+        '
+        Me.EditConfig_2.CName = "传感器参数142"
+        Me.EditConfig_2.CNTScale = CType(1, Long)
+        Me.EditConfig_2.CNumIncrement = 1.0R
+        Me.EditConfig_2.CNumMax = 65535.0R
+        Me.EditConfig_2.CNumMin = 0.0R
+        Me.EditConfig_2.CNumPoint = 0.0R
+        Me.EditConfig_2.CRange = "(0-65535)"
+        Me.EditConfig_2.CTrackMax = 65535.0R
+        Me.EditConfig_2.CTrackMin = 0.0R
+        Me.EditConfig_2.CUnit = ""
+        Me.EditConfig_2.CValue = CType(0, Long)
+        Me.EditConfig_2.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_2.Location = New System.Drawing.Point(10, 86)
+        Me.EditConfig_2.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_2.Name = "EditConfig_2"
+        Me.EditConfig_2.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_2.TabIndex = 3
+        '
+        'EditConfig_3
+        '
+        Me.EditConfig_3.CName = "传感器参数143"
+        Me.EditConfig_3.CNTScale = CType(1, Long)
+        Me.EditConfig_3.CNumIncrement = 1.0R
+        Me.EditConfig_3.CNumMax = 65535.0R
+        Me.EditConfig_3.CNumMin = 0.0R
+        Me.EditConfig_3.CNumPoint = 0.0R
+        Me.EditConfig_3.CRange = "(0-65535)"
+        Me.EditConfig_3.CTrackMax = 65535.0R
+        Me.EditConfig_3.CTrackMin = 0.0R
+        Me.EditConfig_3.CUnit = ""
+        Me.EditConfig_3.CValue = CType(0, Long)
+        Me.EditConfig_3.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_3.Location = New System.Drawing.Point(10, 117)
+        Me.EditConfig_3.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_3.Name = "EditConfig_3"
+        Me.EditConfig_3.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_3.TabIndex = 4
+        '
+        'EditConfig_4
+        '
+        Me.EditConfig_4.CName = "传感器参数144"
+        Me.EditConfig_4.CNTScale = CType(1, Long)
+        Me.EditConfig_4.CNumIncrement = 1.0R
+        Me.EditConfig_4.CNumMax = 65535.0R
+        Me.EditConfig_4.CNumMin = 0.0R
+        Me.EditConfig_4.CNumPoint = 0.0R
+        Me.EditConfig_4.CRange = "(0-65535)"
+        Me.EditConfig_4.CTrackMax = 65535.0R
+        Me.EditConfig_4.CTrackMin = 0.0R
+        Me.EditConfig_4.CUnit = ""
+        Me.EditConfig_4.CValue = CType(0, Long)
+        Me.EditConfig_4.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_4.Location = New System.Drawing.Point(10, 148)
+        Me.EditConfig_4.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_4.Name = "EditConfig_4"
+        Me.EditConfig_4.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_4.TabIndex = 5
+        '
+        'EditConfig_5
+        '
+        Me.EditConfig_5.CName = "传感器参数145"
+        Me.EditConfig_5.CNTScale = CType(1, Long)
+        Me.EditConfig_5.CNumIncrement = 1.0R
+        Me.EditConfig_5.CNumMax = 65535.0R
+        Me.EditConfig_5.CNumMin = 0.0R
+        Me.EditConfig_5.CNumPoint = 0.0R
+        Me.EditConfig_5.CRange = "(0-65535)"
+        Me.EditConfig_5.CTrackMax = 65535.0R
+        Me.EditConfig_5.CTrackMin = 0.0R
+        Me.EditConfig_5.CUnit = ""
+        Me.EditConfig_5.CValue = CType(0, Long)
+        Me.EditConfig_5.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_5.Location = New System.Drawing.Point(10, 179)
+        Me.EditConfig_5.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_5.Name = "EditConfig_5"
+        Me.EditConfig_5.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_5.TabIndex = 6
+        '
+        'EditConfig_6
+        '
+        Me.EditConfig_6.CName = "传感器参数146"
+        Me.EditConfig_6.CNTScale = CType(1, Long)
+        Me.EditConfig_6.CNumIncrement = 1.0R
+        Me.EditConfig_6.CNumMax = 65535.0R
+        Me.EditConfig_6.CNumMin = 0.0R
+        Me.EditConfig_6.CNumPoint = 0.0R
+        Me.EditConfig_6.CRange = "(0-65535)"
+        Me.EditConfig_6.CTrackMax = 65535.0R
+        Me.EditConfig_6.CTrackMin = 0.0R
+        Me.EditConfig_6.CUnit = ""
+        Me.EditConfig_6.CValue = CType(0, Long)
+        Me.EditConfig_6.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_6.Location = New System.Drawing.Point(10, 210)
+        Me.EditConfig_6.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_6.Name = "EditConfig_6"
+        Me.EditConfig_6.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_6.TabIndex = 7
+        '
+        'EditConfig_7
+        '
+        Me.EditConfig_7.CName = "传感器参数147"
+        Me.EditConfig_7.CNTScale = CType(1, Long)
+        Me.EditConfig_7.CNumIncrement = 1.0R
+        Me.EditConfig_7.CNumMax = 65535.0R
+        Me.EditConfig_7.CNumMin = 0.0R
+        Me.EditConfig_7.CNumPoint = 0.0R
+        Me.EditConfig_7.CRange = "(0-65535)"
+        Me.EditConfig_7.CTrackMax = 65535.0R
+        Me.EditConfig_7.CTrackMin = 0.0R
+        Me.EditConfig_7.CUnit = ""
+        Me.EditConfig_7.CValue = CType(0, Long)
+        Me.EditConfig_7.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_7.Location = New System.Drawing.Point(10, 241)
+        Me.EditConfig_7.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_7.Name = "EditConfig_7"
+        Me.EditConfig_7.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_7.TabIndex = 8
+        '
+        'EditConfig_8
+        '
+        Me.EditConfig_8.CName = "传感器参数148"
+        Me.EditConfig_8.CNTScale = CType(1, Long)
+        Me.EditConfig_8.CNumIncrement = 1.0R
+        Me.EditConfig_8.CNumMax = 65535.0R
+        Me.EditConfig_8.CNumMin = 0.0R
+        Me.EditConfig_8.CNumPoint = 0.0R
+        Me.EditConfig_8.CRange = "(0-65535)"
+        Me.EditConfig_8.CTrackMax = 65535.0R
+        Me.EditConfig_8.CTrackMin = 0.0R
+        Me.EditConfig_8.CUnit = ""
+        Me.EditConfig_8.CValue = CType(0, Long)
+        Me.EditConfig_8.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_8.Location = New System.Drawing.Point(10, 272)
+        Me.EditConfig_8.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_8.Name = "EditConfig_8"
+        Me.EditConfig_8.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_8.TabIndex = 9
+        '
+        'EditConfig_9
+        '
+        Me.EditConfig_9.CName = "传感器参数149"
+        Me.EditConfig_9.CNTScale = CType(1, Long)
+        Me.EditConfig_9.CNumIncrement = 1.0R
+        Me.EditConfig_9.CNumMax = 65535.0R
+        Me.EditConfig_9.CNumMin = 0.0R
+        Me.EditConfig_9.CNumPoint = 0.0R
+        Me.EditConfig_9.CRange = "(0-65535)"
+        Me.EditConfig_9.CTrackMax = 65535.0R
+        Me.EditConfig_9.CTrackMin = 0.0R
+        Me.EditConfig_9.CUnit = ""
+        Me.EditConfig_9.CValue = CType(0, Long)
+        Me.EditConfig_9.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_9.Location = New System.Drawing.Point(10, 303)
+        Me.EditConfig_9.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_9.Name = "EditConfig_9"
+        Me.EditConfig_9.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_9.TabIndex = 10
+        '
+        'EditConfig_10
+        '
+        Me.EditConfig_10.CName = "传感器参数150"
+        Me.EditConfig_10.CNTScale = CType(1, Long)
+        Me.EditConfig_10.CNumIncrement = 1.0R
+        Me.EditConfig_10.CNumMax = 65535.0R
+        Me.EditConfig_10.CNumMin = 0.0R
+        Me.EditConfig_10.CNumPoint = 0.0R
+        Me.EditConfig_10.CRange = "(0-65535)"
+        Me.EditConfig_10.CTrackMax = 65535.0R
+        Me.EditConfig_10.CTrackMin = 0.0R
+        Me.EditConfig_10.CUnit = ""
+        Me.EditConfig_10.CValue = CType(0, Long)
+        Me.EditConfig_10.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_10.Location = New System.Drawing.Point(10, 334)
+        Me.EditConfig_10.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_10.Name = "EditConfig_10"
+        Me.EditConfig_10.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_10.TabIndex = 11
+        '
+        'EditConfig_11
+        '
+        Me.EditConfig_11.CName = "传感器参数151"
+        Me.EditConfig_11.CNTScale = CType(1, Long)
+        Me.EditConfig_11.CNumIncrement = 1.0R
+        Me.EditConfig_11.CNumMax = 65535.0R
+        Me.EditConfig_11.CNumMin = 0.0R
+        Me.EditConfig_11.CNumPoint = 0.0R
+        Me.EditConfig_11.CRange = "(0-65535)"
+        Me.EditConfig_11.CTrackMax = 65535.0R
+        Me.EditConfig_11.CTrackMin = 0.0R
+        Me.EditConfig_11.CUnit = ""
+        Me.EditConfig_11.CValue = CType(0, Long)
+        Me.EditConfig_11.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_11.Location = New System.Drawing.Point(10, 365)
+        Me.EditConfig_11.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_11.Name = "EditConfig_11"
+        Me.EditConfig_11.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_11.TabIndex = 12
+        '
+        'EditConfig_12
+        '
+        Me.EditConfig_12.CName = "传感器参数152"
+        Me.EditConfig_12.CNTScale = CType(1, Long)
+        Me.EditConfig_12.CNumIncrement = 1.0R
+        Me.EditConfig_12.CNumMax = 65535.0R
+        Me.EditConfig_12.CNumMin = 0.0R
+        Me.EditConfig_12.CNumPoint = 0.0R
+        Me.EditConfig_12.CRange = "(0-65535)"
+        Me.EditConfig_12.CTrackMax = 65535.0R
+        Me.EditConfig_12.CTrackMin = 0.0R
+        Me.EditConfig_12.CUnit = ""
+        Me.EditConfig_12.CValue = CType(0, Long)
+        Me.EditConfig_12.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_12.Location = New System.Drawing.Point(10, 396)
+        Me.EditConfig_12.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_12.Name = "EditConfig_12"
+        Me.EditConfig_12.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_12.TabIndex = 13
+        '
+        'EditConfig_13
+        '
+        Me.EditConfig_13.CName = "传感器参数153"
+        Me.EditConfig_13.CNTScale = CType(1, Long)
+        Me.EditConfig_13.CNumIncrement = 1.0R
+        Me.EditConfig_13.CNumMax = 65535.0R
+        Me.EditConfig_13.CNumMin = 0.0R
+        Me.EditConfig_13.CNumPoint = 0.0R
+        Me.EditConfig_13.CRange = "(0-65535)"
+        Me.EditConfig_13.CTrackMax = 65535.0R
+        Me.EditConfig_13.CTrackMin = 0.0R
+        Me.EditConfig_13.CUnit = ""
+        Me.EditConfig_13.CValue = CType(0, Long)
+        Me.EditConfig_13.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_13.Location = New System.Drawing.Point(10, 427)
+        Me.EditConfig_13.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_13.Name = "EditConfig_13"
+        Me.EditConfig_13.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_13.TabIndex = 14
+        '
+        'EditConfig_14
+        '
+        Me.EditConfig_14.CName = "传感器参数154"
+        Me.EditConfig_14.CNTScale = CType(1, Long)
+        Me.EditConfig_14.CNumIncrement = 1.0R
+        Me.EditConfig_14.CNumMax = 65535.0R
+        Me.EditConfig_14.CNumMin = 0.0R
+        Me.EditConfig_14.CNumPoint = 0.0R
+        Me.EditConfig_14.CRange = "(0-65535)"
+        Me.EditConfig_14.CTrackMax = 65535.0R
+        Me.EditConfig_14.CTrackMin = 0.0R
+        Me.EditConfig_14.CUnit = ""
+        Me.EditConfig_14.CValue = CType(0, Long)
+        Me.EditConfig_14.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_14.Location = New System.Drawing.Point(10, 458)
+        Me.EditConfig_14.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_14.Name = "EditConfig_14"
+        Me.EditConfig_14.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_14.TabIndex = 15
+        '
+        'EditConfig_15
+        '
+        Me.EditConfig_15.CName = "传感器参数155"
+        Me.EditConfig_15.CNTScale = CType(1, Long)
+        Me.EditConfig_15.CNumIncrement = 1.0R
+        Me.EditConfig_15.CNumMax = 65535.0R
+        Me.EditConfig_15.CNumMin = 0.0R
+        Me.EditConfig_15.CNumPoint = 0.0R
+        Me.EditConfig_15.CRange = "(0-65535)"
+        Me.EditConfig_15.CTrackMax = 65535.0R
+        Me.EditConfig_15.CTrackMin = 0.0R
+        Me.EditConfig_15.CUnit = ""
+        Me.EditConfig_15.CValue = CType(0, Long)
+        Me.EditConfig_15.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_15.Location = New System.Drawing.Point(10, 489)
+        Me.EditConfig_15.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_15.Name = "EditConfig_15"
+        Me.EditConfig_15.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_15.TabIndex = 16
+        '
+        'EditConfig_16
+        '
+        Me.EditConfig_16.CName = "传感器参数156"
+        Me.EditConfig_16.CNTScale = CType(1, Long)
+        Me.EditConfig_16.CNumIncrement = 1.0R
+        Me.EditConfig_16.CNumMax = 65535.0R
+        Me.EditConfig_16.CNumMin = 0.0R
+        Me.EditConfig_16.CNumPoint = 0.0R
+        Me.EditConfig_16.CRange = "(0-65535)"
+        Me.EditConfig_16.CTrackMax = 65535.0R
+        Me.EditConfig_16.CTrackMin = 0.0R
+        Me.EditConfig_16.CUnit = ""
+        Me.EditConfig_16.CValue = CType(0, Long)
+        Me.EditConfig_16.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_16.Location = New System.Drawing.Point(10, 520)
+        Me.EditConfig_16.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_16.Name = "EditConfig_16"
+        Me.EditConfig_16.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_16.TabIndex = 17
+        '
+        'EditConfig_17
+        '
+        Me.EditConfig_17.CName = "传感器参数157"
+        Me.EditConfig_17.CNTScale = CType(1, Long)
+        Me.EditConfig_17.CNumIncrement = 1.0R
+        Me.EditConfig_17.CNumMax = 65535.0R
+        Me.EditConfig_17.CNumMin = 0.0R
+        Me.EditConfig_17.CNumPoint = 0.0R
+        Me.EditConfig_17.CRange = "(0-65535)"
+        Me.EditConfig_17.CTrackMax = 65535.0R
+        Me.EditConfig_17.CTrackMin = 0.0R
+        Me.EditConfig_17.CUnit = ""
+        Me.EditConfig_17.CValue = CType(0, Long)
+        Me.EditConfig_17.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
+        Me.EditConfig_17.Location = New System.Drawing.Point(10, 551)
+        Me.EditConfig_17.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_17.Name = "EditConfig_17"
+        Me.EditConfig_17.Size = New System.Drawing.Size(665, 29)
+        Me.EditConfig_17.TabIndex = 18
+        '
+        'TextBox1
+        '
+        Me.Label2.ForeColor = System.Drawing.Color.Black
+        Me.Label2.Location = New System.Drawing.Point(14, 586)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(200, 20)
+        Me.Label2.Text = "传感器名称"
+        Me.TextBox1.MaxLength = 20
+        Me.TextBox1.Location = New System.Drawing.Point(220, 582)
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Size = New System.Drawing.Size(300, 22)
+        Me.TextBox1.TabIndex = 19
+        '
+        'Button1
+        '
+        Me.Button1.ForeColor = System.Drawing.Color.Black
+        Me.Button1.Location = New System.Drawing.Point(14, 612)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(160, 28)
+        Me.Button1.Text = "曲线"
+        Me.Button1.TabIndex = 20
+        '
+        'Frm_Sensor_4DischargePressure
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(760, 686)
+        Me.Controls.Add(Me.Panel1)
+        Me.Name = "Frm_Sensor_4DischargePressure"
+        Me.Text = "排气压力传感器"
+        Me.Panel1.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents EditConfig_1 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_2 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_3 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_4 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_5 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_6 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_7 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_8 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_9 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_10 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_11 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_12 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_13 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_14 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_15 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_16 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_17 As NorleNix.EditConfig_
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+End Class

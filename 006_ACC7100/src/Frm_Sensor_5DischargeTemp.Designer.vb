@@ -1,0 +1,583 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_Sensor_5DischargeTemp
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.EditConfig_1 = New NorleNix.EditConfig_()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.ComboBox2 = New System.Windows.Forms.ComboBox()
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.ComboBox3 = New System.Windows.Forms.ComboBox()
+        Me.EditConfig_2 = New NorleNix.EditConfig_()
+        Me.EditConfig_3 = New NorleNix.EditConfig_()
+        Me.EditConfig_4 = New NorleNix.EditConfig_()
+        Me.EditConfig_5 = New NorleNix.EditConfig_()
+        Me.EditConfig_6 = New NorleNix.EditConfig_()
+        Me.EditConfig_7 = New NorleNix.EditConfig_()
+        Me.EditConfig_8 = New NorleNix.EditConfig_()
+        Me.EditConfig_9 = New NorleNix.EditConfig_()
+        Me.EditConfig_10 = New NorleNix.EditConfig_()
+        Me.EditConfig_11 = New NorleNix.EditConfig_()
+        Me.EditConfig_12 = New NorleNix.EditConfig_()
+        Me.EditConfig_13 = New NorleNix.EditConfig_()
+        Me.EditConfig_14 = New NorleNix.EditConfig_()
+        Me.EditConfig_15 = New NorleNix.EditConfig_()
+        Me.EditConfig_16 = New NorleNix.EditConfig_()
+        Me.EditConfig_17 = New NorleNix.EditConfig_()
+        Me.EditConfig_18 = New NorleNix.EditConfig_()
+        Me.EditConfig_19 = New NorleNix.EditConfig_()
+        Me.EditConfig_20 = New NorleNix.EditConfig_()
+        Me.EditConfig_21 = New NorleNix.EditConfig_()
+        Me.EditConfig_22 = New NorleNix.EditConfig_()
+        Me.EditConfig_23 = New NorleNix.EditConfig_()
+        Me.EditConfig_24 = New NorleNix.EditConfig_()
+        Me.EditConfig_25 = New NorleNix.EditConfig_()
+        Me.EditConfig_26 = New NorleNix.EditConfig_()
+        Me.EditConfig_27 = New NorleNix.EditConfig_()
+        Me.EditConfig_28 = New NorleNix.EditConfig_()
+        Me.EditConfig_29 = New NorleNix.EditConfig_()
+        Me.EditConfig_30 = New NorleNix.EditConfig_()
+        Me.EditConfig_31 = New NorleNix.EditConfig_()
+        Me.GroupBox1.SuspendLayout()
+        Me.FlowLayoutPanel1.SuspendLayout()
+        Me.SuspendLayout()
+        Me.GroupBox1.Controls.Add(Me.FlowLayoutPanel1)
+        Me.GroupBox1.AutoSize = True
+        Me.GroupBox1.Font = New System.Drawing.Font("宋体", 10.5!)
+        Me.GroupBox1.Location = New System.Drawing.Point(20, 10)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(700, 60)
+        Me.GroupBox1.TabStop = False
+        Me.FlowLayoutPanel1.AutoSize = True
+        Me.FlowLayoutPanel1.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.FlowLayoutPanel1.WrapContents = False
+        Me.FlowLayoutPanel1.Location = New System.Drawing.Point(10, 22)
+        Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
+        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(670, 30)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Panel1)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_1)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Panel2)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Panel3)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_2)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_3)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_4)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_5)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_6)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_7)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_8)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_9)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_10)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_11)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_12)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_13)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_14)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_15)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_16)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_17)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_18)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_19)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_20)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_21)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_22)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_23)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_24)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_25)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_26)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_27)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_28)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_29)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_30)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_31)
+        Me.Panel1.Controls.Add(Me.Label1)
+        Me.Panel1.Controls.Add(Me.ComboBox1)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(660, 29)
+        Me.Panel1.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label1.Location = New System.Drawing.Point(10, 6)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(250, 20)
+        Me.ComboBox1.Location = New System.Drawing.Point(270, 3)
+        Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Size = New System.Drawing.Size(300, 23)
+
+        Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+
+        Me.EditConfig_1.CNTScale = CType(1, Long)
+        Me.EditConfig_1.CNumIncrement = 1
+        Me.EditConfig_1.CNumMax = 65535
+        Me.EditConfig_1.CNumMin = 0
+        Me.EditConfig_1.CNumPoint = 0
+        Me.EditConfig_1.CRange = "(0-65535)"
+        Me.EditConfig_1.CTrackMax = 65535
+        Me.EditConfig_1.CTrackMin = 0
+        Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_1.Name = "EditConfig_1"
+        Me.EditConfig_1.Size = New System.Drawing.Size(660, 29)
+
+        Me.Panel2.Controls.Add(Me.Label2)
+        Me.Panel2.Controls.Add(Me.ComboBox2)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(660, 29)
+        Me.Panel2.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label2.Location = New System.Drawing.Point(10, 6)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(250, 20)
+        Me.ComboBox2.Location = New System.Drawing.Point(270, 3)
+        Me.ComboBox2.Name = "ComboBox2"
+        Me.ComboBox2.Size = New System.Drawing.Size(300, 23)
+
+        Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+
+        Me.Panel3.Controls.Add(Me.Label3)
+        Me.Panel3.Controls.Add(Me.ComboBox3)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(660, 29)
+        Me.Panel3.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label3.Location = New System.Drawing.Point(10, 6)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(250, 20)
+        Me.ComboBox3.Location = New System.Drawing.Point(270, 3)
+        Me.ComboBox3.Name = "ComboBox3"
+        Me.ComboBox3.Size = New System.Drawing.Size(300, 23)
+
+        Me.ComboBox3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+
+        Me.EditConfig_2.CNTScale = CType(1, Long)
+        Me.EditConfig_2.CNumIncrement = 1
+        Me.EditConfig_2.CNumMax = 65535
+        Me.EditConfig_2.CNumMin = 0
+        Me.EditConfig_2.CNumPoint = 0
+        Me.EditConfig_2.CRange = "(0-65535)"
+        Me.EditConfig_2.CTrackMax = 65535
+        Me.EditConfig_2.CTrackMin = 0
+        Me.EditConfig_2.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_2.Name = "EditConfig_2"
+        Me.EditConfig_2.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_3.CNTScale = CType(1, Long)
+        Me.EditConfig_3.CNumIncrement = 1
+        Me.EditConfig_3.CNumMax = 65535
+        Me.EditConfig_3.CNumMin = 0
+        Me.EditConfig_3.CNumPoint = 0
+        Me.EditConfig_3.CRange = "(0-65535)"
+        Me.EditConfig_3.CTrackMax = 65535
+        Me.EditConfig_3.CTrackMin = 0
+        Me.EditConfig_3.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_3.Name = "EditConfig_3"
+        Me.EditConfig_3.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_4.CNTScale = CType(1, Long)
+        Me.EditConfig_4.CNumIncrement = 1
+        Me.EditConfig_4.CNumMax = 65535
+        Me.EditConfig_4.CNumMin = 0
+        Me.EditConfig_4.CNumPoint = 0
+        Me.EditConfig_4.CRange = "(0-65535)"
+        Me.EditConfig_4.CTrackMax = 65535
+        Me.EditConfig_4.CTrackMin = 0
+        Me.EditConfig_4.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_4.Name = "EditConfig_4"
+        Me.EditConfig_4.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_5.CNTScale = CType(1, Long)
+        Me.EditConfig_5.CNumIncrement = 1
+        Me.EditConfig_5.CNumMax = 65535
+        Me.EditConfig_5.CNumMin = 0
+        Me.EditConfig_5.CNumPoint = 0
+        Me.EditConfig_5.CRange = "(0-65535)"
+        Me.EditConfig_5.CTrackMax = 65535
+        Me.EditConfig_5.CTrackMin = 0
+        Me.EditConfig_5.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_5.Name = "EditConfig_5"
+        Me.EditConfig_5.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_6.CNTScale = CType(1, Long)
+        Me.EditConfig_6.CNumIncrement = 1
+        Me.EditConfig_6.CNumMax = 65535
+        Me.EditConfig_6.CNumMin = 0
+        Me.EditConfig_6.CNumPoint = 0
+        Me.EditConfig_6.CRange = "(0-65535)"
+        Me.EditConfig_6.CTrackMax = 65535
+        Me.EditConfig_6.CTrackMin = 0
+        Me.EditConfig_6.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_6.Name = "EditConfig_6"
+        Me.EditConfig_6.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_7.CNTScale = CType(1, Long)
+        Me.EditConfig_7.CNumIncrement = 1
+        Me.EditConfig_7.CNumMax = 65535
+        Me.EditConfig_7.CNumMin = 0
+        Me.EditConfig_7.CNumPoint = 0
+        Me.EditConfig_7.CRange = "(0-65535)"
+        Me.EditConfig_7.CTrackMax = 65535
+        Me.EditConfig_7.CTrackMin = 0
+        Me.EditConfig_7.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_7.Name = "EditConfig_7"
+        Me.EditConfig_7.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_8.CNTScale = CType(1, Long)
+        Me.EditConfig_8.CNumIncrement = 1
+        Me.EditConfig_8.CNumMax = 65535
+        Me.EditConfig_8.CNumMin = 0
+        Me.EditConfig_8.CNumPoint = 0
+        Me.EditConfig_8.CRange = "(0-65535)"
+        Me.EditConfig_8.CTrackMax = 65535
+        Me.EditConfig_8.CTrackMin = 0
+        Me.EditConfig_8.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_8.Name = "EditConfig_8"
+        Me.EditConfig_8.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_9.CNTScale = CType(1, Long)
+        Me.EditConfig_9.CNumIncrement = 1
+        Me.EditConfig_9.CNumMax = 65535
+        Me.EditConfig_9.CNumMin = 0
+        Me.EditConfig_9.CNumPoint = 0
+        Me.EditConfig_9.CRange = "(0-65535)"
+        Me.EditConfig_9.CTrackMax = 65535
+        Me.EditConfig_9.CTrackMin = 0
+        Me.EditConfig_9.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_9.Name = "EditConfig_9"
+        Me.EditConfig_9.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_10.CNTScale = CType(1, Long)
+        Me.EditConfig_10.CNumIncrement = 1
+        Me.EditConfig_10.CNumMax = 65535
+        Me.EditConfig_10.CNumMin = 0
+        Me.EditConfig_10.CNumPoint = 0
+        Me.EditConfig_10.CRange = "(0-65535)"
+        Me.EditConfig_10.CTrackMax = 65535
+        Me.EditConfig_10.CTrackMin = 0
+        Me.EditConfig_10.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_10.Name = "EditConfig_10"
+        Me.EditConfig_10.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_11.CNTScale = CType(1, Long)
+        Me.EditConfig_11.CNumIncrement = 1
+        Me.EditConfig_11.CNumMax = 65535
+        Me.EditConfig_11.CNumMin = 0
+        Me.EditConfig_11.CNumPoint = 0
+        Me.EditConfig_11.CRange = "(0-65535)"
+        Me.EditConfig_11.CTrackMax = 65535
+        Me.EditConfig_11.CTrackMin = 0
+        Me.EditConfig_11.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_11.Name = "EditConfig_11"
+        Me.EditConfig_11.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_12.CNTScale = CType(1, Long)
+        Me.EditConfig_12.CNumIncrement = 1
+        Me.EditConfig_12.CNumMax = 65535
+        Me.EditConfig_12.CNumMin = 0
+        Me.EditConfig_12.CNumPoint = 0
+        Me.EditConfig_12.CRange = "(0-65535)"
+        Me.EditConfig_12.CTrackMax = 65535
+        Me.EditConfig_12.CTrackMin = 0
+        Me.EditConfig_12.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_12.Name = "EditConfig_12"
+        Me.EditConfig_12.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_13.CNTScale = CType(1, Long)
+        Me.EditConfig_13.CNumIncrement = 1
+        Me.EditConfig_13.CNumMax = 65535
+        Me.EditConfig_13.CNumMin = 0
+        Me.EditConfig_13.CNumPoint = 0
+        Me.EditConfig_13.CRange = "(0-65535)"
+        Me.EditConfig_13.CTrackMax = 65535
+        Me.EditConfig_13.CTrackMin = 0
+        Me.EditConfig_13.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_13.Name = "EditConfig_13"
+        Me.EditConfig_13.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_14.CNTScale = CType(1, Long)
+        Me.EditConfig_14.CNumIncrement = 1
+        Me.EditConfig_14.CNumMax = 65535
+        Me.EditConfig_14.CNumMin = 0
+        Me.EditConfig_14.CNumPoint = 0
+        Me.EditConfig_14.CRange = "(0-65535)"
+        Me.EditConfig_14.CTrackMax = 65535
+        Me.EditConfig_14.CTrackMin = 0
+        Me.EditConfig_14.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_14.Name = "EditConfig_14"
+        Me.EditConfig_14.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_15.CNTScale = CType(1, Long)
+        Me.EditConfig_15.CNumIncrement = 1
+        Me.EditConfig_15.CNumMax = 65535
+        Me.EditConfig_15.CNumMin = 0
+        Me.EditConfig_15.CNumPoint = 0
+        Me.EditConfig_15.CRange = "(0-65535)"
+        Me.EditConfig_15.CTrackMax = 65535
+        Me.EditConfig_15.CTrackMin = 0
+        Me.EditConfig_15.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_15.Name = "EditConfig_15"
+        Me.EditConfig_15.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_16.CNTScale = CType(1, Long)
+        Me.EditConfig_16.CNumIncrement = 1
+        Me.EditConfig_16.CNumMax = 65535
+        Me.EditConfig_16.CNumMin = 0
+        Me.EditConfig_16.CNumPoint = 0
+        Me.EditConfig_16.CRange = "(0-65535)"
+        Me.EditConfig_16.CTrackMax = 65535
+        Me.EditConfig_16.CTrackMin = 0
+        Me.EditConfig_16.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_16.Name = "EditConfig_16"
+        Me.EditConfig_16.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_17.CNTScale = CType(1, Long)
+        Me.EditConfig_17.CNumIncrement = 1
+        Me.EditConfig_17.CNumMax = 65535
+        Me.EditConfig_17.CNumMin = 0
+        Me.EditConfig_17.CNumPoint = 0
+        Me.EditConfig_17.CRange = "(0-65535)"
+        Me.EditConfig_17.CTrackMax = 65535
+        Me.EditConfig_17.CTrackMin = 0
+        Me.EditConfig_17.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_17.Name = "EditConfig_17"
+        Me.EditConfig_17.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_18.CNTScale = CType(1, Long)
+        Me.EditConfig_18.CNumIncrement = 1
+        Me.EditConfig_18.CNumMax = 65535
+        Me.EditConfig_18.CNumMin = 0
+        Me.EditConfig_18.CNumPoint = 0
+        Me.EditConfig_18.CRange = "(0-65535)"
+        Me.EditConfig_18.CTrackMax = 65535
+        Me.EditConfig_18.CTrackMin = 0
+        Me.EditConfig_18.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_18.Name = "EditConfig_18"
+        Me.EditConfig_18.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_19.CNTScale = CType(1, Long)
+        Me.EditConfig_19.CNumIncrement = 1
+        Me.EditConfig_19.CNumMax = 65535
+        Me.EditConfig_19.CNumMin = 0
+        Me.EditConfig_19.CNumPoint = 0
+        Me.EditConfig_19.CRange = "(0-65535)"
+        Me.EditConfig_19.CTrackMax = 65535
+        Me.EditConfig_19.CTrackMin = 0
+        Me.EditConfig_19.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_19.Name = "EditConfig_19"
+        Me.EditConfig_19.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_20.CNTScale = CType(1, Long)
+        Me.EditConfig_20.CNumIncrement = 1
+        Me.EditConfig_20.CNumMax = 65535
+        Me.EditConfig_20.CNumMin = 0
+        Me.EditConfig_20.CNumPoint = 0
+        Me.EditConfig_20.CRange = "(0-65535)"
+        Me.EditConfig_20.CTrackMax = 65535
+        Me.EditConfig_20.CTrackMin = 0
+        Me.EditConfig_20.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_20.Name = "EditConfig_20"
+        Me.EditConfig_20.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_21.CNTScale = CType(1, Long)
+        Me.EditConfig_21.CNumIncrement = 1
+        Me.EditConfig_21.CNumMax = 65535
+        Me.EditConfig_21.CNumMin = 0
+        Me.EditConfig_21.CNumPoint = 0
+        Me.EditConfig_21.CRange = "(0-65535)"
+        Me.EditConfig_21.CTrackMax = 65535
+        Me.EditConfig_21.CTrackMin = 0
+        Me.EditConfig_21.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_21.Name = "EditConfig_21"
+        Me.EditConfig_21.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_22.CNTScale = CType(1, Long)
+        Me.EditConfig_22.CNumIncrement = 1
+        Me.EditConfig_22.CNumMax = 65535
+        Me.EditConfig_22.CNumMin = 0
+        Me.EditConfig_22.CNumPoint = 0
+        Me.EditConfig_22.CRange = "(0-65535)"
+        Me.EditConfig_22.CTrackMax = 65535
+        Me.EditConfig_22.CTrackMin = 0
+        Me.EditConfig_22.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_22.Name = "EditConfig_22"
+        Me.EditConfig_22.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_23.CNTScale = CType(1, Long)
+        Me.EditConfig_23.CNumIncrement = 1
+        Me.EditConfig_23.CNumMax = 65535
+        Me.EditConfig_23.CNumMin = 0
+        Me.EditConfig_23.CNumPoint = 0
+        Me.EditConfig_23.CRange = "(0-65535)"
+        Me.EditConfig_23.CTrackMax = 65535
+        Me.EditConfig_23.CTrackMin = 0
+        Me.EditConfig_23.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_23.Name = "EditConfig_23"
+        Me.EditConfig_23.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_24.CNTScale = CType(1, Long)
+        Me.EditConfig_24.CNumIncrement = 1
+        Me.EditConfig_24.CNumMax = 65535
+        Me.EditConfig_24.CNumMin = 0
+        Me.EditConfig_24.CNumPoint = 0
+        Me.EditConfig_24.CRange = "(0-65535)"
+        Me.EditConfig_24.CTrackMax = 65535
+        Me.EditConfig_24.CTrackMin = 0
+        Me.EditConfig_24.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_24.Name = "EditConfig_24"
+        Me.EditConfig_24.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_25.CNTScale = CType(1, Long)
+        Me.EditConfig_25.CNumIncrement = 1
+        Me.EditConfig_25.CNumMax = 65535
+        Me.EditConfig_25.CNumMin = 0
+        Me.EditConfig_25.CNumPoint = 0
+        Me.EditConfig_25.CRange = "(0-65535)"
+        Me.EditConfig_25.CTrackMax = 65535
+        Me.EditConfig_25.CTrackMin = 0
+        Me.EditConfig_25.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_25.Name = "EditConfig_25"
+        Me.EditConfig_25.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_26.CNTScale = CType(1, Long)
+        Me.EditConfig_26.CNumIncrement = 1
+        Me.EditConfig_26.CNumMax = 65535
+        Me.EditConfig_26.CNumMin = 0
+        Me.EditConfig_26.CNumPoint = 0
+        Me.EditConfig_26.CRange = "(0-65535)"
+        Me.EditConfig_26.CTrackMax = 65535
+        Me.EditConfig_26.CTrackMin = 0
+        Me.EditConfig_26.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_26.Name = "EditConfig_26"
+        Me.EditConfig_26.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_27.CNTScale = CType(1, Long)
+        Me.EditConfig_27.CNumIncrement = 1
+        Me.EditConfig_27.CNumMax = 65535
+        Me.EditConfig_27.CNumMin = 0
+        Me.EditConfig_27.CNumPoint = 0
+        Me.EditConfig_27.CRange = "(0-65535)"
+        Me.EditConfig_27.CTrackMax = 65535
+        Me.EditConfig_27.CTrackMin = 0
+        Me.EditConfig_27.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_27.Name = "EditConfig_27"
+        Me.EditConfig_27.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_28.CNTScale = CType(1, Long)
+        Me.EditConfig_28.CNumIncrement = 1
+        Me.EditConfig_28.CNumMax = 65535
+        Me.EditConfig_28.CNumMin = 0
+        Me.EditConfig_28.CNumPoint = 0
+        Me.EditConfig_28.CRange = "(0-65535)"
+        Me.EditConfig_28.CTrackMax = 65535
+        Me.EditConfig_28.CTrackMin = 0
+        Me.EditConfig_28.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_28.Name = "EditConfig_28"
+        Me.EditConfig_28.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_29.CNTScale = CType(1, Long)
+        Me.EditConfig_29.CNumIncrement = 1
+        Me.EditConfig_29.CNumMax = 65535
+        Me.EditConfig_29.CNumMin = 0
+        Me.EditConfig_29.CNumPoint = 0
+        Me.EditConfig_29.CRange = "(0-65535)"
+        Me.EditConfig_29.CTrackMax = 65535
+        Me.EditConfig_29.CTrackMin = 0
+        Me.EditConfig_29.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_29.Name = "EditConfig_29"
+        Me.EditConfig_29.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_30.CNTScale = CType(1, Long)
+        Me.EditConfig_30.CNumIncrement = 1
+        Me.EditConfig_30.CNumMax = 65535
+        Me.EditConfig_30.CNumMin = 0
+        Me.EditConfig_30.CNumPoint = 0
+        Me.EditConfig_30.CRange = "(0-65535)"
+        Me.EditConfig_30.CTrackMax = 65535
+        Me.EditConfig_30.CTrackMin = 0
+        Me.EditConfig_30.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_30.Name = "EditConfig_30"
+        Me.EditConfig_30.Size = New System.Drawing.Size(660, 29)
+
+        Me.EditConfig_31.CNTScale = CType(1, Long)
+        Me.EditConfig_31.CNumIncrement = 1
+        Me.EditConfig_31.CNumMax = 65535
+        Me.EditConfig_31.CNumMin = 0
+        Me.EditConfig_31.CNumPoint = 0
+        Me.EditConfig_31.CRange = "(0-65535)"
+        Me.EditConfig_31.CTrackMax = 65535
+        Me.EditConfig_31.CTrackMin = 0
+        Me.EditConfig_31.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_31.Name = "EditConfig_31"
+        Me.EditConfig_31.Size = New System.Drawing.Size(660, 29)
+
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(760, 560)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Name = "Frm_Sensor_5DischargeTemp"
+        Me.Text = "Frm_Sensor_5DischargeTemp"
+        Me.FlowLayoutPanel1.ResumeLayout(False)
+        Me.FlowLayoutPanel1.PerformLayout()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents EditConfig_1 As NorleNix.EditConfig_
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents EditConfig_2 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_3 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_4 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_5 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_6 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_7 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_8 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_9 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_10 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_11 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_12 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_13 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_14 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_15 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_16 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_17 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_18 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_19 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_20 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_21 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_22 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_23 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_24 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_25 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_26 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_27 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_28 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_29 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_30 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_31 As NorleNix.EditConfig_
+End Class

@@ -1,0 +1,225 @@
+Imports System.IO
+Imports System.Threading
+Imports NorleNix
+Imports ACC5100
+
+''' <summary>
+''' ACC5100 (class ACC5100.ACC5100) as the main window joins it. Needs the ProjectReference to
+''' 005_ACC5100/src/ACC5100.vbproj (and 010_NorleNix). The device tests start socat and the device
+''' stand-in (stubs/Controller with the ACC5100 preset) and need LD_PRELOAD=stubs/serial/libptyserial.so
+''' in the test process, as the main window does.
+''' </summary>
+<Collection("ACC5100")>
+Public Class ACC5100Tests
+
+    Private Shared Function NewPlugin(ByVal model As String) As Common
+        If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True}
+        Common.Frm_MDI.Show()
+        Common.frmMain = Common.Frm_MDI
+        Common.TopLable = New Label
+        Common.ProgressBar = New ToolStripProgressBar With {.Maximum = 100}
+        Common.BtnCancel = New Button
+        Common.fr = New Form
+        Common.ModName = model
+        Return New ACC5100.ACC5100(model)
+    End Function
+
+    Private Shared Function AllNodes(ByVal nodes As TreeNodeCollection) As List(Of TreeNode)
+        Dim l As New List(Of TreeNode)
+        For Each n As TreeNode In nodes
+            l.Add(n)
+            l.AddRange(AllNodes(n.Nodes))
+        Next
+        Return l
+    End Function
+
+    <Fact>
+    Public Sub EveryNodeOpensItsPage_InAllThreeLanguages()
+        Dim p As Common = NewPlugin("ACC5100")
+        Dim keep As Common._Language = Common.Language
+        Try
+            For Each lan As Common._Language In {Common._Language.简体中文, Common._Language.繁体中文, Common._Language.英文}
+                Common.Language = lan
+                Dim tv As New TreeView
+                p.LoadTree(tv)
+                For Each n As TreeNode In AllNodes(tv.Nodes)
+                    If n.Name = "Yun" Then Continue For ' lock password dialog first
+                    p.TreeViewEvents(New TreeViewEventArgs(n))
+                    Assert.True(Common.fr.Visible, n.Name)
+                    Assert.Equal(n.Text, Common.TopLable.Text)
+                Next
+                Common.fr.Close()
+            Next
+        Finally
+            Common.Language = keep
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnEditSurvivesLeavingThePageAndComingBack()
+        Dim p As Common = NewPlugin("ACC5100")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        Dim timer As TreeNode = tv.Nodes.Find("Timer", True)(0)
+        p.TreeViewEvents(New TreeViewEventArgs(timer))
+        Common.fr.Controls(0).Controls.OfType(Of EditConfig_)().First().CValue = 33
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Module", True)(0)))
+        Assert.Equal(CUShort(33), Define_ACC5100.BigConfig_Timer.ConfigList(0).IndataValue)
+        p.TreeViewEvents(New TreeViewEventArgs(timer))
+        Assert.Equal(33L, Common.fr.Controls(0).Controls.OfType(Of EditConfig_)().First().CValue)
+        Common.fr.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SaveAs_ThenOpen_GivesTheSameValues_ExportWritesCsv_AndAnotherModelsFileIsRefused()
+        Dim p As Common = NewPlugin("ACC5100")
+        Dim f As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".hgm")
+        Define_ACC5100.BigConfig_Timer.ConfigList(3).IndataValue = 77
+        Define_ACC5100.BigConfig_Sensor.ConfigList(548).IndataValue = 2
+        Define_ACC5100.Config_string.控制器描述 = "North 2"
+        Assert.True(p.SaveFile(f))
+        Assert.Equal("ACC5100", Common.LoadConfigsName(f))
+        Define_ACC5100.BigConfig_Timer.ConfigList(3).IndataValue = 1
+        Define_ACC5100.BigConfig_Sensor.ConfigList(548).IndataValue = 0
+        Define_ACC5100.Config_string.控制器描述 = ""
+        Assert.True(p.LoadFile(f))
+        Assert.Equal(CUShort(77), Define_ACC5100.BigConfig_Timer.ConfigList(3).IndataValue)
+        Assert.Equal(CUShort(2), Define_ACC5100.BigConfig_Sensor.ConfigList(548).IndataValue)
+        Assert.Equal("North 2", Define_ACC5100.Config_string.控制器描述)
+
+        Dim csv As String = Path.ChangeExtension(f, ".csv")
+        Assert.True(p.ExportFile(csv))
+        Assert.Contains("Timer0004,定时3,77", File.ReadAllText(csv))
+
+        File.WriteAllText(f, File.ReadAllText(f).Replace("<ConName>ACC5100</ConName>", "<ConName>ACC7100</ConName>"))
+        Assert.False(p.LoadFile(f))
+        File.Delete(f)
+        File.Delete(csv)
+    End Sub
+
+    ' ---- with the device stand-in ----
+
+    Private Shared Function RepoRoot() As String
+        Dim d As String = AppDomain.CurrentDomain.BaseDirectory
+        While d IsNot Nothing AndAlso Not Directory.Exists(Path.Combine(d, "stubs"))
+            d = Path.GetDirectoryName(d)
+        End While
+        Return d
+    End Function
+
+    ''' <summary>Starts a pty pair (and the stand-in on its far end when withDevice), opens COM on the near end.</summary>
+    Private Shared Function Connect(ByVal name As String, ByVal withDevice As Boolean) As List(Of Process)
+        Dim procs As New List(Of Process)
+        Dim near As String = "/tmp/ttyACC_" & name, far As String = "/tmp/ttyDEV_" & name
+        File.Delete(near)
+        File.Delete(far)
+        procs.Add(Process.Start("socat", "pty,raw,echo=0,link=" & near & " pty,raw,echo=0,link=" & far))
+        For i As Integer = 1 To 50
+            If File.Exists(near) AndAlso File.Exists(far) Then Exit For
+            Thread.Sleep(100)
+        Next
+        If withDevice Then
+            Dim psi As New ProcessStartInfo("mono", "bin/Debug/Controller.exe " & far & " ACC5100.txt") With {
+                .WorkingDirectory = Path.Combine(RepoRoot(), "stubs", "Controller"), .UseShellExecute = False}
+            psi.EnvironmentVariables("LD_PRELOAD") = Path.Combine(RepoRoot(), "stubs", "serial", "libptyserial.so")
+            procs.Add(Process.Start(psi))
+            Thread.Sleep(2500)
+        End If
+        If Common.COM.IsOpen Then Common.COM.Close()
+        Common.COM.PortName = near
+        Common.COM.BaudRate = 9600
+        Common.COM.Open()
+        Common.USB_Com = False
+        Common.ComStyle = Common._ComType.COM
+        Common.ModAddr = 1
+        Common.Com_Err = False
+        Return procs
+    End Function
+
+    Private Shared Sub Disconnect(ByVal procs As List(Of Process))
+        If Common.COM.IsOpen Then Common.COM.Close()
+        For Each pr As Process In procs
+            If Not pr.HasExited Then pr.Kill()
+        Next
+    End Sub
+
+    ''' <summary>Runs the state machine as the main window's timer does, until done() or 40 steps.</summary>
+    Private Shared Sub Cycle(ByVal p As Common, ByVal done As Func(Of Boolean))
+        For i As Integer = 1 To 40
+            p.Main_Cycle()
+            If done() Then Exit Sub
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub WithTheStandIn_PollReadConfigWriteConfigRemoteControlEventLogAndPasswords()
+        Dim p As Common = NewPlugin("ACC5100")
+        Dim procs As List(Of Process) = Connect("t5", True)
+        Try
+            ' Connect polls: identity, the version of this poll (24, not the previous one), status and monitor values.
+            Common.MonitorVersion = 0
+            Define_ACC5100.RealTimeData(66) = 0
+            Cycle(p, Function() Common.MonitorName = "ACC5100" AndAlso Define_ACC5100.RealTimeData(2) = 1500)
+            Assert.Equal("ACC5100", Common.MonitorName)
+            Assert.Equal(1500US, Define_ACC5100.RealTimeData(2))
+            Assert.Equal(24, CInt(Common.MonitorVersion))
+            Assert.Equal(528US, Define_ACC5100.BitData(0))
+            Assert.Equal(Common._AlarmType.警告报警, Common.AlarmType)
+
+            ' Read configuration of a block, change a value, write it, read it back from the device.
+            Assert.True(Define_ACC5100.BigConfig_Timer.ReadConfig())
+            Assert.Equal(5US, Define_ACC5100.BigConfig_Timer.ConfigList(0).IndataValue)
+            Define_ACC5100.BigConfig_Timer.ConfigList(1).IndataValue = 9
+            Assert.True(Define_ACC5100.BigConfig_Timer.ReadModValue())
+            Assert.True(Define_ACC5100.BigConfig_Timer.WriteConfig(0, 10))
+            Assert.True(Common_ACC5100.ReadWriteData(1, 3, Mod_Enum_ACC5100.Addr_Config_Timer + 1, 1))
+            Assert.Equal(9US, Define_ACC5100.InData(0))
+
+            ' Remote control: start (code 1) sets coil 0.
+            Define_ACC5100.RemoteContorlFlag = 1
+            Common.ComCmd.RemoteControl = 1
+            Cycle(p, Function() Common.ComCmd.RemoteControl = 0)
+            Assert.Equal(0, CInt(Common.ComCmd.RemoteControl))
+            Assert.True(Common_ACC5100.ReadWriteData(1, 1, 0, 8)) ' coil bytes land in RealTimeData
+            Assert.Equal(1, CInt(Define_ACC5100.RealTimeData(0)) And 1)
+
+            ' Event log: two records in the preset, cleared, then none.
+            Assert.True(Common_ACC5100.ReadEventlog())
+            Assert.Equal(2, Define_ACC5100.EventRecord.Length)
+            Assert.True(Common_ACC5100.ClearEvent())
+            Assert.True(Common_ACC5100.ReadEventlog())
+            Assert.Empty(Define_ACC5100.EventRecord)
+
+            ' Passwords: 318 passes without the bus, the module's own password (1234 in the preset) passes after reading it.
+            Define_ACC5100.SoftPassword = 318
+            Assert.Equal(Common_ACC5100.ReadPWResult.密码正确, Common_ACC5100.ReadModulePassword())
+            Define_ACC5100.SoftPassword = 1234
+            Assert.Equal(Common_ACC5100.ReadPWResult.密码正确, Common_ACC5100.ReadModulePassword())
+            Assert.Equal(1234US, Define_ACC5100.ContrPassword)
+
+            ' A controller of another model is not taken for an ACC5100.
+            Assert.True(Common_ACC5100.ReadWriteData(0, 6, Mod_Enum_ACC5100.JianKongAddr + 65, 11700))
+            Cycle(p, Function() Common.MonitorName = "ACC1700")
+            Assert.Equal("ACC1700", Common.MonitorName)
+            Assert.True(Common_ACC5100.ReadWriteData(0, 6, Mod_Enum_ACC5100.JianKongAddr + 65, 15100))
+        Finally
+            Define_ACC5100.SoftPassword = 0
+            Disconnect(procs)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AFailedRead_SetsCom_Err_AndTheResetStateClearsIt()
+        Dim p As Common = NewPlugin("ACC5100")
+        Dim procs As List(Of Process) = Connect("t5x", False)
+        Try
+            Assert.False(Common_ACC5100.ReadWriteData(1, 3, Mod_Enum_ACC5100.JianKongAddr + 65, 2))
+            Assert.True(Common.Com_Err)
+            Define_ACC5100.WorkNum = 0
+            p.Main_Cycle()
+            Assert.False(Common.Com_Err)
+        Finally
+            Disconnect(procs)
+        End Try
+    End Sub
+End Class

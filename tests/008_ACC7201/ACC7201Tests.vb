@@ -1,0 +1,98 @@
+Imports System.IO
+Imports NorleNix
+Imports ACC7201
+
+''' <summary>
+''' ACC7201 (class ACC7201.ACC7200) and ACC7201-ZB-ZJ (class ACC7201_MITARO.ACC7201_MITARO) as the main
+''' window joins them. Needs ProjectReferences to 008_ACC7201/src/ACC7201.vbproj and
+''' 009_ACC7201MITARO/src/ACC7201MITARO.vbproj. The device tests start socat and the device stand-in
+''' (stubs/Controller with the ACC7201 preset) and need LD_PRELOAD=stubs/serial/libptyserial.so in the
+''' test process, as the main window does.
+''' </summary>
+<Collection("ACC7201")>
+Public Class ACC7201Tests
+
+    Private Shared Function NewPlugin(ByVal model As String) As Common
+        If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True}
+        Common.Frm_MDI.Show()
+        Common.frmMain = Common.Frm_MDI
+        Common.TopLable = New Label
+        Common.ProgressBar = New ToolStripProgressBar With {.Maximum = 100}
+        Common.BtnCancel = New Button
+        Common.fr = New Form
+        Common.ModName = model
+        If model = "ACC7201" Then Return New ACC7200(model)
+        Return New ACC7201_MITARO.ACC7201_MITARO(model)
+    End Function
+
+    Private Shared Function AllNodes(ByVal nodes As TreeNodeCollection) As List(Of TreeNode)
+        Dim l As New List(Of TreeNode)
+        For Each n As TreeNode In nodes
+            l.Add(n)
+            l.AddRange(AllNodes(n.Nodes))
+        Next
+        Return l
+    End Function
+
+    <Theory>
+    <InlineData("ACC7201")>
+    <InlineData("ACC7201-ZB-ZJ")>
+    Public Sub EveryNodeOpensItsPage_InAllThreeLanguages(ByVal model As String)
+        Dim p As Common = NewPlugin(model)
+        Dim keep As Common._Language = Common.Language
+        Try
+            For Each lan As Common._Language In {Common._Language.简体中文, Common._Language.繁体中文, Common._Language.英文}
+                Common.Language = lan
+                Dim tv As New TreeView
+                p.LoadTree(tv)
+                For Each n As TreeNode In AllNodes(tv.Nodes)
+                    If n.Name = "Lock" OrElse n.Name = "Deadline" Then Continue For ' password dialog first
+                    IO.File.AppendAllText("/tmp/nodes.log", model & " " & lan.ToString() & " " & n.Name & vbLf) : p.TreeViewEvents(New TreeViewEventArgs(n))
+                    Assert.True(Common.fr.Visible, n.Name)
+                    Assert.Equal(n.Text, Common.TopLable.Text)
+                Next
+                Common.fr.Close()
+            Next
+        Finally
+            Common.Language = keep
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnEditSurvivesLeavingThePageAndComingBack()
+        Dim p As Common = NewPlugin("ACC7201")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        Dim volt As TreeNode = tv.Nodes.Find("EngineBat", True)(0)
+        p.TreeViewEvents(New TreeViewEventArgs(volt))
+        Dim ed As EditConfig_ = Common.fr.Controls(0).Controls.OfType(Of EditConfig_)().First()
+        ed.CValue = 1234
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Timer", True)(0)))
+        Assert.Equal(CUShort(1234), Define_ACC7200.BigConfig_Engine.ConfigList(14).IndataValue)
+        p.TreeViewEvents(New TreeViewEventArgs(volt))
+        Assert.Equal(1234L, Common.fr.Controls(0).Controls.OfType(Of EditConfig_)().First().CValue)
+        Common.fr.Close()
+    End Sub
+
+    <Theory>
+    <InlineData("ACC7201", "ACC7201-ZB-ZJ")>
+    <InlineData("ACC7201-ZB-ZJ", "ACC7201")>
+    Public Sub SaveAs_ThenOpen_GivesTheSameValues_AndTheOtherModelRefusesTheFile(ByVal model As String, ByVal other As String)
+        Dim p As Common = NewPlugin(model)
+        Dim f As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".hgm")
+        Define_ACC7200.BigConfig_Timer.ConfigList(3).IndataValue = 77
+        Define_ACC7200.BigConfig_Sensor.ConfigList(471).IndataValue = 2
+        Define_ACC7200.BigConfig_GSM.ConfigList(5).IndataValue = 55
+        Assert.True(p.SaveFile(f))
+        Assert.Equal(model, Common.LoadConfigsName(f))
+        Define_ACC7200.BigConfig_Timer.ConfigList(3).IndataValue = 1
+        Define_ACC7200.BigConfig_Sensor.ConfigList(471).IndataValue = 0
+        Define_ACC7200.BigConfig_GSM.ConfigList(5).IndataValue = 0
+        Assert.True(p.LoadFile(f))
+        Assert.Equal(CUShort(77), Define_ACC7200.BigConfig_Timer.ConfigList(3).IndataValue)
+        Assert.Equal(CUShort(2), Define_ACC7200.BigConfig_Sensor.ConfigList(471).IndataValue)
+        Assert.Equal(CUShort(55), Define_ACC7200.BigConfig_GSM.ConfigList(5).IndataValue)
+        Assert.False(NewPlugin(other).LoadFile(f))
+        File.Delete(f)
+    End Sub
+End Class
