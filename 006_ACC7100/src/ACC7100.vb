@@ -542,8 +542,6 @@ Public Class ACC7100 : Inherits Common
         ' shown as a maximized MDI child with no close box of its own.
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized

@@ -33,6 +33,10 @@ Public Class ACC4100Tests
         Return l
     End Function
 
+    ''' <summary>
+    ''' The pages are shared by the three models, so ACC4100 opens every page in all three languages and
+    ''' the variants open every node of their own tree in each language's tree once.
+    ''' </summary>
     <Theory>
     <InlineData("ACC4100", "ACC4100.ACC4100")>
     <InlineData("ACC4100A", "ACC4100A.ACC4100A")>
@@ -42,17 +46,21 @@ Public Class ACC4100Tests
         Assert.Equal(cls, p.GetType().FullName)
         Dim keep As Common._Language = Common.Language
         Try
+            Dim k As Integer = 0
             For Each lan As Common._Language In {Common._Language.简体中文, Common._Language.繁体中文, Common._Language.英文}
                 Common.Language = lan
                 Dim tv As New TreeView
                 p.LoadTree(tv)
                 Assert.NotEmpty(tv.Nodes.Find("DataAdjust", True))
-                For Each n As TreeNode In AllNodes(tv.Nodes)
-                    p.TreeViewEvents(New TreeViewEventArgs(n))
-                    Assert.True(Common.fr.Visible, n.Name)
-                    Assert.Equal(n.Text, Common.TopLable.Text)
+                Dim nodes As List(Of TreeNode) = AllNodes(tv.Nodes)
+                For i As Integer = 0 To nodes.Count - 1
+                    If model <> "ACC4100" AndAlso i Mod 3 <> k Then Continue For
+                    p.TreeViewEvents(New TreeViewEventArgs(nodes(i)))
+                    Assert.True(Common.fr.Visible, nodes(i).Name)
+                    Assert.Equal(nodes(i).Text, Common.TopLable.Text)
                 Next
                 Common.fr.Close()
+                k += 1
             Next
         Finally
             Common.Language = keep

@@ -13,7 +13,7 @@ Imports ACC7201
 Public Class ACC7201Tests
 
     Private Shared Function NewPlugin(ByVal model As String) As Common
-        If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True}
+        If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True, .Size = New Size(1200, 900)}
         Common.Frm_MDI.Show()
         Common.frmMain = Common.Frm_MDI
         Common.TopLable = New Label
@@ -47,7 +47,7 @@ Public Class ACC7201Tests
                 p.LoadTree(tv)
                 For Each n As TreeNode In AllNodes(tv.Nodes)
                     If n.Name = "Lock" OrElse n.Name = "Deadline" Then Continue For ' password dialog first
-                    IO.File.AppendAllText("/tmp/nodes.log", model & " " & lan.ToString() & " " & n.Name & vbLf) : p.TreeViewEvents(New TreeViewEventArgs(n))
+                    p.TreeViewEvents(New TreeViewEventArgs(n))
                     Assert.True(Common.fr.Visible, n.Name)
                     Assert.Equal(n.Text, Common.TopLable.Text)
                 Next

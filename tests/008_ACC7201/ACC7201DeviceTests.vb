@@ -1,0 +1,167 @@
+Imports System.IO
+Imports NorleNix
+Imports ACC7201
+
+''' <summary>
+''' Starts a serial pair (socat) and the device stand-in with the ACC7201 preset; the tests talk to it
+''' through the plug-in as the main window does (Main_Cycle steps, ComCmd requests). The test process
+''' needs LD_PRELOAD=stubs/serial/libptyserial.so (Mono's SerialPort on a pseudo-terminal).
+''' </summary>
+Public Class ACC7201Device
+    Implements IDisposable
+    Private ReadOnly Procs As New List(Of Process)
+    Public ReadOnly Port As String = "/tmp/ttyACC_t7201_" & Process.GetCurrentProcess().Id
+
+    Public Sub New()
+        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..")) 
+        If Not File.Exists(Path.Combine(root, "stubs", "Controller", "ACC7201.txt")) Then root = "/work/main"
+        Dim dev As String = Port.Replace("ttyACC", "ttyDEV")
+        Procs.Add(Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & Port & " pty,raw,echo=0,link=" & dev) With {.UseShellExecute = False}))
+        Dim t As Integer = 0
+        While Not File.Exists(dev) AndAlso t < 50
+            Threading.Thread.Sleep(100) : t += 1
+        End While
+        Dim psi As New ProcessStartInfo("mono", Path.Combine(root, "stubs", "Controller", "bin", "Debug", "Controller.exe") & " " & dev & " " & Path.Combine(root, "stubs", "Controller", "ACC7201.txt")) With {.UseShellExecute = False}
+        psi.EnvironmentVariables("LD_PRELOAD") = Path.Combine(root, "stubs", "serial", "libptyserial.so")
+        Procs.Add(Process.Start(psi))
+        Threading.Thread.Sleep(1500)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Common.COM.IsOpen Then Common.COM.Close()
+        For Each p As Process In Procs
+            Try
+                p.Kill()
+            Catch
+            End Try
+        Next
+    End Sub
+End Class
+
+<CollectionDefinition("ACC7201")>
+Public Class ACC7201Collection
+    Implements ICollectionFixture(Of ACC7201Device)
+End Class
+
+<Collection("ACC7201")>
+Public Class ACC7201DeviceTests
+    Private ReadOnly Dev As ACC7201Device
+    Private ReadOnly P As ACC7200
+
+    Public Sub New(ByVal dev As ACC7201Device)
+        Me.Dev = dev
+        If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True, .Size = New Size(1200, 900)}
+        Common.frmMain = Common.Frm_MDI
+        Common.TopLable = New Label
+        Common.ProgressBar = New ToolStripProgressBar With {.Maximum = 100}
+        Common.BtnCancel = New Button
+        Common.fr = New Form
+        Common.ModName = "ACC7201"
+        P = New ACC7200("ACC7201")
+        Common.ModAddr = 1
+        Common.USB_Com = False
+        Common.ComStyle = Common._ComType.COM
+        If Not Common.COM.IsOpen Then
+            Common.COM.PortName = dev.Port
+            Common.COM.BaudRate = 9600
+            Common.COM.Open()
+        End If
+        Define_ACC7200.SoftPassword = 2460
+        Define_ACC7200.WorkNum = 0
+        Common.ComCmd = New Common.Cmd
+        ' Identify the device: cycle until the poll has read the model.
+        Cycle(Function() Common.MonitorName = "ACC7201" AndAlso Define_ACC7200.WorkNum >= 3)
+    End Sub
+
+    ''' <summary>Calls Main_Cycle as the main window's timer does, until done() or 400 steps.</summary>
+    Private Sub Cycle(ByVal done As Func(Of Boolean))
+        For i As Integer = 1 To 400
+            P.Main_Cycle()
+            Application.DoEvents()
+            If done() Then Exit Sub
+        Next
+    End Sub
+
+    Private Function ReadReg(ByVal addr As UShort) As UShort
+        Assert.True(Common_ACC7200.ReadWriteData(1, 3, addr, 1))
+        Return Define_ACC7200.InData(0)
+    End Function
+
+    <Fact>
+    Public Sub Connect_PollsTheModelVersionAndLiveValues()
+        Assert.Equal("ACC7201", Common.MonitorName)
+        Assert.Equal(CUShort(31), Common.MonitorVersion)
+        Assert.Equal(CUShort(1500), Define_ACC7200.RealTimeData(Mod_Enum_ACC7200.RealTimeData.转速))
+        Assert.Equal(CUShort(2052), Define_ACC7200.BitData(0))
+    End Sub
+
+    <Fact>
+    Public Sub ReadConfiguration_ThenWriteConfiguration()
+        Common.ComCmd.RConfig = True
+        Cycle(Function() Not Common.ComCmd.RConfig)
+        Assert.Equal(CUShort(7), Define_ACC7200.BigConfig_Module.ConfigList(6).IndataValue)
+        Define_ACC7200.BigConfig_Timer.ConfigList(4).IndataValue = 33
+        Define_ACC7200.BigConfig_GSM.ConfigList(2).IndataValue = 44
+        Common.ComCmd.WConfig = True
+        Cycle(Function() Not Common.ComCmd.WConfig)
+        Assert.Equal(CUShort(33), ReadReg(Mod_Enum_ACC7200.Addr_Config_Timer + 4))
+        Assert.Equal(CUShort(44), ReadReg(3202))
+    End Sub
+
+    <Fact>
+    Public Sub EventLog_ReadsAndClears_FaultLogClearLeavesItAlone()
+        Define_ACC7200.WorkNum = 6
+        Common.ComCmd.ReadEventLog = True
+        Cycle(Function() Not Common.ComCmd.ReadEventLog)
+        Assert.Equal(2, Define_ACC7200.EventRecord.Length)
+        Define_ACC7200.ErrorRead = True
+        Common.ComCmd.ClrEventLog = True
+        Cycle(Function() Not Common.ComCmd.ClrEventLog)
+        Assert.Equal(CUShort(0), ReadReg(40000))
+        Assert.Equal(CUShort(2), ReadReg(10000))
+        Common.ComCmd.ClrEventLog = True
+        Cycle(Function() Not Common.ComCmd.ClrEventLog)
+        Assert.Equal(CUShort(0), ReadReg(10000))
+    End Sub
+
+    <Fact>
+    Public Sub BlackBox_ReadsTheEventAndItsSamples_ThenClears()
+        Common.ComCmd.ReadMoreEventLog_Big = True
+        Cycle(Function() Not Common.ComCmd.ReadMoreEventLog_Big)
+        Assert.Equal(1, Mod_MoreEvent.MoreEventRecord_Big.Length)
+        Mod_MoreEvent.MoreEventRecord_SmallAddr = Mod_MoreEvent.MoreEventRecord_Big(0).MoreEvent_SmallAddr
+        Common.ComCmd.ReadMoreEventLog_Small = True
+        Cycle(Function() Not Common.ComCmd.ReadMoreEventLog_Small)
+        Assert.Equal("1500", Mod_MoreEvent.MoreEventRecord_Small(0).转速)
+        Common.ComCmd.ClrMoreEventLog = True
+        Cycle(Function() Not Common.ComCmd.ClrMoreEventLog)
+        Assert.Equal(CUShort(0), ReadReg(30000))
+    End Sub
+
+    <Fact>
+    Public Sub RemoteControl_SetsTheCoil_AndTheClockIsWritten()
+        Define_ACC7200.RemoteContorlFlag = 1
+        Common.ComCmd.RemoteControl = 22
+        Cycle(Function() Common.ComCmd.RemoteControl = 0)
+        Assert.True(Common_ACC7200.ReadWriteData(1, 1, 16, 16))
+        Assert.Equal(CUShort(&H2000), Define_ACC7200.InData(0))
+        Define_ACC7200.JZDataBuf = New Long() {27}
+        Common.ComCmd.WriteJZData = Mod_Enum_ACC7200.JianKongAddr + 73
+        Cycle(Function() Common.ComCmd.WriteJZData = 0)
+        Assert.Equal(CUShort(27), ReadReg(Mod_Enum_ACC7200.JianKongAddr + 73))
+    End Sub
+
+    <Fact>
+    Public Sub AnotherModelOnTheLine_IsNotPolled()
+        Assert.True(Common_ACC7200.ReadWriteData(1, 6, Mod_Enum_ACC7200.JianKongAddr + 65, 17202))
+        Try
+            Common.MonitorName = ""
+            Define_ACC7200.WorkNum = 0
+            Cycle(Function() Define_ACC7200.WorkNum > 2)
+            Assert.Equal("ACC7201-ZB-ZJ", Common.MonitorName)
+            Assert.True(Define_ACC7200.WorkNum <= 2)
+        Finally
+            Common_ACC7200.ReadWriteData(1, 6, Mod_Enum_ACC7200.JianKongAddr + 65, 17201)
+        End Try
+    End Sub
+End Class
