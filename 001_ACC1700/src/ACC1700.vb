@@ -422,8 +422,8 @@ Public Class ACC1700
         ' The page caption repeats the localized node text.
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        ' No AutoSize: a maximized MDI child fills the client area anyway, and under Mono an
-        ' auto-sized maximized child resizes itself against the MDI layout without end.
+        fr.AutoSize = True
+        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
         ' Every page is a maximized MDI child without a control box, so it is only replaced by
         ' clicking another node.
         fr.MdiParent = Frm_MDI

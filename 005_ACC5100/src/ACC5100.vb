@@ -470,8 +470,8 @@ Public Class ACC5100
         ' The window caption takes the node text, like the header.
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        ' No AutoSize: a maximized MDI child fills the client area anyway, and under Mono an
-        ' auto-sized maximized child resizes itself against the MDI layout without end.
+        fr.AutoSize = True
+        fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         ' The page becomes a maximized child of Frm_MDI with no control box. It can only be left
         ' by picking another node, which closes it at the top of this sub.
         fr.MdiParent = Frm_MDI

@@ -457,7 +457,7 @@ Module Common_ACC7100
         Dim ByteData(Count - 1) As Byte
         For n As Integer = 0 To Count - 1
             If n < Str.Length Then
-                ByteData(n) = IIf(AscW(Str(n)) > 127, 32, AscW(Str(n)))
+                ByteData(n) = If(AscW(Str(n)) > 127, 32, AscW(Str(n)))
             Else
                 ByteData(n) = CByte(InitValue And 255)
             End If
@@ -471,7 +471,7 @@ Module Common_ACC7100
         Str = Trim(Str)
         If Str.Length > Count Then Str = Left(Str, Count)
         For n As Integer = 0 To Count - 1
-            ConfigList(StartIndex + n).IndataValue = IIf(n < Str.Length, AscW(Str(n)), 0)
+            ConfigList(StartIndex + n).IndataValue = If(n < Str.Length, AscW(Str(n)), 0)
         Next
     End Sub
 

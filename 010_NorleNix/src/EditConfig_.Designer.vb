@@ -49,15 +49,15 @@ Partial Class EditConfig_
         '
         'LblUnit
         '
+        Me.LblUnit.AutoSize = True
         Me.LblUnit.Location = New System.Drawing.Point(478, 7)
         Me.LblUnit.Name = "LblUnit"
-        Me.LblUnit.Size = New System.Drawing.Size(40, 16)
         '
         'LblRange
         '
+        Me.LblRange.AutoSize = True
         Me.LblRange.Location = New System.Drawing.Point(518, 7)
         Me.LblRange.Name = "LblRange"
-        Me.LblRange.Size = New System.Drawing.Size(120, 16)
         '
         'LblView
         '

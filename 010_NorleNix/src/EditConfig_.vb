@@ -57,6 +57,7 @@ Public Class EditConfig_
         End Get
         Set(ByVal value As String)
             LblUnit.Text = value
+            Arrange()
         End Set
     End Property
     Public Property CRange() As String
@@ -65,6 +66,7 @@ Public Class EditConfig_
         End Get
         Set(ByVal value As String)
             LblRange.Text = value
+            Arrange()
         End Set
     End Property
     Public Property CViewStyle As CVType
@@ -138,8 +140,7 @@ Public Class EditConfig_
         End Get
         Set(ByVal value As Long)
             _CNumRightMove = value
-            myNumeric1.Left = 396 + value
-            LblUnit.Left = 478 + value
+            Arrange()
         End Set
     End Property
     Public Property CRangeRightMove() As Long
@@ -148,7 +149,7 @@ Public Class EditConfig_
         End Get
         Set(ByVal value As Long)
             _CRangeRightMove = value
-            LblRange.Left = 518 + value
+            Arrange()
         End Set
     End Property
 
@@ -165,12 +166,22 @@ Public Class EditConfig_
         End Set
     End Property
 
+    ''' <summary>Numeric box, unit, range and value text left to right, moved by the offsets and never overlapping.</summary>
+    Private Sub Arrange()
+        myNumeric1.Left = 396 + _CNumRightMove
+        LblUnit.Left = myNumeric1.Right + 2
+        LblRange.Left = Math.Max(LblUnit.Right + 4, 518 + _CRangeRightMove)
+        LblView.Left = Math.Max(LblRange.Right + 8, 640)
+    End Sub
+
     Private Sub ApplyLimits()
         Syncing = True
         Dim tMin As Integer = CInt(Math.Min(_CTrackMin, _CTrackMax)), tMax As Integer = CInt(Math.Max(_CTrackMin, _CTrackMax))
         myTrackBar1.Minimum = Math.Min(tMin, myTrackBar1.Maximum)
         myTrackBar1.Maximum = tMax
         myTrackBar1.Minimum = tMin
+        myTrackBar1.TickFrequency = Math.Max(1, (tMax - tMin) \ 10)
+        myTrackBar1.LargeChange = myTrackBar1.TickFrequency
         Dim nMin As Decimal = CDec(Math.Min(_CNumMin, _CNumMax)), nMax As Decimal = CDec(Math.Max(_CNumMin, _CNumMax))
         myNumeric1.Minimum = Math.Min(nMin, myNumeric1.Maximum)
         myNumeric1.Maximum = nMax

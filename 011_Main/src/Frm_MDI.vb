@@ -117,7 +117,11 @@ Public Class Frm_MDI
     End Sub
 
     Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles TreeView1.AfterSelect
-        If Plugin IsNot Nothing Then Plugin.TreeViewEvents(e)
+        If Plugin Is Nothing Then Return
+        Plugin.TreeViewEvents(e)
+        ' A maximized page fills the MDI area; under Mono an auto-sized maximized child lays itself
+        ' out without end, and the comm code's DoEvents would never return.
+        fr.AutoSize = False
     End Sub
 
     Private Sub MnuLanguage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuChinese.Click, MnuEnglish.Click, MnuTraditional.Click

@@ -14,7 +14,7 @@ Imports ACC4100
 Public Class ACC4100Tests
 
     Friend Shared Function NewPlugin(ByVal model As String) As Common
-        If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True}
+        If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True, .Size = New Size(1280, 900)}
         Common.Frm_MDI.Show()
         Common.frmMain = Common.Frm_MDI
         Common.TopLable = New Label
