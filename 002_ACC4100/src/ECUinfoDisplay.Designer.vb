@@ -1298,8 +1298,7 @@ Partial Class ECUinfoDisplay
         '
         'ECUinfoDisplay
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(760, 1832)
         Me.Controls.Add(Me.Panel1)
         Me.Name = "ECUinfoDisplay"

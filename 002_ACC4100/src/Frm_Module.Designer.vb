@@ -275,8 +275,7 @@ Partial Class Frm_Module
         '
         'Frm_Module
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(760, 403)
         Me.Controls.Add(Me.Panel1)
         Me.Name = "Frm_Module"

@@ -308,8 +308,7 @@ Partial Class Frm_RDCurve
         '
         'Frm_RDCurve
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(760, 437)
         Me.Controls.Add(Me.Panel1)
         Me.Name = "Frm_RDCurve"

@@ -458,8 +458,7 @@ Partial Class Frm_Sensor_5_8
         '
         'Frm_Sensor_5_8
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(760, 685)
         Me.Controls.Add(Me.Panel1)
         Me.Name = "Frm_Sensor_5_8"

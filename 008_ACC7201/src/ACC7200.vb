@@ -305,6 +305,7 @@ Public Class ACC7200
         Next
         TV.Nodes("Monitor").Nodes.Add("AIN8Monitor", GetLanString(0, {"AIN8监控"}, {"AIN8監控"}, {"AIN8 Monitor"}))
         TV.Nodes("Adjust").Nodes.Add("DataAdjust", GetLanString(0, {"数据校准"}, {"數據校準"}, {"Data Calibrate"}))
+        TV.Nodes("Adjust").Nodes.Add("WriteLanguage", GetLanString(0, {"写入语言包"}, {"寫入語言包"}, {"Write Language Pack"}))
         ' Setting SelectedNode raises the tree's selection events, so the attached handler runs
         ' for the Config root. Nodes(0) always exists because every branch adds Config first.
         TV.Nodes(0).Expand()
@@ -490,6 +491,8 @@ Public Class ACC7200
 
             Case ("DataAdjust")
                 fr = New Frm_Calibrate_VoltCurrent
+            Case ("WriteLanguage")
+                fr = New Frm_WriteLanguage
             Case ("Deadline")
                 ' Same pattern as Lock, with a different Tag for the dialog.
                 Dim dlg As InPW

@@ -44,6 +44,31 @@ Public Class ConfigPage
         Fields.Add(New Field With {.Block = block, .Index = index, .Names = {c, tw, e}, .Ctl = ed})
     End Sub
 
+    ''' <summary>A button; the page's values are stored before the action and read back after it.</summary>
+    Protected Sub AddButton(ByVal c As String, ByVal tw As String, ByVal e As String, ByVal action As Action)
+        Dim b As New Button With {.Size = New Size(120, 25)}
+        AddHandler b.Click, Sub()
+                                WriteValue()
+                                action()
+                                ReadValue()
+                            End Sub
+        Fields.Add(New Field With {.Names = {c, tw, e}, .Ctl = b})
+    End Sub
+
+    ''' <summary>
+    ''' The curve dialog of a sensor block (Frm_curve for BigConfig_Sensor, Frm_AIN8_2curve for
+    ''' BigConfig_AIN8_2): Tag = sensor index, Curve_CommBox = this page's curve type list (field 2),
+    ''' Curve_Type 0 temperature, 1 pressure, 2 level.
+    ''' </summary>
+    Protected Sub ShowCurve(ByVal dlg As Form, ByVal sensorIndex As Integer, ByVal curveType As Integer)
+        Curve_CommBox = CType(Fields(2).Ctl, ComboBox)
+        Curve_Type = CByte(Math.Max(0, Math.Min(2, curveType)))
+        Curve_Caption = Me.Text
+        Curve_MPa = False
+        dlg.Tag = sensorIndex
+        dlg.ShowDialog()
+    End Sub
+
     ''' <summary>A register holding an item index of a list (three languages).</summary>
     Protected Sub AddList(ByVal block As Func(Of BigConfig), ByVal index As Integer, ByVal c As String, ByVal tw As String, ByVal e As String, ByVal listC() As String, ByVal listTW() As String, ByVal listE() As String)
         Dim cb As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 250, .Left = 200}
@@ -77,7 +102,9 @@ Public Class ConfigPage
     Protected Overridable Sub Linguister()
         Dim k As Integer = LanIndex()
         For Each f As Field In Fields
-            If f.Lbl Is Nothing Then
+            If f.Block Is Nothing Then
+                f.Ctl.Text = f.Names(k)
+            ElseIf f.Lbl Is Nothing Then
                 CType(f.Ctl, EditConfig_).CName = f.Names(k)
             Else
                 f.Lbl.Text = f.Names(k)
@@ -92,6 +119,7 @@ Public Class ConfigPage
 
     Protected Overridable Sub ReadValue()
         For Each f As Field In Fields
+            If f.Block Is Nothing Then Continue For
             Dim v As Integer = f.Block().ConfigList(f.Index).IndataValue
             If f.Lbl Is Nothing Then
                 CType(f.Ctl, EditConfig_).CValue = v
@@ -104,6 +132,7 @@ Public Class ConfigPage
 
     Protected Overridable Sub WriteValue()
         For Each f As Field In Fields
+            If f.Block Is Nothing Then Continue For
             If f.Lbl Is Nothing Then
                 f.Block().ConfigList(f.Index).IndataValue = CType(f.Ctl, EditConfig_).CValue
             ElseIf CType(f.Ctl, ComboBox).SelectedIndex >= 0 Then

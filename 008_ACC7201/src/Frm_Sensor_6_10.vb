@@ -38,5 +38,6 @@ Public Class Frm_Sensor_6_10
         AddNum(Function() BigConfig_Sensor, b + 31, "曲线第6点Y", "曲綫第6點Y", "Curve Point 6 Y")
         AddNum(Function() BigConfig_Sensor, b + 32, "曲线第7点Y", "曲綫第7點Y", "Curve Point 7 Y")
         AddNum(Function() BigConfig_Sensor, b + 33, "曲线第8点Y", "曲綫第8點Y", "Curve Point 8 Y")
+        AddButton("曲线", "曲綫", "Curve", Sub() ShowCurve(New Frm_curve, 2 + CInt(Me.Tag), CType(Fields(1).Ctl, ComboBox).SelectedIndex - 1))
     End Sub
 End Class

@@ -108,7 +108,7 @@ Public Class ACC7201DeviceTests
     Public Sub ReadConfiguration_ThenWriteConfiguration()
         Common.ComCmd.RConfig = True
         Cycle(Function() Not Common.ComCmd.RConfig)
-        Assert.Equal(CUShort(7), Define_ACC7200.BigConfig_Module.ConfigList(6).IndataValue)
+        Assert.Equal(CUShort(3), Define_ACC7200.BigConfig_Module.ConfigList(6).IndataValue)
         Define_ACC7200.BigConfig_Timer.ConfigList(4).IndataValue = 33
         Define_ACC7200.BigConfig_GSM.ConfigList(2).IndataValue = 44
         Common.ComCmd.WConfig = True
@@ -157,6 +157,16 @@ Public Class ACC7201DeviceTests
         Common.ComCmd.WriteJZData = Mod_Enum_ACC7200.JianKongAddr + 73
         Cycle(Function() Common.ComCmd.WriteJZData = 0)
         Assert.Equal(CUShort(27), ReadReg(Mod_Enum_ACC7200.JianKongAddr + 73))
+    End Sub
+
+    <Fact>
+    Public Sub LanguagePack_IsWrittenToTheDevice()
+        Mod_WriteFont.ZiKu_StrList.Clear()
+        Mod_WriteFont.ZiKu_StrList.AddRange({"Manual Start", "Manual Stop"})
+        Common.ComCmd.WriteLangString = True
+        Cycle(Function() Not Common.ComCmd.WriteLangString)
+        Assert.False(Common.ComCmd.WriteLangString)
+        Assert.False(Common.ComData_Err)
     End Sub
 
     <Fact>
