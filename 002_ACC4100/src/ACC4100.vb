@@ -243,6 +243,10 @@ Public Class ACC4100
     ''' </summary>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
+    ''' <summary>The model's engine page; ACC4100B has its own.</summary>
+    Protected Overridable Function EnginePage() As Form
+        Return New Frm_Engine
+    End Function
     Public Overrides Sub TreeViewEvents(ByVal e As TreeViewEventArgs)
         ' The previous fr is closed before a new form is assigned, so only one editor form is
         ' shown at a time.
@@ -259,7 +263,7 @@ Public Class ACC4100
             Case "Timer"
                 fr = New Frm_StateDelay
             Case "Engine", "EngineSet"
-                fr = New Frm_Engine
+                fr = EnginePage()
             Case "EngineBat"
                 fr = New Frm_Volt
             Case "EngineSpend"
@@ -613,8 +617,8 @@ Public Class ACC4100
 
             SingleNode = xmlDoc.SelectSingleNode("//ConName")      '获取模块名称
             ' A file without ConName throws into the Catch and returns False.
-            If SingleNode.InnerText = "ACC4100" Then
-                ModName = "ACC4100"
+            If SingleNode.InnerText = ContrConfigName Then
+                ModName = ContrConfigName
             Else
                 Return False
             End If

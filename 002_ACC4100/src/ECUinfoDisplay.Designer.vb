@@ -165,7 +165,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_1.CNumMin = 0.0R
         Me.EditConfig_1.CNumPoint = 0.0R
         Me.EditConfig_1.CRange = "(0-65535)"
-        Me.EditConfig_1.CTrackMax = 100.0R
+        Me.EditConfig_1.CTrackMax = 65535.0R
         Me.EditConfig_1.CTrackMin = 0.0R
         Me.EditConfig_1.CUnit = ""
         Me.EditConfig_1.CValue = CType(0, Long)
@@ -185,7 +185,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_2.CNumMin = 0.0R
         Me.EditConfig_2.CNumPoint = 0.0R
         Me.EditConfig_2.CRange = "(0-65535)"
-        Me.EditConfig_2.CTrackMax = 100.0R
+        Me.EditConfig_2.CTrackMax = 65535.0R
         Me.EditConfig_2.CTrackMin = 0.0R
         Me.EditConfig_2.CUnit = ""
         Me.EditConfig_2.CValue = CType(0, Long)
@@ -205,7 +205,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_3.CNumMin = 0.0R
         Me.EditConfig_3.CNumPoint = 0.0R
         Me.EditConfig_3.CRange = "(0-65535)"
-        Me.EditConfig_3.CTrackMax = 100.0R
+        Me.EditConfig_3.CTrackMax = 65535.0R
         Me.EditConfig_3.CTrackMin = 0.0R
         Me.EditConfig_3.CUnit = ""
         Me.EditConfig_3.CValue = CType(0, Long)
@@ -225,7 +225,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_4.CNumMin = 0.0R
         Me.EditConfig_4.CNumPoint = 0.0R
         Me.EditConfig_4.CRange = "(0-65535)"
-        Me.EditConfig_4.CTrackMax = 100.0R
+        Me.EditConfig_4.CTrackMax = 65535.0R
         Me.EditConfig_4.CTrackMin = 0.0R
         Me.EditConfig_4.CUnit = ""
         Me.EditConfig_4.CValue = CType(0, Long)
@@ -245,7 +245,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_5.CNumMin = 0.0R
         Me.EditConfig_5.CNumPoint = 0.0R
         Me.EditConfig_5.CRange = "(0-65535)"
-        Me.EditConfig_5.CTrackMax = 100.0R
+        Me.EditConfig_5.CTrackMax = 65535.0R
         Me.EditConfig_5.CTrackMin = 0.0R
         Me.EditConfig_5.CUnit = ""
         Me.EditConfig_5.CValue = CType(0, Long)
@@ -265,7 +265,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_6.CNumMin = 0.0R
         Me.EditConfig_6.CNumPoint = 0.0R
         Me.EditConfig_6.CRange = "(0-65535)"
-        Me.EditConfig_6.CTrackMax = 100.0R
+        Me.EditConfig_6.CTrackMax = 65535.0R
         Me.EditConfig_6.CTrackMin = 0.0R
         Me.EditConfig_6.CUnit = ""
         Me.EditConfig_6.CValue = CType(0, Long)
@@ -285,7 +285,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_7.CNumMin = 0.0R
         Me.EditConfig_7.CNumPoint = 0.0R
         Me.EditConfig_7.CRange = "(0-65535)"
-        Me.EditConfig_7.CTrackMax = 100.0R
+        Me.EditConfig_7.CTrackMax = 65535.0R
         Me.EditConfig_7.CTrackMin = 0.0R
         Me.EditConfig_7.CUnit = ""
         Me.EditConfig_7.CValue = CType(0, Long)
@@ -305,7 +305,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_8.CNumMin = 0.0R
         Me.EditConfig_8.CNumPoint = 0.0R
         Me.EditConfig_8.CRange = "(0-65535)"
-        Me.EditConfig_8.CTrackMax = 100.0R
+        Me.EditConfig_8.CTrackMax = 65535.0R
         Me.EditConfig_8.CTrackMin = 0.0R
         Me.EditConfig_8.CUnit = ""
         Me.EditConfig_8.CValue = CType(0, Long)
@@ -325,7 +325,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_9.CNumMin = 0.0R
         Me.EditConfig_9.CNumPoint = 0.0R
         Me.EditConfig_9.CRange = "(0-65535)"
-        Me.EditConfig_9.CTrackMax = 100.0R
+        Me.EditConfig_9.CTrackMax = 65535.0R
         Me.EditConfig_9.CTrackMin = 0.0R
         Me.EditConfig_9.CUnit = ""
         Me.EditConfig_9.CValue = CType(0, Long)
@@ -345,7 +345,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_10.CNumMin = 0.0R
         Me.EditConfig_10.CNumPoint = 0.0R
         Me.EditConfig_10.CRange = "(0-65535)"
-        Me.EditConfig_10.CTrackMax = 100.0R
+        Me.EditConfig_10.CTrackMax = 65535.0R
         Me.EditConfig_10.CTrackMin = 0.0R
         Me.EditConfig_10.CUnit = ""
         Me.EditConfig_10.CValue = CType(0, Long)
@@ -365,7 +365,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_11.CNumMin = 0.0R
         Me.EditConfig_11.CNumPoint = 0.0R
         Me.EditConfig_11.CRange = "(0-65535)"
-        Me.EditConfig_11.CTrackMax = 100.0R
+        Me.EditConfig_11.CTrackMax = 65535.0R
         Me.EditConfig_11.CTrackMin = 0.0R
         Me.EditConfig_11.CUnit = ""
         Me.EditConfig_11.CValue = CType(0, Long)
@@ -385,7 +385,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_12.CNumMin = 0.0R
         Me.EditConfig_12.CNumPoint = 0.0R
         Me.EditConfig_12.CRange = "(0-65535)"
-        Me.EditConfig_12.CTrackMax = 100.0R
+        Me.EditConfig_12.CTrackMax = 65535.0R
         Me.EditConfig_12.CTrackMin = 0.0R
         Me.EditConfig_12.CUnit = ""
         Me.EditConfig_12.CValue = CType(0, Long)
@@ -405,7 +405,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_13.CNumMin = 0.0R
         Me.EditConfig_13.CNumPoint = 0.0R
         Me.EditConfig_13.CRange = "(0-65535)"
-        Me.EditConfig_13.CTrackMax = 100.0R
+        Me.EditConfig_13.CTrackMax = 65535.0R
         Me.EditConfig_13.CTrackMin = 0.0R
         Me.EditConfig_13.CUnit = ""
         Me.EditConfig_13.CValue = CType(0, Long)
@@ -425,7 +425,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_14.CNumMin = 0.0R
         Me.EditConfig_14.CNumPoint = 0.0R
         Me.EditConfig_14.CRange = "(0-65535)"
-        Me.EditConfig_14.CTrackMax = 100.0R
+        Me.EditConfig_14.CTrackMax = 65535.0R
         Me.EditConfig_14.CTrackMin = 0.0R
         Me.EditConfig_14.CUnit = ""
         Me.EditConfig_14.CValue = CType(0, Long)
@@ -445,7 +445,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_15.CNumMin = 0.0R
         Me.EditConfig_15.CNumPoint = 0.0R
         Me.EditConfig_15.CRange = "(0-65535)"
-        Me.EditConfig_15.CTrackMax = 100.0R
+        Me.EditConfig_15.CTrackMax = 65535.0R
         Me.EditConfig_15.CTrackMin = 0.0R
         Me.EditConfig_15.CUnit = ""
         Me.EditConfig_15.CValue = CType(0, Long)
@@ -465,7 +465,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_16.CNumMin = 0.0R
         Me.EditConfig_16.CNumPoint = 0.0R
         Me.EditConfig_16.CRange = "(0-65535)"
-        Me.EditConfig_16.CTrackMax = 100.0R
+        Me.EditConfig_16.CTrackMax = 65535.0R
         Me.EditConfig_16.CTrackMin = 0.0R
         Me.EditConfig_16.CUnit = ""
         Me.EditConfig_16.CValue = CType(0, Long)
@@ -485,7 +485,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_17.CNumMin = 0.0R
         Me.EditConfig_17.CNumPoint = 0.0R
         Me.EditConfig_17.CRange = "(0-65535)"
-        Me.EditConfig_17.CTrackMax = 100.0R
+        Me.EditConfig_17.CTrackMax = 65535.0R
         Me.EditConfig_17.CTrackMin = 0.0R
         Me.EditConfig_17.CUnit = ""
         Me.EditConfig_17.CValue = CType(0, Long)
@@ -505,7 +505,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_18.CNumMin = 0.0R
         Me.EditConfig_18.CNumPoint = 0.0R
         Me.EditConfig_18.CRange = "(0-65535)"
-        Me.EditConfig_18.CTrackMax = 100.0R
+        Me.EditConfig_18.CTrackMax = 65535.0R
         Me.EditConfig_18.CTrackMin = 0.0R
         Me.EditConfig_18.CUnit = ""
         Me.EditConfig_18.CValue = CType(0, Long)
@@ -525,7 +525,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_19.CNumMin = 0.0R
         Me.EditConfig_19.CNumPoint = 0.0R
         Me.EditConfig_19.CRange = "(0-65535)"
-        Me.EditConfig_19.CTrackMax = 100.0R
+        Me.EditConfig_19.CTrackMax = 65535.0R
         Me.EditConfig_19.CTrackMin = 0.0R
         Me.EditConfig_19.CUnit = ""
         Me.EditConfig_19.CValue = CType(0, Long)
@@ -545,7 +545,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_20.CNumMin = 0.0R
         Me.EditConfig_20.CNumPoint = 0.0R
         Me.EditConfig_20.CRange = "(0-65535)"
-        Me.EditConfig_20.CTrackMax = 100.0R
+        Me.EditConfig_20.CTrackMax = 65535.0R
         Me.EditConfig_20.CTrackMin = 0.0R
         Me.EditConfig_20.CUnit = ""
         Me.EditConfig_20.CValue = CType(0, Long)
@@ -565,7 +565,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_21.CNumMin = 0.0R
         Me.EditConfig_21.CNumPoint = 0.0R
         Me.EditConfig_21.CRange = "(0-65535)"
-        Me.EditConfig_21.CTrackMax = 100.0R
+        Me.EditConfig_21.CTrackMax = 65535.0R
         Me.EditConfig_21.CTrackMin = 0.0R
         Me.EditConfig_21.CUnit = ""
         Me.EditConfig_21.CValue = CType(0, Long)
@@ -585,7 +585,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_22.CNumMin = 0.0R
         Me.EditConfig_22.CNumPoint = 0.0R
         Me.EditConfig_22.CRange = "(0-65535)"
-        Me.EditConfig_22.CTrackMax = 100.0R
+        Me.EditConfig_22.CTrackMax = 65535.0R
         Me.EditConfig_22.CTrackMin = 0.0R
         Me.EditConfig_22.CUnit = ""
         Me.EditConfig_22.CValue = CType(0, Long)
@@ -605,7 +605,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_23.CNumMin = 0.0R
         Me.EditConfig_23.CNumPoint = 0.0R
         Me.EditConfig_23.CRange = "(0-65535)"
-        Me.EditConfig_23.CTrackMax = 100.0R
+        Me.EditConfig_23.CTrackMax = 65535.0R
         Me.EditConfig_23.CTrackMin = 0.0R
         Me.EditConfig_23.CUnit = ""
         Me.EditConfig_23.CValue = CType(0, Long)
@@ -625,7 +625,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_24.CNumMin = 0.0R
         Me.EditConfig_24.CNumPoint = 0.0R
         Me.EditConfig_24.CRange = "(0-65535)"
-        Me.EditConfig_24.CTrackMax = 100.0R
+        Me.EditConfig_24.CTrackMax = 65535.0R
         Me.EditConfig_24.CTrackMin = 0.0R
         Me.EditConfig_24.CUnit = ""
         Me.EditConfig_24.CValue = CType(0, Long)
@@ -645,7 +645,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_25.CNumMin = 0.0R
         Me.EditConfig_25.CNumPoint = 0.0R
         Me.EditConfig_25.CRange = "(0-65535)"
-        Me.EditConfig_25.CTrackMax = 100.0R
+        Me.EditConfig_25.CTrackMax = 65535.0R
         Me.EditConfig_25.CTrackMin = 0.0R
         Me.EditConfig_25.CUnit = ""
         Me.EditConfig_25.CValue = CType(0, Long)
@@ -665,7 +665,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_26.CNumMin = 0.0R
         Me.EditConfig_26.CNumPoint = 0.0R
         Me.EditConfig_26.CRange = "(0-65535)"
-        Me.EditConfig_26.CTrackMax = 100.0R
+        Me.EditConfig_26.CTrackMax = 65535.0R
         Me.EditConfig_26.CTrackMin = 0.0R
         Me.EditConfig_26.CUnit = ""
         Me.EditConfig_26.CValue = CType(0, Long)
@@ -685,7 +685,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_27.CNumMin = 0.0R
         Me.EditConfig_27.CNumPoint = 0.0R
         Me.EditConfig_27.CRange = "(0-65535)"
-        Me.EditConfig_27.CTrackMax = 100.0R
+        Me.EditConfig_27.CTrackMax = 65535.0R
         Me.EditConfig_27.CTrackMin = 0.0R
         Me.EditConfig_27.CUnit = ""
         Me.EditConfig_27.CValue = CType(0, Long)
@@ -705,7 +705,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_28.CNumMin = 0.0R
         Me.EditConfig_28.CNumPoint = 0.0R
         Me.EditConfig_28.CRange = "(0-65535)"
-        Me.EditConfig_28.CTrackMax = 100.0R
+        Me.EditConfig_28.CTrackMax = 65535.0R
         Me.EditConfig_28.CTrackMin = 0.0R
         Me.EditConfig_28.CUnit = ""
         Me.EditConfig_28.CValue = CType(0, Long)
@@ -725,7 +725,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_29.CNumMin = 0.0R
         Me.EditConfig_29.CNumPoint = 0.0R
         Me.EditConfig_29.CRange = "(0-65535)"
-        Me.EditConfig_29.CTrackMax = 100.0R
+        Me.EditConfig_29.CTrackMax = 65535.0R
         Me.EditConfig_29.CTrackMin = 0.0R
         Me.EditConfig_29.CUnit = ""
         Me.EditConfig_29.CValue = CType(0, Long)
@@ -745,7 +745,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_30.CNumMin = 0.0R
         Me.EditConfig_30.CNumPoint = 0.0R
         Me.EditConfig_30.CRange = "(0-65535)"
-        Me.EditConfig_30.CTrackMax = 100.0R
+        Me.EditConfig_30.CTrackMax = 65535.0R
         Me.EditConfig_30.CTrackMin = 0.0R
         Me.EditConfig_30.CUnit = ""
         Me.EditConfig_30.CValue = CType(0, Long)
@@ -765,7 +765,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_31.CNumMin = 0.0R
         Me.EditConfig_31.CNumPoint = 0.0R
         Me.EditConfig_31.CRange = "(0-65535)"
-        Me.EditConfig_31.CTrackMax = 100.0R
+        Me.EditConfig_31.CTrackMax = 65535.0R
         Me.EditConfig_31.CTrackMin = 0.0R
         Me.EditConfig_31.CUnit = ""
         Me.EditConfig_31.CValue = CType(0, Long)
@@ -785,7 +785,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_32.CNumMin = 0.0R
         Me.EditConfig_32.CNumPoint = 0.0R
         Me.EditConfig_32.CRange = "(0-65535)"
-        Me.EditConfig_32.CTrackMax = 100.0R
+        Me.EditConfig_32.CTrackMax = 65535.0R
         Me.EditConfig_32.CTrackMin = 0.0R
         Me.EditConfig_32.CUnit = ""
         Me.EditConfig_32.CValue = CType(0, Long)
@@ -805,7 +805,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_33.CNumMin = 0.0R
         Me.EditConfig_33.CNumPoint = 0.0R
         Me.EditConfig_33.CRange = "(0-65535)"
-        Me.EditConfig_33.CTrackMax = 100.0R
+        Me.EditConfig_33.CTrackMax = 65535.0R
         Me.EditConfig_33.CTrackMin = 0.0R
         Me.EditConfig_33.CUnit = ""
         Me.EditConfig_33.CValue = CType(0, Long)
@@ -825,7 +825,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_34.CNumMin = 0.0R
         Me.EditConfig_34.CNumPoint = 0.0R
         Me.EditConfig_34.CRange = "(0-65535)"
-        Me.EditConfig_34.CTrackMax = 100.0R
+        Me.EditConfig_34.CTrackMax = 65535.0R
         Me.EditConfig_34.CTrackMin = 0.0R
         Me.EditConfig_34.CUnit = ""
         Me.EditConfig_34.CValue = CType(0, Long)
@@ -845,7 +845,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_35.CNumMin = 0.0R
         Me.EditConfig_35.CNumPoint = 0.0R
         Me.EditConfig_35.CRange = "(0-65535)"
-        Me.EditConfig_35.CTrackMax = 100.0R
+        Me.EditConfig_35.CTrackMax = 65535.0R
         Me.EditConfig_35.CTrackMin = 0.0R
         Me.EditConfig_35.CUnit = ""
         Me.EditConfig_35.CValue = CType(0, Long)
@@ -865,7 +865,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_36.CNumMin = 0.0R
         Me.EditConfig_36.CNumPoint = 0.0R
         Me.EditConfig_36.CRange = "(0-65535)"
-        Me.EditConfig_36.CTrackMax = 100.0R
+        Me.EditConfig_36.CTrackMax = 65535.0R
         Me.EditConfig_36.CTrackMin = 0.0R
         Me.EditConfig_36.CUnit = ""
         Me.EditConfig_36.CValue = CType(0, Long)
@@ -885,7 +885,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_37.CNumMin = 0.0R
         Me.EditConfig_37.CNumPoint = 0.0R
         Me.EditConfig_37.CRange = "(0-65535)"
-        Me.EditConfig_37.CTrackMax = 100.0R
+        Me.EditConfig_37.CTrackMax = 65535.0R
         Me.EditConfig_37.CTrackMin = 0.0R
         Me.EditConfig_37.CUnit = ""
         Me.EditConfig_37.CValue = CType(0, Long)
@@ -905,7 +905,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_38.CNumMin = 0.0R
         Me.EditConfig_38.CNumPoint = 0.0R
         Me.EditConfig_38.CRange = "(0-65535)"
-        Me.EditConfig_38.CTrackMax = 100.0R
+        Me.EditConfig_38.CTrackMax = 65535.0R
         Me.EditConfig_38.CTrackMin = 0.0R
         Me.EditConfig_38.CUnit = ""
         Me.EditConfig_38.CValue = CType(0, Long)
@@ -925,7 +925,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_39.CNumMin = 0.0R
         Me.EditConfig_39.CNumPoint = 0.0R
         Me.EditConfig_39.CRange = "(0-65535)"
-        Me.EditConfig_39.CTrackMax = 100.0R
+        Me.EditConfig_39.CTrackMax = 65535.0R
         Me.EditConfig_39.CTrackMin = 0.0R
         Me.EditConfig_39.CUnit = ""
         Me.EditConfig_39.CValue = CType(0, Long)
@@ -945,7 +945,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_40.CNumMin = 0.0R
         Me.EditConfig_40.CNumPoint = 0.0R
         Me.EditConfig_40.CRange = "(0-65535)"
-        Me.EditConfig_40.CTrackMax = 100.0R
+        Me.EditConfig_40.CTrackMax = 65535.0R
         Me.EditConfig_40.CTrackMin = 0.0R
         Me.EditConfig_40.CUnit = ""
         Me.EditConfig_40.CValue = CType(0, Long)
@@ -965,7 +965,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_41.CNumMin = 0.0R
         Me.EditConfig_41.CNumPoint = 0.0R
         Me.EditConfig_41.CRange = "(0-65535)"
-        Me.EditConfig_41.CTrackMax = 100.0R
+        Me.EditConfig_41.CTrackMax = 65535.0R
         Me.EditConfig_41.CTrackMin = 0.0R
         Me.EditConfig_41.CUnit = ""
         Me.EditConfig_41.CValue = CType(0, Long)
@@ -985,7 +985,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_42.CNumMin = 0.0R
         Me.EditConfig_42.CNumPoint = 0.0R
         Me.EditConfig_42.CRange = "(0-65535)"
-        Me.EditConfig_42.CTrackMax = 100.0R
+        Me.EditConfig_42.CTrackMax = 65535.0R
         Me.EditConfig_42.CTrackMin = 0.0R
         Me.EditConfig_42.CUnit = ""
         Me.EditConfig_42.CValue = CType(0, Long)
@@ -1005,7 +1005,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_43.CNumMin = 0.0R
         Me.EditConfig_43.CNumPoint = 0.0R
         Me.EditConfig_43.CRange = "(0-65535)"
-        Me.EditConfig_43.CTrackMax = 100.0R
+        Me.EditConfig_43.CTrackMax = 65535.0R
         Me.EditConfig_43.CTrackMin = 0.0R
         Me.EditConfig_43.CUnit = ""
         Me.EditConfig_43.CValue = CType(0, Long)
@@ -1025,7 +1025,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_44.CNumMin = 0.0R
         Me.EditConfig_44.CNumPoint = 0.0R
         Me.EditConfig_44.CRange = "(0-65535)"
-        Me.EditConfig_44.CTrackMax = 100.0R
+        Me.EditConfig_44.CTrackMax = 65535.0R
         Me.EditConfig_44.CTrackMin = 0.0R
         Me.EditConfig_44.CUnit = ""
         Me.EditConfig_44.CValue = CType(0, Long)
@@ -1045,7 +1045,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_45.CNumMin = 0.0R
         Me.EditConfig_45.CNumPoint = 0.0R
         Me.EditConfig_45.CRange = "(0-65535)"
-        Me.EditConfig_45.CTrackMax = 100.0R
+        Me.EditConfig_45.CTrackMax = 65535.0R
         Me.EditConfig_45.CTrackMin = 0.0R
         Me.EditConfig_45.CUnit = ""
         Me.EditConfig_45.CValue = CType(0, Long)
@@ -1065,7 +1065,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_46.CNumMin = 0.0R
         Me.EditConfig_46.CNumPoint = 0.0R
         Me.EditConfig_46.CRange = "(0-65535)"
-        Me.EditConfig_46.CTrackMax = 100.0R
+        Me.EditConfig_46.CTrackMax = 65535.0R
         Me.EditConfig_46.CTrackMin = 0.0R
         Me.EditConfig_46.CUnit = ""
         Me.EditConfig_46.CValue = CType(0, Long)
@@ -1085,7 +1085,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_47.CNumMin = 0.0R
         Me.EditConfig_47.CNumPoint = 0.0R
         Me.EditConfig_47.CRange = "(0-65535)"
-        Me.EditConfig_47.CTrackMax = 100.0R
+        Me.EditConfig_47.CTrackMax = 65535.0R
         Me.EditConfig_47.CTrackMin = 0.0R
         Me.EditConfig_47.CUnit = ""
         Me.EditConfig_47.CValue = CType(0, Long)
@@ -1105,7 +1105,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_48.CNumMin = 0.0R
         Me.EditConfig_48.CNumPoint = 0.0R
         Me.EditConfig_48.CRange = "(0-65535)"
-        Me.EditConfig_48.CTrackMax = 100.0R
+        Me.EditConfig_48.CTrackMax = 65535.0R
         Me.EditConfig_48.CTrackMin = 0.0R
         Me.EditConfig_48.CUnit = ""
         Me.EditConfig_48.CValue = CType(0, Long)
@@ -1125,7 +1125,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_49.CNumMin = 0.0R
         Me.EditConfig_49.CNumPoint = 0.0R
         Me.EditConfig_49.CRange = "(0-65535)"
-        Me.EditConfig_49.CTrackMax = 100.0R
+        Me.EditConfig_49.CTrackMax = 65535.0R
         Me.EditConfig_49.CTrackMin = 0.0R
         Me.EditConfig_49.CUnit = ""
         Me.EditConfig_49.CValue = CType(0, Long)
@@ -1145,7 +1145,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_50.CNumMin = 0.0R
         Me.EditConfig_50.CNumPoint = 0.0R
         Me.EditConfig_50.CRange = "(0-65535)"
-        Me.EditConfig_50.CTrackMax = 100.0R
+        Me.EditConfig_50.CTrackMax = 65535.0R
         Me.EditConfig_50.CTrackMin = 0.0R
         Me.EditConfig_50.CUnit = ""
         Me.EditConfig_50.CValue = CType(0, Long)
@@ -1165,7 +1165,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_51.CNumMin = 0.0R
         Me.EditConfig_51.CNumPoint = 0.0R
         Me.EditConfig_51.CRange = "(0-65535)"
-        Me.EditConfig_51.CTrackMax = 100.0R
+        Me.EditConfig_51.CTrackMax = 65535.0R
         Me.EditConfig_51.CTrackMin = 0.0R
         Me.EditConfig_51.CUnit = ""
         Me.EditConfig_51.CValue = CType(0, Long)
@@ -1185,7 +1185,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_52.CNumMin = 0.0R
         Me.EditConfig_52.CNumPoint = 0.0R
         Me.EditConfig_52.CRange = "(0-65535)"
-        Me.EditConfig_52.CTrackMax = 100.0R
+        Me.EditConfig_52.CTrackMax = 65535.0R
         Me.EditConfig_52.CTrackMin = 0.0R
         Me.EditConfig_52.CUnit = ""
         Me.EditConfig_52.CValue = CType(0, Long)
@@ -1205,7 +1205,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_53.CNumMin = 0.0R
         Me.EditConfig_53.CNumPoint = 0.0R
         Me.EditConfig_53.CRange = "(0-65535)"
-        Me.EditConfig_53.CTrackMax = 100.0R
+        Me.EditConfig_53.CTrackMax = 65535.0R
         Me.EditConfig_53.CTrackMin = 0.0R
         Me.EditConfig_53.CUnit = ""
         Me.EditConfig_53.CValue = CType(0, Long)
@@ -1225,7 +1225,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_54.CNumMin = 0.0R
         Me.EditConfig_54.CNumPoint = 0.0R
         Me.EditConfig_54.CRange = "(0-65535)"
-        Me.EditConfig_54.CTrackMax = 100.0R
+        Me.EditConfig_54.CTrackMax = 65535.0R
         Me.EditConfig_54.CTrackMin = 0.0R
         Me.EditConfig_54.CUnit = ""
         Me.EditConfig_54.CValue = CType(0, Long)
@@ -1245,7 +1245,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_55.CNumMin = 0.0R
         Me.EditConfig_55.CNumPoint = 0.0R
         Me.EditConfig_55.CRange = "(0-65535)"
-        Me.EditConfig_55.CTrackMax = 100.0R
+        Me.EditConfig_55.CTrackMax = 65535.0R
         Me.EditConfig_55.CTrackMin = 0.0R
         Me.EditConfig_55.CUnit = ""
         Me.EditConfig_55.CValue = CType(0, Long)
@@ -1265,7 +1265,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_56.CNumMin = 0.0R
         Me.EditConfig_56.CNumPoint = 0.0R
         Me.EditConfig_56.CRange = "(0-65535)"
-        Me.EditConfig_56.CTrackMax = 100.0R
+        Me.EditConfig_56.CTrackMax = 65535.0R
         Me.EditConfig_56.CTrackMin = 0.0R
         Me.EditConfig_56.CUnit = ""
         Me.EditConfig_56.CValue = CType(0, Long)
@@ -1285,7 +1285,7 @@ Partial Class ECUinfoDisplay
         Me.EditConfig_57.CNumMin = 0.0R
         Me.EditConfig_57.CNumPoint = 0.0R
         Me.EditConfig_57.CRange = "(0-65535)"
-        Me.EditConfig_57.CTrackMax = 100.0R
+        Me.EditConfig_57.CTrackMax = 65535.0R
         Me.EditConfig_57.CTrackMin = 0.0R
         Me.EditConfig_57.CUnit = ""
         Me.EditConfig_57.CValue = CType(0, Long)

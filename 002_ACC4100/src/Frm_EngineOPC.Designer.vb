@@ -75,7 +75,7 @@ Partial Class Frm_EngineOPC
         Me.EditConfig_1.CNumMin = 0.0R
         Me.EditConfig_1.CNumPoint = 0.0R
         Me.EditConfig_1.CRange = "(0-65535)"
-        Me.EditConfig_1.CTrackMax = 100.0R
+        Me.EditConfig_1.CTrackMax = 65535.0R
         Me.EditConfig_1.CTrackMin = 0.0R
         Me.EditConfig_1.CUnit = ""
         Me.EditConfig_1.CValue = CType(0, Long)
@@ -95,7 +95,7 @@ Partial Class Frm_EngineOPC
         Me.EditConfig_2.CNumMin = 0.0R
         Me.EditConfig_2.CNumPoint = 0.0R
         Me.EditConfig_2.CRange = "(0-65535)"
-        Me.EditConfig_2.CTrackMax = 100.0R
+        Me.EditConfig_2.CTrackMax = 65535.0R
         Me.EditConfig_2.CTrackMin = 0.0R
         Me.EditConfig_2.CUnit = ""
         Me.EditConfig_2.CValue = CType(0, Long)
@@ -115,7 +115,7 @@ Partial Class Frm_EngineOPC
         Me.EditConfig_3.CNumMin = 0.0R
         Me.EditConfig_3.CNumPoint = 0.0R
         Me.EditConfig_3.CRange = "(0-65535)"
-        Me.EditConfig_3.CTrackMax = 100.0R
+        Me.EditConfig_3.CTrackMax = 65535.0R
         Me.EditConfig_3.CTrackMin = 0.0R
         Me.EditConfig_3.CUnit = ""
         Me.EditConfig_3.CValue = CType(0, Long)
@@ -135,7 +135,7 @@ Partial Class Frm_EngineOPC
         Me.EditConfig_4.CNumMin = 0.0R
         Me.EditConfig_4.CNumPoint = 0.0R
         Me.EditConfig_4.CRange = "(0-65535)"
-        Me.EditConfig_4.CTrackMax = 100.0R
+        Me.EditConfig_4.CTrackMax = 65535.0R
         Me.EditConfig_4.CTrackMin = 0.0R
         Me.EditConfig_4.CUnit = ""
         Me.EditConfig_4.CValue = CType(0, Long)
@@ -155,7 +155,7 @@ Partial Class Frm_EngineOPC
         Me.EditConfig_5.CNumMin = 0.0R
         Me.EditConfig_5.CNumPoint = 0.0R
         Me.EditConfig_5.CRange = "(0-65535)"
-        Me.EditConfig_5.CTrackMax = 100.0R
+        Me.EditConfig_5.CTrackMax = 65535.0R
         Me.EditConfig_5.CTrackMin = 0.0R
         Me.EditConfig_5.CUnit = ""
         Me.EditConfig_5.CValue = CType(0, Long)
@@ -175,7 +175,7 @@ Partial Class Frm_EngineOPC
         Me.EditConfig_6.CNumMin = 0.0R
         Me.EditConfig_6.CNumPoint = 0.0R
         Me.EditConfig_6.CRange = "(0-65535)"
-        Me.EditConfig_6.CTrackMax = 100.0R
+        Me.EditConfig_6.CTrackMax = 65535.0R
         Me.EditConfig_6.CTrackMin = 0.0R
         Me.EditConfig_6.CUnit = ""
         Me.EditConfig_6.CValue = CType(0, Long)
@@ -195,7 +195,7 @@ Partial Class Frm_EngineOPC
         Me.EditConfig_7.CNumMin = 0.0R
         Me.EditConfig_7.CNumPoint = 0.0R
         Me.EditConfig_7.CRange = "(0-65535)"
-        Me.EditConfig_7.CTrackMax = 100.0R
+        Me.EditConfig_7.CTrackMax = 65535.0R
         Me.EditConfig_7.CTrackMin = 0.0R
         Me.EditConfig_7.CUnit = ""
         Me.EditConfig_7.CValue = CType(0, Long)
@@ -215,7 +215,7 @@ Partial Class Frm_EngineOPC
         Me.EditConfig_8.CNumMin = 0.0R
         Me.EditConfig_8.CNumPoint = 0.0R
         Me.EditConfig_8.CRange = "(0-65535)"
-        Me.EditConfig_8.CTrackMax = 100.0R
+        Me.EditConfig_8.CTrackMax = 65535.0R
         Me.EditConfig_8.CTrackMin = 0.0R
         Me.EditConfig_8.CUnit = ""
         Me.EditConfig_8.CValue = CType(0, Long)
@@ -235,7 +235,7 @@ Partial Class Frm_EngineOPC
         Me.EditConfig_9.CNumMin = 0.0R
         Me.EditConfig_9.CNumPoint = 0.0R
         Me.EditConfig_9.CRange = "(0-65535)"
-        Me.EditConfig_9.CTrackMax = 100.0R
+        Me.EditConfig_9.CTrackMax = 65535.0R
         Me.EditConfig_9.CTrackMin = 0.0R
         Me.EditConfig_9.CUnit = ""
         Me.EditConfig_9.CValue = CType(0, Long)
@@ -255,7 +255,7 @@ Partial Class Frm_EngineOPC
         Me.EditConfig_10.CNumMin = 0.0R
         Me.EditConfig_10.CNumPoint = 0.0R
         Me.EditConfig_10.CRange = "(0-65535)"
-        Me.EditConfig_10.CTrackMax = 100.0R
+        Me.EditConfig_10.CTrackMax = 65535.0R
         Me.EditConfig_10.CTrackMin = 0.0R
         Me.EditConfig_10.CUnit = ""
         Me.EditConfig_10.CValue = CType(0, Long)
@@ -275,7 +275,7 @@ Partial Class Frm_EngineOPC
         Me.EditConfig_11.CNumMin = 0.0R
         Me.EditConfig_11.CNumPoint = 0.0R
         Me.EditConfig_11.CRange = "(0-65535)"
-        Me.EditConfig_11.CTrackMax = 100.0R
+        Me.EditConfig_11.CTrackMax = 65535.0R
         Me.EditConfig_11.CTrackMin = 0.0R
         Me.EditConfig_11.CUnit = ""
         Me.EditConfig_11.CValue = CType(0, Long)
@@ -295,7 +295,7 @@ Partial Class Frm_EngineOPC
         Me.EditConfig_12.CNumMin = 0.0R
         Me.EditConfig_12.CNumPoint = 0.0R
         Me.EditConfig_12.CRange = "(0-65535)"
-        Me.EditConfig_12.CTrackMax = 100.0R
+        Me.EditConfig_12.CTrackMax = 65535.0R
         Me.EditConfig_12.CTrackMin = 0.0R
         Me.EditConfig_12.CUnit = ""
         Me.EditConfig_12.CValue = CType(0, Long)

@@ -109,7 +109,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_1.CNumMin = 0.0R
         Me.EditConfig_1.CNumPoint = 0.0R
         Me.EditConfig_1.CRange = "(0-65535)"
-        Me.EditConfig_1.CTrackMax = 100.0R
+        Me.EditConfig_1.CTrackMax = 65535.0R
         Me.EditConfig_1.CTrackMin = 0.0R
         Me.EditConfig_1.CUnit = ""
         Me.EditConfig_1.CValue = CType(0, Long)
@@ -129,7 +129,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_2.CNumMin = 0.0R
         Me.EditConfig_2.CNumPoint = 0.0R
         Me.EditConfig_2.CRange = "(0-65535)"
-        Me.EditConfig_2.CTrackMax = 100.0R
+        Me.EditConfig_2.CTrackMax = 65535.0R
         Me.EditConfig_2.CTrackMin = 0.0R
         Me.EditConfig_2.CUnit = ""
         Me.EditConfig_2.CValue = CType(0, Long)
@@ -149,7 +149,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_3.CNumMin = 0.0R
         Me.EditConfig_3.CNumPoint = 0.0R
         Me.EditConfig_3.CRange = "(0-65535)"
-        Me.EditConfig_3.CTrackMax = 100.0R
+        Me.EditConfig_3.CTrackMax = 65535.0R
         Me.EditConfig_3.CTrackMin = 0.0R
         Me.EditConfig_3.CUnit = ""
         Me.EditConfig_3.CValue = CType(0, Long)
@@ -169,7 +169,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_4.CNumMin = 0.0R
         Me.EditConfig_4.CNumPoint = 0.0R
         Me.EditConfig_4.CRange = "(0-65535)"
-        Me.EditConfig_4.CTrackMax = 100.0R
+        Me.EditConfig_4.CTrackMax = 65535.0R
         Me.EditConfig_4.CTrackMin = 0.0R
         Me.EditConfig_4.CUnit = ""
         Me.EditConfig_4.CValue = CType(0, Long)
@@ -189,7 +189,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_5.CNumMin = 0.0R
         Me.EditConfig_5.CNumPoint = 0.0R
         Me.EditConfig_5.CRange = "(0-65535)"
-        Me.EditConfig_5.CTrackMax = 100.0R
+        Me.EditConfig_5.CTrackMax = 65535.0R
         Me.EditConfig_5.CTrackMin = 0.0R
         Me.EditConfig_5.CUnit = ""
         Me.EditConfig_5.CValue = CType(0, Long)
@@ -209,7 +209,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_6.CNumMin = 0.0R
         Me.EditConfig_6.CNumPoint = 0.0R
         Me.EditConfig_6.CRange = "(0-65535)"
-        Me.EditConfig_6.CTrackMax = 100.0R
+        Me.EditConfig_6.CTrackMax = 65535.0R
         Me.EditConfig_6.CTrackMin = 0.0R
         Me.EditConfig_6.CUnit = ""
         Me.EditConfig_6.CValue = CType(0, Long)
@@ -229,7 +229,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_7.CNumMin = 0.0R
         Me.EditConfig_7.CNumPoint = 0.0R
         Me.EditConfig_7.CRange = "(0-65535)"
-        Me.EditConfig_7.CTrackMax = 100.0R
+        Me.EditConfig_7.CTrackMax = 65535.0R
         Me.EditConfig_7.CTrackMin = 0.0R
         Me.EditConfig_7.CUnit = ""
         Me.EditConfig_7.CValue = CType(0, Long)
@@ -249,7 +249,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_8.CNumMin = 0.0R
         Me.EditConfig_8.CNumPoint = 0.0R
         Me.EditConfig_8.CRange = "(0-65535)"
-        Me.EditConfig_8.CTrackMax = 100.0R
+        Me.EditConfig_8.CTrackMax = 65535.0R
         Me.EditConfig_8.CTrackMin = 0.0R
         Me.EditConfig_8.CUnit = ""
         Me.EditConfig_8.CValue = CType(0, Long)
@@ -269,7 +269,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_9.CNumMin = 0.0R
         Me.EditConfig_9.CNumPoint = 0.0R
         Me.EditConfig_9.CRange = "(0-65535)"
-        Me.EditConfig_9.CTrackMax = 100.0R
+        Me.EditConfig_9.CTrackMax = 65535.0R
         Me.EditConfig_9.CTrackMin = 0.0R
         Me.EditConfig_9.CUnit = ""
         Me.EditConfig_9.CValue = CType(0, Long)
@@ -289,7 +289,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_10.CNumMin = 0.0R
         Me.EditConfig_10.CNumPoint = 0.0R
         Me.EditConfig_10.CRange = "(0-65535)"
-        Me.EditConfig_10.CTrackMax = 100.0R
+        Me.EditConfig_10.CTrackMax = 65535.0R
         Me.EditConfig_10.CTrackMin = 0.0R
         Me.EditConfig_10.CUnit = ""
         Me.EditConfig_10.CValue = CType(0, Long)
@@ -309,7 +309,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_11.CNumMin = 0.0R
         Me.EditConfig_11.CNumPoint = 0.0R
         Me.EditConfig_11.CRange = "(0-65535)"
-        Me.EditConfig_11.CTrackMax = 100.0R
+        Me.EditConfig_11.CTrackMax = 65535.0R
         Me.EditConfig_11.CTrackMin = 0.0R
         Me.EditConfig_11.CUnit = ""
         Me.EditConfig_11.CValue = CType(0, Long)
@@ -329,7 +329,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_12.CNumMin = 0.0R
         Me.EditConfig_12.CNumPoint = 0.0R
         Me.EditConfig_12.CRange = "(0-65535)"
-        Me.EditConfig_12.CTrackMax = 100.0R
+        Me.EditConfig_12.CTrackMax = 65535.0R
         Me.EditConfig_12.CTrackMin = 0.0R
         Me.EditConfig_12.CUnit = ""
         Me.EditConfig_12.CValue = CType(0, Long)
@@ -349,7 +349,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_13.CNumMin = 0.0R
         Me.EditConfig_13.CNumPoint = 0.0R
         Me.EditConfig_13.CRange = "(0-65535)"
-        Me.EditConfig_13.CTrackMax = 100.0R
+        Me.EditConfig_13.CTrackMax = 65535.0R
         Me.EditConfig_13.CTrackMin = 0.0R
         Me.EditConfig_13.CUnit = ""
         Me.EditConfig_13.CValue = CType(0, Long)
@@ -369,7 +369,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_14.CNumMin = 0.0R
         Me.EditConfig_14.CNumPoint = 0.0R
         Me.EditConfig_14.CRange = "(0-65535)"
-        Me.EditConfig_14.CTrackMax = 100.0R
+        Me.EditConfig_14.CTrackMax = 65535.0R
         Me.EditConfig_14.CTrackMin = 0.0R
         Me.EditConfig_14.CUnit = ""
         Me.EditConfig_14.CValue = CType(0, Long)
@@ -389,7 +389,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_15.CNumMin = 0.0R
         Me.EditConfig_15.CNumPoint = 0.0R
         Me.EditConfig_15.CRange = "(0-65535)"
-        Me.EditConfig_15.CTrackMax = 100.0R
+        Me.EditConfig_15.CTrackMax = 65535.0R
         Me.EditConfig_15.CTrackMin = 0.0R
         Me.EditConfig_15.CUnit = ""
         Me.EditConfig_15.CValue = CType(0, Long)
@@ -409,7 +409,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_16.CNumMin = 0.0R
         Me.EditConfig_16.CNumPoint = 0.0R
         Me.EditConfig_16.CRange = "(0-65535)"
-        Me.EditConfig_16.CTrackMax = 100.0R
+        Me.EditConfig_16.CTrackMax = 65535.0R
         Me.EditConfig_16.CTrackMin = 0.0R
         Me.EditConfig_16.CUnit = ""
         Me.EditConfig_16.CValue = CType(0, Long)
@@ -429,7 +429,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_17.CNumMin = 0.0R
         Me.EditConfig_17.CNumPoint = 0.0R
         Me.EditConfig_17.CRange = "(0-65535)"
-        Me.EditConfig_17.CTrackMax = 100.0R
+        Me.EditConfig_17.CTrackMax = 65535.0R
         Me.EditConfig_17.CTrackMin = 0.0R
         Me.EditConfig_17.CUnit = ""
         Me.EditConfig_17.CValue = CType(0, Long)
@@ -449,7 +449,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_18.CNumMin = 0.0R
         Me.EditConfig_18.CNumPoint = 0.0R
         Me.EditConfig_18.CRange = "(0-65535)"
-        Me.EditConfig_18.CTrackMax = 100.0R
+        Me.EditConfig_18.CTrackMax = 65535.0R
         Me.EditConfig_18.CTrackMin = 0.0R
         Me.EditConfig_18.CUnit = ""
         Me.EditConfig_18.CValue = CType(0, Long)
@@ -469,7 +469,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_19.CNumMin = 0.0R
         Me.EditConfig_19.CNumPoint = 0.0R
         Me.EditConfig_19.CRange = "(0-65535)"
-        Me.EditConfig_19.CTrackMax = 100.0R
+        Me.EditConfig_19.CTrackMax = 65535.0R
         Me.EditConfig_19.CTrackMin = 0.0R
         Me.EditConfig_19.CUnit = ""
         Me.EditConfig_19.CValue = CType(0, Long)
@@ -489,7 +489,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_20.CNumMin = 0.0R
         Me.EditConfig_20.CNumPoint = 0.0R
         Me.EditConfig_20.CRange = "(0-65535)"
-        Me.EditConfig_20.CTrackMax = 100.0R
+        Me.EditConfig_20.CTrackMax = 65535.0R
         Me.EditConfig_20.CTrackMin = 0.0R
         Me.EditConfig_20.CUnit = ""
         Me.EditConfig_20.CValue = CType(0, Long)
@@ -509,7 +509,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_21.CNumMin = 0.0R
         Me.EditConfig_21.CNumPoint = 0.0R
         Me.EditConfig_21.CRange = "(0-65535)"
-        Me.EditConfig_21.CTrackMax = 100.0R
+        Me.EditConfig_21.CTrackMax = 65535.0R
         Me.EditConfig_21.CTrackMin = 0.0R
         Me.EditConfig_21.CUnit = ""
         Me.EditConfig_21.CValue = CType(0, Long)
@@ -529,7 +529,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_22.CNumMin = 0.0R
         Me.EditConfig_22.CNumPoint = 0.0R
         Me.EditConfig_22.CRange = "(0-65535)"
-        Me.EditConfig_22.CTrackMax = 100.0R
+        Me.EditConfig_22.CTrackMax = 65535.0R
         Me.EditConfig_22.CTrackMin = 0.0R
         Me.EditConfig_22.CUnit = ""
         Me.EditConfig_22.CValue = CType(0, Long)
@@ -549,7 +549,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_23.CNumMin = 0.0R
         Me.EditConfig_23.CNumPoint = 0.0R
         Me.EditConfig_23.CRange = "(0-65535)"
-        Me.EditConfig_23.CTrackMax = 100.0R
+        Me.EditConfig_23.CTrackMax = 65535.0R
         Me.EditConfig_23.CTrackMin = 0.0R
         Me.EditConfig_23.CUnit = ""
         Me.EditConfig_23.CValue = CType(0, Long)
@@ -569,7 +569,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_24.CNumMin = 0.0R
         Me.EditConfig_24.CNumPoint = 0.0R
         Me.EditConfig_24.CRange = "(0-65535)"
-        Me.EditConfig_24.CTrackMax = 100.0R
+        Me.EditConfig_24.CTrackMax = 65535.0R
         Me.EditConfig_24.CTrackMin = 0.0R
         Me.EditConfig_24.CUnit = ""
         Me.EditConfig_24.CValue = CType(0, Long)
@@ -589,7 +589,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_25.CNumMin = 0.0R
         Me.EditConfig_25.CNumPoint = 0.0R
         Me.EditConfig_25.CRange = "(0-65535)"
-        Me.EditConfig_25.CTrackMax = 100.0R
+        Me.EditConfig_25.CTrackMax = 65535.0R
         Me.EditConfig_25.CTrackMin = 0.0R
         Me.EditConfig_25.CUnit = ""
         Me.EditConfig_25.CValue = CType(0, Long)
@@ -609,7 +609,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_26.CNumMin = 0.0R
         Me.EditConfig_26.CNumPoint = 0.0R
         Me.EditConfig_26.CRange = "(0-65535)"
-        Me.EditConfig_26.CTrackMax = 100.0R
+        Me.EditConfig_26.CTrackMax = 65535.0R
         Me.EditConfig_26.CTrackMin = 0.0R
         Me.EditConfig_26.CUnit = ""
         Me.EditConfig_26.CValue = CType(0, Long)
@@ -629,7 +629,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_27.CNumMin = 0.0R
         Me.EditConfig_27.CNumPoint = 0.0R
         Me.EditConfig_27.CRange = "(0-65535)"
-        Me.EditConfig_27.CTrackMax = 100.0R
+        Me.EditConfig_27.CTrackMax = 65535.0R
         Me.EditConfig_27.CTrackMin = 0.0R
         Me.EditConfig_27.CUnit = ""
         Me.EditConfig_27.CValue = CType(0, Long)
@@ -649,7 +649,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_28.CNumMin = 0.0R
         Me.EditConfig_28.CNumPoint = 0.0R
         Me.EditConfig_28.CRange = "(0-65535)"
-        Me.EditConfig_28.CTrackMax = 100.0R
+        Me.EditConfig_28.CTrackMax = 65535.0R
         Me.EditConfig_28.CTrackMin = 0.0R
         Me.EditConfig_28.CUnit = ""
         Me.EditConfig_28.CValue = CType(0, Long)
@@ -669,7 +669,7 @@ Partial Class Frm_Engine_Speed
         Me.EditConfig_29.CNumMin = 0.0R
         Me.EditConfig_29.CNumPoint = 0.0R
         Me.EditConfig_29.CRange = "(0-65535)"
-        Me.EditConfig_29.CTrackMax = 100.0R
+        Me.EditConfig_29.CTrackMax = 65535.0R
         Me.EditConfig_29.CTrackMin = 0.0R
         Me.EditConfig_29.CUnit = ""
         Me.EditConfig_29.CValue = CType(0, Long)

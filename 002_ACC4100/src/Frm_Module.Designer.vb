@@ -73,7 +73,7 @@ Partial Class Frm_Module
         Me.EditConfig_1.CNumMin = 0.0R
         Me.EditConfig_1.CNumPoint = 0.0R
         Me.EditConfig_1.CRange = "(0-65535)"
-        Me.EditConfig_1.CTrackMax = 100.0R
+        Me.EditConfig_1.CTrackMax = 65535.0R
         Me.EditConfig_1.CTrackMin = 0.0R
         Me.EditConfig_1.CUnit = ""
         Me.EditConfig_1.CValue = CType(0, Long)
@@ -93,7 +93,7 @@ Partial Class Frm_Module
         Me.EditConfig_2.CNumMin = 0.0R
         Me.EditConfig_2.CNumPoint = 0.0R
         Me.EditConfig_2.CRange = "(0-65535)"
-        Me.EditConfig_2.CTrackMax = 100.0R
+        Me.EditConfig_2.CTrackMax = 65535.0R
         Me.EditConfig_2.CTrackMin = 0.0R
         Me.EditConfig_2.CUnit = ""
         Me.EditConfig_2.CValue = CType(0, Long)
@@ -113,7 +113,7 @@ Partial Class Frm_Module
         Me.EditConfig_3.CNumMin = 0.0R
         Me.EditConfig_3.CNumPoint = 0.0R
         Me.EditConfig_3.CRange = "(0-65535)"
-        Me.EditConfig_3.CTrackMax = 100.0R
+        Me.EditConfig_3.CTrackMax = 65535.0R
         Me.EditConfig_3.CTrackMin = 0.0R
         Me.EditConfig_3.CUnit = ""
         Me.EditConfig_3.CValue = CType(0, Long)
@@ -133,7 +133,7 @@ Partial Class Frm_Module
         Me.EditConfig_4.CNumMin = 0.0R
         Me.EditConfig_4.CNumPoint = 0.0R
         Me.EditConfig_4.CRange = "(0-9999)"
-        Me.EditConfig_4.CTrackMax = 100.0R
+        Me.EditConfig_4.CTrackMax = 9999.0R
         Me.EditConfig_4.CTrackMin = 0.0R
         Me.EditConfig_4.CUnit = ""
         Me.EditConfig_4.CValue = CType(0, Long)
@@ -162,7 +162,7 @@ Partial Class Frm_Module
         Me.EditConfig_5.CNumMin = 0.0R
         Me.EditConfig_5.CNumPoint = 0.0R
         Me.EditConfig_5.CRange = "(0-65535)"
-        Me.EditConfig_5.CTrackMax = 100.0R
+        Me.EditConfig_5.CTrackMax = 65535.0R
         Me.EditConfig_5.CTrackMin = 0.0R
         Me.EditConfig_5.CUnit = ""
         Me.EditConfig_5.CValue = CType(0, Long)
@@ -182,7 +182,7 @@ Partial Class Frm_Module
         Me.EditConfig_6.CNumMin = 0.0R
         Me.EditConfig_6.CNumPoint = 0.0R
         Me.EditConfig_6.CRange = "(0-65535)"
-        Me.EditConfig_6.CTrackMax = 100.0R
+        Me.EditConfig_6.CTrackMax = 65535.0R
         Me.EditConfig_6.CTrackMin = 0.0R
         Me.EditConfig_6.CUnit = ""
         Me.EditConfig_6.CValue = CType(0, Long)
@@ -202,7 +202,7 @@ Partial Class Frm_Module
         Me.EditConfig_7.CNumMin = 0.0R
         Me.EditConfig_7.CNumPoint = 0.0R
         Me.EditConfig_7.CRange = "(0-65535)"
-        Me.EditConfig_7.CTrackMax = 100.0R
+        Me.EditConfig_7.CTrackMax = 65535.0R
         Me.EditConfig_7.CTrackMin = 0.0R
         Me.EditConfig_7.CUnit = ""
         Me.EditConfig_7.CValue = CType(0, Long)
@@ -222,7 +222,7 @@ Partial Class Frm_Module
         Me.EditConfig_8.CNumMin = 0.0R
         Me.EditConfig_8.CNumPoint = 0.0R
         Me.EditConfig_8.CRange = "(0-65535)"
-        Me.EditConfig_8.CTrackMax = 100.0R
+        Me.EditConfig_8.CTrackMax = 65535.0R
         Me.EditConfig_8.CTrackMin = 0.0R
         Me.EditConfig_8.CUnit = ""
         Me.EditConfig_8.CValue = CType(0, Long)
@@ -242,7 +242,7 @@ Partial Class Frm_Module
         Me.EditConfig_9.CNumMin = 0.0R
         Me.EditConfig_9.CNumPoint = 0.0R
         Me.EditConfig_9.CRange = "(0-65535)"
-        Me.EditConfig_9.CTrackMax = 100.0R
+        Me.EditConfig_9.CTrackMax = 65535.0R
         Me.EditConfig_9.CTrackMin = 0.0R
         Me.EditConfig_9.CUnit = ""
         Me.EditConfig_9.CValue = CType(0, Long)
@@ -262,7 +262,7 @@ Partial Class Frm_Module
         Me.EditConfig_10.CNumMin = 0.0R
         Me.EditConfig_10.CNumPoint = 0.0R
         Me.EditConfig_10.CRange = "(0-65535)"
-        Me.EditConfig_10.CTrackMax = 100.0R
+        Me.EditConfig_10.CTrackMax = 65535.0R
         Me.EditConfig_10.CTrackMin = 0.0R
         Me.EditConfig_10.CUnit = ""
         Me.EditConfig_10.CValue = CType(0, Long)

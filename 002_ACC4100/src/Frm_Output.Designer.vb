@@ -259,7 +259,7 @@ Partial Class Frm_Output
         Me.EditConfig_1.CNumMin = 0.0R
         Me.EditConfig_1.CNumPoint = 0.0R
         Me.EditConfig_1.CRange = "(0-65535)"
-        Me.EditConfig_1.CTrackMax = 100.0R
+        Me.EditConfig_1.CTrackMax = 65535.0R
         Me.EditConfig_1.CTrackMin = 0.0R
         Me.EditConfig_1.CUnit = ""
         Me.EditConfig_1.CValue = CType(0, Long)
@@ -279,7 +279,7 @@ Partial Class Frm_Output
         Me.EditConfig_2.CNumMin = 0.0R
         Me.EditConfig_2.CNumPoint = 0.0R
         Me.EditConfig_2.CRange = "(0-65535)"
-        Me.EditConfig_2.CTrackMax = 100.0R
+        Me.EditConfig_2.CTrackMax = 65535.0R
         Me.EditConfig_2.CTrackMin = 0.0R
         Me.EditConfig_2.CUnit = ""
         Me.EditConfig_2.CValue = CType(0, Long)

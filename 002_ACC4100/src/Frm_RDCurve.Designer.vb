@@ -195,7 +195,7 @@ Partial Class Frm_RDCurve
         Me.EditConfig_7.CNumMin = 0.0R
         Me.EditConfig_7.CNumPoint = 0.0R
         Me.EditConfig_7.CRange = "(0-9999)kPa"
-        Me.EditConfig_7.CTrackMax = 100.0R
+        Me.EditConfig_7.CTrackMax = 9999.0R
         Me.EditConfig_7.CTrackMin = 0.0R
         Me.EditConfig_7.CUnit = "kPa"
         Me.EditConfig_7.CValue = CType(0, Long)
@@ -215,7 +215,7 @@ Partial Class Frm_RDCurve
         Me.EditConfig_8.CNumMin = 0.0R
         Me.EditConfig_8.CNumPoint = 0.0R
         Me.EditConfig_8.CRange = "(0-9999)kPa"
-        Me.EditConfig_8.CTrackMax = 100.0R
+        Me.EditConfig_8.CTrackMax = 9999.0R
         Me.EditConfig_8.CTrackMin = 0.0R
         Me.EditConfig_8.CUnit = "kPa"
         Me.EditConfig_8.CValue = CType(0, Long)
@@ -235,7 +235,7 @@ Partial Class Frm_RDCurve
         Me.EditConfig_9.CNumMin = 0.0R
         Me.EditConfig_9.CNumPoint = 0.0R
         Me.EditConfig_9.CRange = "(0-9999)kPa"
-        Me.EditConfig_9.CTrackMax = 100.0R
+        Me.EditConfig_9.CTrackMax = 9999.0R
         Me.EditConfig_9.CTrackMin = 0.0R
         Me.EditConfig_9.CUnit = "kPa"
         Me.EditConfig_9.CValue = CType(0, Long)
@@ -255,7 +255,7 @@ Partial Class Frm_RDCurve
         Me.EditConfig_10.CNumMin = 0.0R
         Me.EditConfig_10.CNumPoint = 0.0R
         Me.EditConfig_10.CRange = "(0-9999)kPa"
-        Me.EditConfig_10.CTrackMax = 100.0R
+        Me.EditConfig_10.CTrackMax = 9999.0R
         Me.EditConfig_10.CTrackMin = 0.0R
         Me.EditConfig_10.CUnit = "kPa"
         Me.EditConfig_10.CValue = CType(0, Long)
@@ -275,7 +275,7 @@ Partial Class Frm_RDCurve
         Me.EditConfig_11.CNumMin = 0.0R
         Me.EditConfig_11.CNumPoint = 0.0R
         Me.EditConfig_11.CRange = "(0-9999)kPa"
-        Me.EditConfig_11.CTrackMax = 100.0R
+        Me.EditConfig_11.CTrackMax = 9999.0R
         Me.EditConfig_11.CTrackMin = 0.0R
         Me.EditConfig_11.CUnit = "kPa"
         Me.EditConfig_11.CValue = CType(0, Long)
@@ -295,7 +295,7 @@ Partial Class Frm_RDCurve
         Me.EditConfig_12.CNumMin = 0.0R
         Me.EditConfig_12.CNumPoint = 0.0R
         Me.EditConfig_12.CRange = "(0-9999)kPa"
-        Me.EditConfig_12.CTrackMax = 100.0R
+        Me.EditConfig_12.CTrackMax = 9999.0R
         Me.EditConfig_12.CTrackMin = 0.0R
         Me.EditConfig_12.CUnit = "kPa"
         Me.EditConfig_12.CValue = CType(0, Long)

@@ -139,7 +139,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_1.CNumMin = 0.0R
         Me.EditConfig_1.CNumPoint = 0.0R
         Me.EditConfig_1.CRange = "(0-65535)"
-        Me.EditConfig_1.CTrackMax = 100.0R
+        Me.EditConfig_1.CTrackMax = 65535.0R
         Me.EditConfig_1.CTrackMin = 0.0R
         Me.EditConfig_1.CUnit = ""
         Me.EditConfig_1.CValue = CType(0, Long)
@@ -159,7 +159,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_2.CNumMin = 0.0R
         Me.EditConfig_2.CNumPoint = 0.0R
         Me.EditConfig_2.CRange = "(0-65535)"
-        Me.EditConfig_2.CTrackMax = 100.0R
+        Me.EditConfig_2.CTrackMax = 65535.0R
         Me.EditConfig_2.CTrackMin = 0.0R
         Me.EditConfig_2.CUnit = ""
         Me.EditConfig_2.CValue = CType(0, Long)
@@ -179,7 +179,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_3.CNumMin = 0.0R
         Me.EditConfig_3.CNumPoint = 0.0R
         Me.EditConfig_3.CRange = "(0-65535)"
-        Me.EditConfig_3.CTrackMax = 100.0R
+        Me.EditConfig_3.CTrackMax = 65535.0R
         Me.EditConfig_3.CTrackMin = 0.0R
         Me.EditConfig_3.CUnit = ""
         Me.EditConfig_3.CValue = CType(0, Long)
@@ -199,7 +199,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_4.CNumMin = 0.0R
         Me.EditConfig_4.CNumPoint = 0.0R
         Me.EditConfig_4.CRange = "(0-65535)"
-        Me.EditConfig_4.CTrackMax = 100.0R
+        Me.EditConfig_4.CTrackMax = 65535.0R
         Me.EditConfig_4.CTrackMin = 0.0R
         Me.EditConfig_4.CUnit = ""
         Me.EditConfig_4.CValue = CType(0, Long)
@@ -219,7 +219,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_5.CNumMin = 0.0R
         Me.EditConfig_5.CNumPoint = 0.0R
         Me.EditConfig_5.CRange = "(0-65535)"
-        Me.EditConfig_5.CTrackMax = 100.0R
+        Me.EditConfig_5.CTrackMax = 65535.0R
         Me.EditConfig_5.CTrackMin = 0.0R
         Me.EditConfig_5.CUnit = ""
         Me.EditConfig_5.CValue = CType(0, Long)
@@ -239,7 +239,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_6.CNumMin = 0.0R
         Me.EditConfig_6.CNumPoint = 0.0R
         Me.EditConfig_6.CRange = "(0-65535)"
-        Me.EditConfig_6.CTrackMax = 100.0R
+        Me.EditConfig_6.CTrackMax = 65535.0R
         Me.EditConfig_6.CTrackMin = 0.0R
         Me.EditConfig_6.CUnit = ""
         Me.EditConfig_6.CValue = CType(0, Long)
@@ -259,7 +259,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_7.CNumMin = 0.0R
         Me.EditConfig_7.CNumPoint = 0.0R
         Me.EditConfig_7.CRange = "(0-65535)"
-        Me.EditConfig_7.CTrackMax = 100.0R
+        Me.EditConfig_7.CTrackMax = 65535.0R
         Me.EditConfig_7.CTrackMin = 0.0R
         Me.EditConfig_7.CUnit = ""
         Me.EditConfig_7.CValue = CType(0, Long)
@@ -279,7 +279,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_8.CNumMin = 0.0R
         Me.EditConfig_8.CNumPoint = 0.0R
         Me.EditConfig_8.CRange = "(0-65535)"
-        Me.EditConfig_8.CTrackMax = 100.0R
+        Me.EditConfig_8.CTrackMax = 65535.0R
         Me.EditConfig_8.CTrackMin = 0.0R
         Me.EditConfig_8.CUnit = ""
         Me.EditConfig_8.CValue = CType(0, Long)
@@ -299,7 +299,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_9.CNumMin = 0.0R
         Me.EditConfig_9.CNumPoint = 0.0R
         Me.EditConfig_9.CRange = "(0-65535)"
-        Me.EditConfig_9.CTrackMax = 100.0R
+        Me.EditConfig_9.CTrackMax = 65535.0R
         Me.EditConfig_9.CTrackMin = 0.0R
         Me.EditConfig_9.CUnit = ""
         Me.EditConfig_9.CValue = CType(0, Long)
@@ -319,7 +319,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_10.CNumMin = 0.0R
         Me.EditConfig_10.CNumPoint = 0.0R
         Me.EditConfig_10.CRange = "(0-65535)"
-        Me.EditConfig_10.CTrackMax = 100.0R
+        Me.EditConfig_10.CTrackMax = 65535.0R
         Me.EditConfig_10.CTrackMin = 0.0R
         Me.EditConfig_10.CUnit = ""
         Me.EditConfig_10.CValue = CType(0, Long)
@@ -339,7 +339,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_11.CNumMin = 0.0R
         Me.EditConfig_11.CNumPoint = 0.0R
         Me.EditConfig_11.CRange = "(0-65535)"
-        Me.EditConfig_11.CTrackMax = 100.0R
+        Me.EditConfig_11.CTrackMax = 65535.0R
         Me.EditConfig_11.CTrackMin = 0.0R
         Me.EditConfig_11.CUnit = ""
         Me.EditConfig_11.CValue = CType(0, Long)
@@ -359,7 +359,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_12.CNumMin = 0.0R
         Me.EditConfig_12.CNumPoint = 0.0R
         Me.EditConfig_12.CRange = "(0-65535)"
-        Me.EditConfig_12.CTrackMax = 100.0R
+        Me.EditConfig_12.CTrackMax = 65535.0R
         Me.EditConfig_12.CTrackMin = 0.0R
         Me.EditConfig_12.CUnit = ""
         Me.EditConfig_12.CValue = CType(0, Long)
@@ -379,7 +379,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_13.CNumMin = 0.0R
         Me.EditConfig_13.CNumPoint = 0.0R
         Me.EditConfig_13.CRange = "(0-65535)"
-        Me.EditConfig_13.CTrackMax = 100.0R
+        Me.EditConfig_13.CTrackMax = 65535.0R
         Me.EditConfig_13.CTrackMin = 0.0R
         Me.EditConfig_13.CUnit = ""
         Me.EditConfig_13.CValue = CType(0, Long)
@@ -399,7 +399,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_14.CNumMin = 0.0R
         Me.EditConfig_14.CNumPoint = 0.0R
         Me.EditConfig_14.CRange = "(0-65535)"
-        Me.EditConfig_14.CTrackMax = 100.0R
+        Me.EditConfig_14.CTrackMax = 65535.0R
         Me.EditConfig_14.CTrackMin = 0.0R
         Me.EditConfig_14.CUnit = ""
         Me.EditConfig_14.CValue = CType(0, Long)
@@ -419,7 +419,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_15.CNumMin = 0.0R
         Me.EditConfig_15.CNumPoint = 0.0R
         Me.EditConfig_15.CRange = "(0-65535)"
-        Me.EditConfig_15.CTrackMax = 100.0R
+        Me.EditConfig_15.CTrackMax = 65535.0R
         Me.EditConfig_15.CTrackMin = 0.0R
         Me.EditConfig_15.CUnit = ""
         Me.EditConfig_15.CValue = CType(0, Long)
@@ -439,7 +439,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_16.CNumMin = 0.0R
         Me.EditConfig_16.CNumPoint = 0.0R
         Me.EditConfig_16.CRange = "(0-65535)"
-        Me.EditConfig_16.CTrackMax = 100.0R
+        Me.EditConfig_16.CTrackMax = 65535.0R
         Me.EditConfig_16.CTrackMin = 0.0R
         Me.EditConfig_16.CUnit = ""
         Me.EditConfig_16.CValue = CType(0, Long)
@@ -459,7 +459,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_17.CNumMin = 0.0R
         Me.EditConfig_17.CNumPoint = 0.0R
         Me.EditConfig_17.CRange = "(0-65535)"
-        Me.EditConfig_17.CTrackMax = 100.0R
+        Me.EditConfig_17.CTrackMax = 65535.0R
         Me.EditConfig_17.CTrackMin = 0.0R
         Me.EditConfig_17.CUnit = ""
         Me.EditConfig_17.CValue = CType(0, Long)
@@ -479,7 +479,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_18.CNumMin = 0.0R
         Me.EditConfig_18.CNumPoint = 0.0R
         Me.EditConfig_18.CRange = "(0-65535)"
-        Me.EditConfig_18.CTrackMax = 100.0R
+        Me.EditConfig_18.CTrackMax = 65535.0R
         Me.EditConfig_18.CTrackMin = 0.0R
         Me.EditConfig_18.CUnit = ""
         Me.EditConfig_18.CValue = CType(0, Long)
@@ -499,7 +499,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_19.CNumMin = 0.0R
         Me.EditConfig_19.CNumPoint = 0.0R
         Me.EditConfig_19.CRange = "(0-65535)"
-        Me.EditConfig_19.CTrackMax = 100.0R
+        Me.EditConfig_19.CTrackMax = 65535.0R
         Me.EditConfig_19.CTrackMin = 0.0R
         Me.EditConfig_19.CUnit = ""
         Me.EditConfig_19.CValue = CType(0, Long)
@@ -519,7 +519,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_20.CNumMin = 0.0R
         Me.EditConfig_20.CNumPoint = 0.0R
         Me.EditConfig_20.CRange = "(0-65535)"
-        Me.EditConfig_20.CTrackMax = 100.0R
+        Me.EditConfig_20.CTrackMax = 65535.0R
         Me.EditConfig_20.CTrackMin = 0.0R
         Me.EditConfig_20.CUnit = ""
         Me.EditConfig_20.CValue = CType(0, Long)
@@ -539,7 +539,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_21.CNumMin = 0.0R
         Me.EditConfig_21.CNumPoint = 0.0R
         Me.EditConfig_21.CRange = "(0-65535)"
-        Me.EditConfig_21.CTrackMax = 100.0R
+        Me.EditConfig_21.CTrackMax = 65535.0R
         Me.EditConfig_21.CTrackMin = 0.0R
         Me.EditConfig_21.CUnit = ""
         Me.EditConfig_21.CValue = CType(0, Long)
@@ -559,7 +559,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_22.CNumMin = 0.0R
         Me.EditConfig_22.CNumPoint = 0.0R
         Me.EditConfig_22.CRange = "(0-65535)"
-        Me.EditConfig_22.CTrackMax = 100.0R
+        Me.EditConfig_22.CTrackMax = 65535.0R
         Me.EditConfig_22.CTrackMin = 0.0R
         Me.EditConfig_22.CUnit = ""
         Me.EditConfig_22.CValue = CType(0, Long)
@@ -579,7 +579,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_23.CNumMin = 0.0R
         Me.EditConfig_23.CNumPoint = 0.0R
         Me.EditConfig_23.CRange = "(0-65535)"
-        Me.EditConfig_23.CTrackMax = 100.0R
+        Me.EditConfig_23.CTrackMax = 65535.0R
         Me.EditConfig_23.CTrackMin = 0.0R
         Me.EditConfig_23.CUnit = ""
         Me.EditConfig_23.CValue = CType(0, Long)
@@ -599,7 +599,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_24.CNumMin = 0.0R
         Me.EditConfig_24.CNumPoint = 0.0R
         Me.EditConfig_24.CRange = "(0-65535)"
-        Me.EditConfig_24.CTrackMax = 100.0R
+        Me.EditConfig_24.CTrackMax = 65535.0R
         Me.EditConfig_24.CTrackMin = 0.0R
         Me.EditConfig_24.CUnit = ""
         Me.EditConfig_24.CValue = CType(0, Long)
@@ -619,7 +619,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_25.CNumMin = 0.0R
         Me.EditConfig_25.CNumPoint = 0.0R
         Me.EditConfig_25.CRange = "(0-65535)"
-        Me.EditConfig_25.CTrackMax = 100.0R
+        Me.EditConfig_25.CTrackMax = 65535.0R
         Me.EditConfig_25.CTrackMin = 0.0R
         Me.EditConfig_25.CUnit = ""
         Me.EditConfig_25.CValue = CType(0, Long)
@@ -639,7 +639,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_26.CNumMin = 0.0R
         Me.EditConfig_26.CNumPoint = 0.0R
         Me.EditConfig_26.CRange = "(0-65535)"
-        Me.EditConfig_26.CTrackMax = 100.0R
+        Me.EditConfig_26.CTrackMax = 65535.0R
         Me.EditConfig_26.CTrackMin = 0.0R
         Me.EditConfig_26.CUnit = ""
         Me.EditConfig_26.CValue = CType(0, Long)
@@ -659,8 +659,8 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_27.CNumMin = -32768.0R
         Me.EditConfig_27.CNumPoint = 0.0R
         Me.EditConfig_27.CRange = "(-32768-32767)"
-        Me.EditConfig_27.CTrackMax = 100.0R
-        Me.EditConfig_27.CTrackMin = -100.0R
+        Me.EditConfig_27.CTrackMax = 32767.0R
+        Me.EditConfig_27.CTrackMin = -32768.0R
         Me.EditConfig_27.CUnit = ""
         Me.EditConfig_27.CValue = CType(0, Long)
         Me.EditConfig_27.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -679,8 +679,8 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_28.CNumMin = -32768.0R
         Me.EditConfig_28.CNumPoint = 0.0R
         Me.EditConfig_28.CRange = "(-32768-32767)"
-        Me.EditConfig_28.CTrackMax = 100.0R
-        Me.EditConfig_28.CTrackMin = -100.0R
+        Me.EditConfig_28.CTrackMax = 32767.0R
+        Me.EditConfig_28.CTrackMin = -32768.0R
         Me.EditConfig_28.CUnit = ""
         Me.EditConfig_28.CValue = CType(0, Long)
         Me.EditConfig_28.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -699,8 +699,8 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_29.CNumMin = -32768.0R
         Me.EditConfig_29.CNumPoint = 0.0R
         Me.EditConfig_29.CRange = "(-32768-32767)"
-        Me.EditConfig_29.CTrackMax = 100.0R
-        Me.EditConfig_29.CTrackMin = -100.0R
+        Me.EditConfig_29.CTrackMax = 32767.0R
+        Me.EditConfig_29.CTrackMin = -32768.0R
         Me.EditConfig_29.CUnit = ""
         Me.EditConfig_29.CValue = CType(0, Long)
         Me.EditConfig_29.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -719,8 +719,8 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_30.CNumMin = -32768.0R
         Me.EditConfig_30.CNumPoint = 0.0R
         Me.EditConfig_30.CRange = "(-32768-32767)"
-        Me.EditConfig_30.CTrackMax = 100.0R
-        Me.EditConfig_30.CTrackMin = -100.0R
+        Me.EditConfig_30.CTrackMax = 32767.0R
+        Me.EditConfig_30.CTrackMin = -32768.0R
         Me.EditConfig_30.CUnit = ""
         Me.EditConfig_30.CValue = CType(0, Long)
         Me.EditConfig_30.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -739,8 +739,8 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_31.CNumMin = -32768.0R
         Me.EditConfig_31.CNumPoint = 0.0R
         Me.EditConfig_31.CRange = "(-32768-32767)"
-        Me.EditConfig_31.CTrackMax = 100.0R
-        Me.EditConfig_31.CTrackMin = -100.0R
+        Me.EditConfig_31.CTrackMax = 32767.0R
+        Me.EditConfig_31.CTrackMin = -32768.0R
         Me.EditConfig_31.CUnit = ""
         Me.EditConfig_31.CValue = CType(0, Long)
         Me.EditConfig_31.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -759,8 +759,8 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_32.CNumMin = -32768.0R
         Me.EditConfig_32.CNumPoint = 0.0R
         Me.EditConfig_32.CRange = "(-32768-32767)"
-        Me.EditConfig_32.CTrackMax = 100.0R
-        Me.EditConfig_32.CTrackMin = -100.0R
+        Me.EditConfig_32.CTrackMax = 32767.0R
+        Me.EditConfig_32.CTrackMin = -32768.0R
         Me.EditConfig_32.CUnit = ""
         Me.EditConfig_32.CValue = CType(0, Long)
         Me.EditConfig_32.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -779,8 +779,8 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_33.CNumMin = -32768.0R
         Me.EditConfig_33.CNumPoint = 0.0R
         Me.EditConfig_33.CRange = "(-32768-32767)"
-        Me.EditConfig_33.CTrackMax = 100.0R
-        Me.EditConfig_33.CTrackMin = -100.0R
+        Me.EditConfig_33.CTrackMax = 32767.0R
+        Me.EditConfig_33.CTrackMin = -32768.0R
         Me.EditConfig_33.CUnit = ""
         Me.EditConfig_33.CValue = CType(0, Long)
         Me.EditConfig_33.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -799,8 +799,8 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_34.CNumMin = -32768.0R
         Me.EditConfig_34.CNumPoint = 0.0R
         Me.EditConfig_34.CRange = "(-32768-32767)"
-        Me.EditConfig_34.CTrackMax = 100.0R
-        Me.EditConfig_34.CTrackMin = -100.0R
+        Me.EditConfig_34.CTrackMax = 32767.0R
+        Me.EditConfig_34.CTrackMin = -32768.0R
         Me.EditConfig_34.CUnit = ""
         Me.EditConfig_34.CValue = CType(0, Long)
         Me.EditConfig_34.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -819,7 +819,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_35.CNumMin = 0.0R
         Me.EditConfig_35.CNumPoint = 0.0R
         Me.EditConfig_35.CRange = "(0-65535)"
-        Me.EditConfig_35.CTrackMax = 100.0R
+        Me.EditConfig_35.CTrackMax = 65535.0R
         Me.EditConfig_35.CTrackMin = 0.0R
         Me.EditConfig_35.CUnit = ""
         Me.EditConfig_35.CValue = CType(0, Long)
@@ -839,7 +839,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_36.CNumMin = 0.0R
         Me.EditConfig_36.CNumPoint = 0.0R
         Me.EditConfig_36.CRange = "(0-65535)"
-        Me.EditConfig_36.CTrackMax = 100.0R
+        Me.EditConfig_36.CTrackMax = 65535.0R
         Me.EditConfig_36.CTrackMin = 0.0R
         Me.EditConfig_36.CUnit = ""
         Me.EditConfig_36.CValue = CType(0, Long)
@@ -859,7 +859,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_37.CNumMin = 0.0R
         Me.EditConfig_37.CNumPoint = 0.0R
         Me.EditConfig_37.CRange = "(0-65535)"
-        Me.EditConfig_37.CTrackMax = 100.0R
+        Me.EditConfig_37.CTrackMax = 65535.0R
         Me.EditConfig_37.CTrackMin = 0.0R
         Me.EditConfig_37.CUnit = ""
         Me.EditConfig_37.CValue = CType(0, Long)
@@ -879,7 +879,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_38.CNumMin = 0.0R
         Me.EditConfig_38.CNumPoint = 0.0R
         Me.EditConfig_38.CRange = "(0-65535)"
-        Me.EditConfig_38.CTrackMax = 100.0R
+        Me.EditConfig_38.CTrackMax = 65535.0R
         Me.EditConfig_38.CTrackMin = 0.0R
         Me.EditConfig_38.CUnit = ""
         Me.EditConfig_38.CValue = CType(0, Long)
@@ -899,7 +899,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_39.CNumMin = 0.0R
         Me.EditConfig_39.CNumPoint = 0.0R
         Me.EditConfig_39.CRange = "(0-65535)"
-        Me.EditConfig_39.CTrackMax = 100.0R
+        Me.EditConfig_39.CTrackMax = 65535.0R
         Me.EditConfig_39.CTrackMin = 0.0R
         Me.EditConfig_39.CUnit = ""
         Me.EditConfig_39.CValue = CType(0, Long)
@@ -919,7 +919,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_40.CNumMin = 0.0R
         Me.EditConfig_40.CNumPoint = 0.0R
         Me.EditConfig_40.CRange = "(0-65535)"
-        Me.EditConfig_40.CTrackMax = 100.0R
+        Me.EditConfig_40.CTrackMax = 65535.0R
         Me.EditConfig_40.CTrackMin = 0.0R
         Me.EditConfig_40.CUnit = ""
         Me.EditConfig_40.CValue = CType(0, Long)
@@ -939,7 +939,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_41.CNumMin = 0.0R
         Me.EditConfig_41.CNumPoint = 0.0R
         Me.EditConfig_41.CRange = "(0-65535)"
-        Me.EditConfig_41.CTrackMax = 100.0R
+        Me.EditConfig_41.CTrackMax = 65535.0R
         Me.EditConfig_41.CTrackMin = 0.0R
         Me.EditConfig_41.CUnit = ""
         Me.EditConfig_41.CValue = CType(0, Long)
@@ -959,7 +959,7 @@ Partial Class Frm_Sensor_1ECUTemp
         Me.EditConfig_42.CNumMin = 0.0R
         Me.EditConfig_42.CNumPoint = 0.0R
         Me.EditConfig_42.CRange = "(0-65535)"
-        Me.EditConfig_42.CTrackMax = 100.0R
+        Me.EditConfig_42.CTrackMax = 65535.0R
         Me.EditConfig_42.CTrackMin = 0.0R
         Me.EditConfig_42.CUnit = ""
         Me.EditConfig_42.CValue = CType(0, Long)

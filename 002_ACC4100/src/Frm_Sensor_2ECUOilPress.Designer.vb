@@ -123,7 +123,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_1.CNumMin = 0.0R
         Me.EditConfig_1.CNumPoint = 0.0R
         Me.EditConfig_1.CRange = "(0-65535)"
-        Me.EditConfig_1.CTrackMax = 100.0R
+        Me.EditConfig_1.CTrackMax = 65535.0R
         Me.EditConfig_1.CTrackMin = 0.0R
         Me.EditConfig_1.CUnit = ""
         Me.EditConfig_1.CValue = CType(0, Long)
@@ -143,7 +143,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_2.CNumMin = 0.0R
         Me.EditConfig_2.CNumPoint = 0.0R
         Me.EditConfig_2.CRange = "(0-65535)"
-        Me.EditConfig_2.CTrackMax = 100.0R
+        Me.EditConfig_2.CTrackMax = 65535.0R
         Me.EditConfig_2.CTrackMin = 0.0R
         Me.EditConfig_2.CUnit = ""
         Me.EditConfig_2.CValue = CType(0, Long)
@@ -163,7 +163,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_3.CNumMin = 0.0R
         Me.EditConfig_3.CNumPoint = 0.0R
         Me.EditConfig_3.CRange = "(0-65535)"
-        Me.EditConfig_3.CTrackMax = 100.0R
+        Me.EditConfig_3.CTrackMax = 65535.0R
         Me.EditConfig_3.CTrackMin = 0.0R
         Me.EditConfig_3.CUnit = ""
         Me.EditConfig_3.CValue = CType(0, Long)
@@ -183,7 +183,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_4.CNumMin = 0.0R
         Me.EditConfig_4.CNumPoint = 0.0R
         Me.EditConfig_4.CRange = "(0-65535)"
-        Me.EditConfig_4.CTrackMax = 100.0R
+        Me.EditConfig_4.CTrackMax = 65535.0R
         Me.EditConfig_4.CTrackMin = 0.0R
         Me.EditConfig_4.CUnit = ""
         Me.EditConfig_4.CValue = CType(0, Long)
@@ -203,7 +203,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_5.CNumMin = 0.0R
         Me.EditConfig_5.CNumPoint = 0.0R
         Me.EditConfig_5.CRange = "(0-65535)"
-        Me.EditConfig_5.CTrackMax = 100.0R
+        Me.EditConfig_5.CTrackMax = 65535.0R
         Me.EditConfig_5.CTrackMin = 0.0R
         Me.EditConfig_5.CUnit = ""
         Me.EditConfig_5.CValue = CType(0, Long)
@@ -223,7 +223,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_6.CNumMin = 0.0R
         Me.EditConfig_6.CNumPoint = 0.0R
         Me.EditConfig_6.CRange = "(0-65535)"
-        Me.EditConfig_6.CTrackMax = 100.0R
+        Me.EditConfig_6.CTrackMax = 65535.0R
         Me.EditConfig_6.CTrackMin = 0.0R
         Me.EditConfig_6.CUnit = ""
         Me.EditConfig_6.CValue = CType(0, Long)
@@ -243,7 +243,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_7.CNumMin = 0.0R
         Me.EditConfig_7.CNumPoint = 0.0R
         Me.EditConfig_7.CRange = "(0-65535)"
-        Me.EditConfig_7.CTrackMax = 100.0R
+        Me.EditConfig_7.CTrackMax = 65535.0R
         Me.EditConfig_7.CTrackMin = 0.0R
         Me.EditConfig_7.CUnit = ""
         Me.EditConfig_7.CValue = CType(0, Long)
@@ -263,7 +263,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_8.CNumMin = 0.0R
         Me.EditConfig_8.CNumPoint = 0.0R
         Me.EditConfig_8.CRange = "(0-65535)"
-        Me.EditConfig_8.CTrackMax = 100.0R
+        Me.EditConfig_8.CTrackMax = 65535.0R
         Me.EditConfig_8.CTrackMin = 0.0R
         Me.EditConfig_8.CUnit = ""
         Me.EditConfig_8.CValue = CType(0, Long)
@@ -283,7 +283,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_9.CNumMin = 0.0R
         Me.EditConfig_9.CNumPoint = 0.0R
         Me.EditConfig_9.CRange = "(0-65535)"
-        Me.EditConfig_9.CTrackMax = 100.0R
+        Me.EditConfig_9.CTrackMax = 65535.0R
         Me.EditConfig_9.CTrackMin = 0.0R
         Me.EditConfig_9.CUnit = ""
         Me.EditConfig_9.CValue = CType(0, Long)
@@ -303,7 +303,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_10.CNumMin = 0.0R
         Me.EditConfig_10.CNumPoint = 0.0R
         Me.EditConfig_10.CRange = "(0-65535)"
-        Me.EditConfig_10.CTrackMax = 100.0R
+        Me.EditConfig_10.CTrackMax = 65535.0R
         Me.EditConfig_10.CTrackMin = 0.0R
         Me.EditConfig_10.CUnit = ""
         Me.EditConfig_10.CValue = CType(0, Long)
@@ -323,7 +323,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_11.CNumMin = 0.0R
         Me.EditConfig_11.CNumPoint = 0.0R
         Me.EditConfig_11.CRange = "(0-65535)"
-        Me.EditConfig_11.CTrackMax = 100.0R
+        Me.EditConfig_11.CTrackMax = 65535.0R
         Me.EditConfig_11.CTrackMin = 0.0R
         Me.EditConfig_11.CUnit = ""
         Me.EditConfig_11.CValue = CType(0, Long)
@@ -343,7 +343,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_12.CNumMin = 0.0R
         Me.EditConfig_12.CNumPoint = 0.0R
         Me.EditConfig_12.CRange = "(0-65535)"
-        Me.EditConfig_12.CTrackMax = 100.0R
+        Me.EditConfig_12.CTrackMax = 65535.0R
         Me.EditConfig_12.CTrackMin = 0.0R
         Me.EditConfig_12.CUnit = ""
         Me.EditConfig_12.CValue = CType(0, Long)
@@ -363,7 +363,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_13.CNumMin = 0.0R
         Me.EditConfig_13.CNumPoint = 0.0R
         Me.EditConfig_13.CRange = "(0-65535)"
-        Me.EditConfig_13.CTrackMax = 100.0R
+        Me.EditConfig_13.CTrackMax = 65535.0R
         Me.EditConfig_13.CTrackMin = 0.0R
         Me.EditConfig_13.CUnit = ""
         Me.EditConfig_13.CValue = CType(0, Long)
@@ -383,7 +383,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_14.CNumMin = 0.0R
         Me.EditConfig_14.CNumPoint = 0.0R
         Me.EditConfig_14.CRange = "(0-65535)"
-        Me.EditConfig_14.CTrackMax = 100.0R
+        Me.EditConfig_14.CTrackMax = 65535.0R
         Me.EditConfig_14.CTrackMin = 0.0R
         Me.EditConfig_14.CUnit = ""
         Me.EditConfig_14.CValue = CType(0, Long)
@@ -403,7 +403,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_15.CNumMin = 0.0R
         Me.EditConfig_15.CNumPoint = 0.0R
         Me.EditConfig_15.CRange = "(0-65535)"
-        Me.EditConfig_15.CTrackMax = 100.0R
+        Me.EditConfig_15.CTrackMax = 65535.0R
         Me.EditConfig_15.CTrackMin = 0.0R
         Me.EditConfig_15.CUnit = ""
         Me.EditConfig_15.CValue = CType(0, Long)
@@ -423,7 +423,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_16.CNumMin = 0.0R
         Me.EditConfig_16.CNumPoint = 0.0R
         Me.EditConfig_16.CRange = "(0-65535)"
-        Me.EditConfig_16.CTrackMax = 100.0R
+        Me.EditConfig_16.CTrackMax = 65535.0R
         Me.EditConfig_16.CTrackMin = 0.0R
         Me.EditConfig_16.CUnit = ""
         Me.EditConfig_16.CValue = CType(0, Long)
@@ -443,7 +443,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_17.CNumMin = 0.0R
         Me.EditConfig_17.CNumPoint = 0.0R
         Me.EditConfig_17.CRange = "(0-65535)"
-        Me.EditConfig_17.CTrackMax = 100.0R
+        Me.EditConfig_17.CTrackMax = 65535.0R
         Me.EditConfig_17.CTrackMin = 0.0R
         Me.EditConfig_17.CUnit = ""
         Me.EditConfig_17.CValue = CType(0, Long)
@@ -463,7 +463,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_18.CNumMin = 0.0R
         Me.EditConfig_18.CNumPoint = 0.0R
         Me.EditConfig_18.CRange = "(0-65535)"
-        Me.EditConfig_18.CTrackMax = 100.0R
+        Me.EditConfig_18.CTrackMax = 65535.0R
         Me.EditConfig_18.CTrackMin = 0.0R
         Me.EditConfig_18.CUnit = ""
         Me.EditConfig_18.CValue = CType(0, Long)
@@ -483,7 +483,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_19.CNumMin = 0.0R
         Me.EditConfig_19.CNumPoint = 0.0R
         Me.EditConfig_19.CRange = "(0-65535)"
-        Me.EditConfig_19.CTrackMax = 100.0R
+        Me.EditConfig_19.CTrackMax = 65535.0R
         Me.EditConfig_19.CTrackMin = 0.0R
         Me.EditConfig_19.CUnit = ""
         Me.EditConfig_19.CValue = CType(0, Long)
@@ -503,7 +503,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_20.CNumMin = 0.0R
         Me.EditConfig_20.CNumPoint = 0.0R
         Me.EditConfig_20.CRange = "(0-65535)"
-        Me.EditConfig_20.CTrackMax = 100.0R
+        Me.EditConfig_20.CTrackMax = 65535.0R
         Me.EditConfig_20.CTrackMin = 0.0R
         Me.EditConfig_20.CUnit = ""
         Me.EditConfig_20.CValue = CType(0, Long)
@@ -523,7 +523,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_21.CNumMin = 0.0R
         Me.EditConfig_21.CNumPoint = 0.0R
         Me.EditConfig_21.CRange = "(0-65535)"
-        Me.EditConfig_21.CTrackMax = 100.0R
+        Me.EditConfig_21.CTrackMax = 65535.0R
         Me.EditConfig_21.CTrackMin = 0.0R
         Me.EditConfig_21.CUnit = ""
         Me.EditConfig_21.CValue = CType(0, Long)
@@ -543,7 +543,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_22.CNumMin = 0.0R
         Me.EditConfig_22.CNumPoint = 0.0R
         Me.EditConfig_22.CRange = "(0-65535)"
-        Me.EditConfig_22.CTrackMax = 100.0R
+        Me.EditConfig_22.CTrackMax = 65535.0R
         Me.EditConfig_22.CTrackMin = 0.0R
         Me.EditConfig_22.CUnit = ""
         Me.EditConfig_22.CValue = CType(0, Long)
@@ -563,7 +563,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_23.CNumMin = 0.0R
         Me.EditConfig_23.CNumPoint = 0.0R
         Me.EditConfig_23.CRange = "(0-65535)"
-        Me.EditConfig_23.CTrackMax = 100.0R
+        Me.EditConfig_23.CTrackMax = 65535.0R
         Me.EditConfig_23.CTrackMin = 0.0R
         Me.EditConfig_23.CUnit = ""
         Me.EditConfig_23.CValue = CType(0, Long)
@@ -583,7 +583,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_24.CNumMin = 0.0R
         Me.EditConfig_24.CNumPoint = 0.0R
         Me.EditConfig_24.CRange = "(0-65535)"
-        Me.EditConfig_24.CTrackMax = 100.0R
+        Me.EditConfig_24.CTrackMax = 65535.0R
         Me.EditConfig_24.CTrackMin = 0.0R
         Me.EditConfig_24.CUnit = ""
         Me.EditConfig_24.CValue = CType(0, Long)
@@ -603,7 +603,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_25.CNumMin = 0.0R
         Me.EditConfig_25.CNumPoint = 0.0R
         Me.EditConfig_25.CRange = "(0-65535)"
-        Me.EditConfig_25.CTrackMax = 100.0R
+        Me.EditConfig_25.CTrackMax = 65535.0R
         Me.EditConfig_25.CTrackMin = 0.0R
         Me.EditConfig_25.CUnit = ""
         Me.EditConfig_25.CValue = CType(0, Long)
@@ -623,7 +623,7 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_26.CNumMin = 0.0R
         Me.EditConfig_26.CNumPoint = 0.0R
         Me.EditConfig_26.CRange = "(0-65535)"
-        Me.EditConfig_26.CTrackMax = 100.0R
+        Me.EditConfig_26.CTrackMax = 65535.0R
         Me.EditConfig_26.CTrackMin = 0.0R
         Me.EditConfig_26.CUnit = ""
         Me.EditConfig_26.CValue = CType(0, Long)
@@ -643,8 +643,8 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_27.CNumMin = -32768.0R
         Me.EditConfig_27.CNumPoint = 0.0R
         Me.EditConfig_27.CRange = "(-32768-32767)"
-        Me.EditConfig_27.CTrackMax = 100.0R
-        Me.EditConfig_27.CTrackMin = -100.0R
+        Me.EditConfig_27.CTrackMax = 32767.0R
+        Me.EditConfig_27.CTrackMin = -32768.0R
         Me.EditConfig_27.CUnit = ""
         Me.EditConfig_27.CValue = CType(0, Long)
         Me.EditConfig_27.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -663,8 +663,8 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_28.CNumMin = -32768.0R
         Me.EditConfig_28.CNumPoint = 0.0R
         Me.EditConfig_28.CRange = "(-32768-32767)"
-        Me.EditConfig_28.CTrackMax = 100.0R
-        Me.EditConfig_28.CTrackMin = -100.0R
+        Me.EditConfig_28.CTrackMax = 32767.0R
+        Me.EditConfig_28.CTrackMin = -32768.0R
         Me.EditConfig_28.CUnit = ""
         Me.EditConfig_28.CValue = CType(0, Long)
         Me.EditConfig_28.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -683,8 +683,8 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_29.CNumMin = -32768.0R
         Me.EditConfig_29.CNumPoint = 0.0R
         Me.EditConfig_29.CRange = "(-32768-32767)"
-        Me.EditConfig_29.CTrackMax = 100.0R
-        Me.EditConfig_29.CTrackMin = -100.0R
+        Me.EditConfig_29.CTrackMax = 32767.0R
+        Me.EditConfig_29.CTrackMin = -32768.0R
         Me.EditConfig_29.CUnit = ""
         Me.EditConfig_29.CValue = CType(0, Long)
         Me.EditConfig_29.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -703,8 +703,8 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_30.CNumMin = -32768.0R
         Me.EditConfig_30.CNumPoint = 0.0R
         Me.EditConfig_30.CRange = "(-32768-32767)"
-        Me.EditConfig_30.CTrackMax = 100.0R
-        Me.EditConfig_30.CTrackMin = -100.0R
+        Me.EditConfig_30.CTrackMax = 32767.0R
+        Me.EditConfig_30.CTrackMin = -32768.0R
         Me.EditConfig_30.CUnit = ""
         Me.EditConfig_30.CValue = CType(0, Long)
         Me.EditConfig_30.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -723,8 +723,8 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_31.CNumMin = -32768.0R
         Me.EditConfig_31.CNumPoint = 0.0R
         Me.EditConfig_31.CRange = "(-32768-32767)"
-        Me.EditConfig_31.CTrackMax = 100.0R
-        Me.EditConfig_31.CTrackMin = -100.0R
+        Me.EditConfig_31.CTrackMax = 32767.0R
+        Me.EditConfig_31.CTrackMin = -32768.0R
         Me.EditConfig_31.CUnit = ""
         Me.EditConfig_31.CValue = CType(0, Long)
         Me.EditConfig_31.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -743,8 +743,8 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_32.CNumMin = -32768.0R
         Me.EditConfig_32.CNumPoint = 0.0R
         Me.EditConfig_32.CRange = "(-32768-32767)"
-        Me.EditConfig_32.CTrackMax = 100.0R
-        Me.EditConfig_32.CTrackMin = -100.0R
+        Me.EditConfig_32.CTrackMax = 32767.0R
+        Me.EditConfig_32.CTrackMin = -32768.0R
         Me.EditConfig_32.CUnit = ""
         Me.EditConfig_32.CValue = CType(0, Long)
         Me.EditConfig_32.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -763,8 +763,8 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_33.CNumMin = -32768.0R
         Me.EditConfig_33.CNumPoint = 0.0R
         Me.EditConfig_33.CRange = "(-32768-32767)"
-        Me.EditConfig_33.CTrackMax = 100.0R
-        Me.EditConfig_33.CTrackMin = -100.0R
+        Me.EditConfig_33.CTrackMax = 32767.0R
+        Me.EditConfig_33.CTrackMin = -32768.0R
         Me.EditConfig_33.CUnit = ""
         Me.EditConfig_33.CValue = CType(0, Long)
         Me.EditConfig_33.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput
@@ -783,8 +783,8 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_34.CNumMin = -32768.0R
         Me.EditConfig_34.CNumPoint = 0.0R
         Me.EditConfig_34.CRange = "(-32768-32767)"
-        Me.EditConfig_34.CTrackMax = 100.0R
-        Me.EditConfig_34.CTrackMin = -100.0R
+        Me.EditConfig_34.CTrackMax = 32767.0R
+        Me.EditConfig_34.CTrackMin = -32768.0R
         Me.EditConfig_34.CUnit = ""
         Me.EditConfig_34.CValue = CType(0, Long)
         Me.EditConfig_34.CViewStyle = NorleNix.EditConfig_.CVType.E_NumInput

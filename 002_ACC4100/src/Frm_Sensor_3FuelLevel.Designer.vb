@@ -110,7 +110,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_1.CNumMin = 0.0R
         Me.EditConfig_1.CNumPoint = 0.0R
         Me.EditConfig_1.CRange = "(0-65535)"
-        Me.EditConfig_1.CTrackMax = 100.0R
+        Me.EditConfig_1.CTrackMax = 65535.0R
         Me.EditConfig_1.CTrackMin = 0.0R
         Me.EditConfig_1.CUnit = ""
         Me.EditConfig_1.CValue = CType(0, Long)
@@ -130,7 +130,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_2.CNumMin = 0.0R
         Me.EditConfig_2.CNumPoint = 0.0R
         Me.EditConfig_2.CRange = "(0-65535)"
-        Me.EditConfig_2.CTrackMax = 100.0R
+        Me.EditConfig_2.CTrackMax = 65535.0R
         Me.EditConfig_2.CTrackMin = 0.0R
         Me.EditConfig_2.CUnit = ""
         Me.EditConfig_2.CValue = CType(0, Long)
@@ -150,7 +150,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_3.CNumMin = 0.0R
         Me.EditConfig_3.CNumPoint = 0.0R
         Me.EditConfig_3.CRange = "(0-65535)"
-        Me.EditConfig_3.CTrackMax = 100.0R
+        Me.EditConfig_3.CTrackMax = 65535.0R
         Me.EditConfig_3.CTrackMin = 0.0R
         Me.EditConfig_3.CUnit = ""
         Me.EditConfig_3.CValue = CType(0, Long)
@@ -170,7 +170,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_4.CNumMin = 0.0R
         Me.EditConfig_4.CNumPoint = 0.0R
         Me.EditConfig_4.CRange = "(0-65535)"
-        Me.EditConfig_4.CTrackMax = 100.0R
+        Me.EditConfig_4.CTrackMax = 65535.0R
         Me.EditConfig_4.CTrackMin = 0.0R
         Me.EditConfig_4.CUnit = ""
         Me.EditConfig_4.CValue = CType(0, Long)
@@ -190,7 +190,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_5.CNumMin = 0.0R
         Me.EditConfig_5.CNumPoint = 0.0R
         Me.EditConfig_5.CRange = "(0-65535)"
-        Me.EditConfig_5.CTrackMax = 100.0R
+        Me.EditConfig_5.CTrackMax = 65535.0R
         Me.EditConfig_5.CTrackMin = 0.0R
         Me.EditConfig_5.CUnit = ""
         Me.EditConfig_5.CValue = CType(0, Long)
@@ -210,7 +210,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_6.CNumMin = 0.0R
         Me.EditConfig_6.CNumPoint = 0.0R
         Me.EditConfig_6.CRange = "(0-65535)"
-        Me.EditConfig_6.CTrackMax = 100.0R
+        Me.EditConfig_6.CTrackMax = 65535.0R
         Me.EditConfig_6.CTrackMin = 0.0R
         Me.EditConfig_6.CUnit = ""
         Me.EditConfig_6.CValue = CType(0, Long)
@@ -230,7 +230,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_7.CNumMin = 0.0R
         Me.EditConfig_7.CNumPoint = 0.0R
         Me.EditConfig_7.CRange = "(0-65535)"
-        Me.EditConfig_7.CTrackMax = 100.0R
+        Me.EditConfig_7.CTrackMax = 65535.0R
         Me.EditConfig_7.CTrackMin = 0.0R
         Me.EditConfig_7.CUnit = ""
         Me.EditConfig_7.CValue = CType(0, Long)
@@ -250,7 +250,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_8.CNumMin = 0.0R
         Me.EditConfig_8.CNumPoint = 0.0R
         Me.EditConfig_8.CRange = "(0-65535)"
-        Me.EditConfig_8.CTrackMax = 100.0R
+        Me.EditConfig_8.CTrackMax = 65535.0R
         Me.EditConfig_8.CTrackMin = 0.0R
         Me.EditConfig_8.CUnit = ""
         Me.EditConfig_8.CValue = CType(0, Long)
@@ -270,7 +270,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_9.CNumMin = 0.0R
         Me.EditConfig_9.CNumPoint = 0.0R
         Me.EditConfig_9.CRange = "(0-65535)"
-        Me.EditConfig_9.CTrackMax = 100.0R
+        Me.EditConfig_9.CTrackMax = 65535.0R
         Me.EditConfig_9.CTrackMin = 0.0R
         Me.EditConfig_9.CUnit = ""
         Me.EditConfig_9.CValue = CType(0, Long)
@@ -290,7 +290,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_10.CNumMin = 0.0R
         Me.EditConfig_10.CNumPoint = 0.0R
         Me.EditConfig_10.CRange = "(0-65535)"
-        Me.EditConfig_10.CTrackMax = 100.0R
+        Me.EditConfig_10.CTrackMax = 65535.0R
         Me.EditConfig_10.CTrackMin = 0.0R
         Me.EditConfig_10.CUnit = ""
         Me.EditConfig_10.CValue = CType(0, Long)
@@ -310,7 +310,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_11.CNumMin = 0.0R
         Me.EditConfig_11.CNumPoint = 0.0R
         Me.EditConfig_11.CRange = "(0-65535)"
-        Me.EditConfig_11.CTrackMax = 100.0R
+        Me.EditConfig_11.CTrackMax = 65535.0R
         Me.EditConfig_11.CTrackMin = 0.0R
         Me.EditConfig_11.CUnit = ""
         Me.EditConfig_11.CValue = CType(0, Long)
@@ -330,7 +330,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_12.CNumMin = 0.0R
         Me.EditConfig_12.CNumPoint = 0.0R
         Me.EditConfig_12.CRange = "(0-65535)"
-        Me.EditConfig_12.CTrackMax = 100.0R
+        Me.EditConfig_12.CTrackMax = 65535.0R
         Me.EditConfig_12.CTrackMin = 0.0R
         Me.EditConfig_12.CUnit = ""
         Me.EditConfig_12.CValue = CType(0, Long)
@@ -350,7 +350,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_13.CNumMin = 0.0R
         Me.EditConfig_13.CNumPoint = 0.0R
         Me.EditConfig_13.CRange = "(0-65535)"
-        Me.EditConfig_13.CTrackMax = 100.0R
+        Me.EditConfig_13.CTrackMax = 65535.0R
         Me.EditConfig_13.CTrackMin = 0.0R
         Me.EditConfig_13.CUnit = ""
         Me.EditConfig_13.CValue = CType(0, Long)
@@ -370,7 +370,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_14.CNumMin = 0.0R
         Me.EditConfig_14.CNumPoint = 0.0R
         Me.EditConfig_14.CRange = "(0-65535)"
-        Me.EditConfig_14.CTrackMax = 100.0R
+        Me.EditConfig_14.CTrackMax = 65535.0R
         Me.EditConfig_14.CTrackMin = 0.0R
         Me.EditConfig_14.CUnit = ""
         Me.EditConfig_14.CValue = CType(0, Long)
@@ -390,7 +390,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_15.CNumMin = 0.0R
         Me.EditConfig_15.CNumPoint = 0.0R
         Me.EditConfig_15.CRange = "(0-65535)"
-        Me.EditConfig_15.CTrackMax = 100.0R
+        Me.EditConfig_15.CTrackMax = 65535.0R
         Me.EditConfig_15.CTrackMin = 0.0R
         Me.EditConfig_15.CUnit = ""
         Me.EditConfig_15.CValue = CType(0, Long)
@@ -410,7 +410,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_16.CNumMin = 0.0R
         Me.EditConfig_16.CNumPoint = 0.0R
         Me.EditConfig_16.CRange = "(0-65535)"
-        Me.EditConfig_16.CTrackMax = 100.0R
+        Me.EditConfig_16.CTrackMax = 65535.0R
         Me.EditConfig_16.CTrackMin = 0.0R
         Me.EditConfig_16.CUnit = ""
         Me.EditConfig_16.CValue = CType(0, Long)
@@ -430,7 +430,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_17.CNumMin = 0.0R
         Me.EditConfig_17.CNumPoint = 0.0R
         Me.EditConfig_17.CRange = "(0-65535)"
-        Me.EditConfig_17.CTrackMax = 100.0R
+        Me.EditConfig_17.CTrackMax = 65535.0R
         Me.EditConfig_17.CTrackMin = 0.0R
         Me.EditConfig_17.CUnit = ""
         Me.EditConfig_17.CValue = CType(0, Long)
@@ -450,7 +450,7 @@ Partial Class Frm_Sensor_3FuelLevel
         Me.EditConfig_18.CNumMin = 0.0R
         Me.EditConfig_18.CNumPoint = 0.0R
         Me.EditConfig_18.CRange = "(0-65535)L"
-        Me.EditConfig_18.CTrackMax = 100.0R
+        Me.EditConfig_18.CTrackMax = 65535.0R
         Me.EditConfig_18.CTrackMin = 0.0R
         Me.EditConfig_18.CUnit = "L"
         Me.EditConfig_18.CValue = CType(0, Long)

@@ -117,10 +117,13 @@ Public Class Frm_MDI
     End Sub
 
     Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles TreeView1.AfterSelect
-        If Plugin Is Nothing Then Return
+        If Plugin IsNot Nothing Then OpenPage(Plugin, e)
+    End Sub
+
+    ''' <summary>Opens the page of a node. A maximized page fills the MDI area; under Mono an auto-sized
+    ''' maximized child lays itself out without end, and the comm code's DoEvents would never return.</summary>
+    Public Shared Sub OpenPage(ByVal Plugin As Common, ByVal e As TreeViewEventArgs)
         Plugin.TreeViewEvents(e)
-        ' A maximized page fills the MDI area; under Mono an auto-sized maximized child lays itself
-        ' out without end, and the comm code's DoEvents would never return.
         fr.AutoSize = False
     End Sub
 

@@ -12,7 +12,27 @@ Imports ACC7100
 <Collection("ACC7100")>
 Public Class ACC7100Tests
 
+    ''' <summary>Texts of the message boxes the closer answered since NewPlugin.</summary>
+    Private Shared ReadOnly Shown As New List(Of String)
+    Private Shared WithEvents Closer As System.Windows.Forms.Timer
+
+    ''' <summary>Answers message boxes with OK while the test thread waits in one, as a user would.</summary>
+    Private Shared Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Shown.Add(f.Text)
+                f.DialogResult = DialogResult.OK
+                f.Close()
+            End If
+        Next
+    End Sub
+
     Private Shared Function NewPlugin(ByVal model As String) As Common
+        If Closer Is Nothing Then
+            Closer = New System.Windows.Forms.Timer With {.Interval = 200}
+            Closer.Start()
+        End If
+        Shown.Clear()
         If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True}
         Common.Frm_MDI.Show()
         Common.frmMain = Common.Frm_MDI
@@ -47,7 +67,7 @@ Public Class ACC7100Tests
                     Assert.Equal(model = "ACC7100-4G", names.Contains("Cloud") And names.Contains("SGE02-4G"))
                     Assert.Contains("DataAdjust", names)
                     For Each n As TreeNode In AllNodes(tv.Nodes)
-                        p.TreeViewEvents(New TreeViewEventArgs(n))
+                        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(n))
                         Assert.True(Common.fr.Visible, n.Name)
                         Assert.Equal(n.Text, Common.TopLable.Text)
                     Next
@@ -65,13 +85,13 @@ Public Class ACC7100Tests
         Dim tv As New TreeView
         p.LoadTree(tv)
         Dim flex As TreeNode = tv.Nodes.Find("Flexible Sensor 2", True)(0)
-        p.TreeViewEvents(New TreeViewEventArgs(flex))
+        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(flex))
         Dim page As Form = Common.fr
         CType(page.Controls.Find("EditConfig_5", True)(0), EditConfig_).CValue = 77
         page.Controls.Find("TextBox1", True)(0).Text = "Tank Temp"
-        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Timer", True)(0)))
-        Assert.Equal(77US, Define_ACC7100.BigConfig_Sensor.ConfigList(228 + 44 + 4).IndataValue)
-        p.TreeViewEvents(New TreeViewEventArgs(flex))
+        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(tv.Nodes.Find("Timer", True)(0)))
+        Assert.Equal(77US, Define_ACC7100.BigConfig_Sensor.ConfigList(228 + 44 + 7).IndataValue)
+        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(flex))
         Assert.Equal(77L, CType(Common.fr.Controls.Find("EditConfig_5", True)(0), EditConfig_).CValue)
         Assert.Equal("Tank Temp", Common.fr.Controls.Find("TextBox1", True)(0).Text)
         Common.fr.Close()
@@ -99,6 +119,7 @@ Public Class ACC7100Tests
 
     <Fact>
     Public Sub TheVersionGate_TakesAVersionWithABuildHash_AndRefusesANewerController()
+        NewPlugin("ACC7100")
         Define_ACC7100.RealTimeData(66) = 51
         Assert.False(WorkMain_ACC7100.PD_ZK_NewMethod())
         Assert.True(WorkMain_ACC7100.PD_ACC_Ver())
@@ -107,13 +128,8 @@ Public Class ACC7100Tests
         Define_ACC7100.RealTimeData(26) = 0
         Assert.True(WorkMain_ACC7100.PD_ACC_Ver())
         Define_ACC7100.RealTimeData(25) = &HFF00
-        Dim t As New Thread(Sub()
-                                Thread.Sleep(1500)
-                                SendKeys.SendWait("{ENTER}")
-                            End Sub)
-        t.Start()
         Assert.False(WorkMain_ACC7100.PD_ACC_Ver())
-        t.Join()
+        Assert.Single(Shown)
         Define_ACC7100.RealTimeData(25) = 0
     End Sub
 
