@@ -422,8 +422,7 @@ Public Class ACC1700
         ' The page caption repeats the localized node text.
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
+        ' Not auto-sized: under Mono an auto-sized maximized MDI child lays itself out without end.
         ' Every page is a maximized MDI child without a control box, so it is only replaced by
         ' clicking another node.
         fr.MdiParent = Frm_MDI

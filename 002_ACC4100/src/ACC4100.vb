@@ -378,8 +378,7 @@ Public Class ACC4100
         Else
             fr.Text = e.Node.Text
             fr.AutoScroll = True
-            fr.AutoSize = True
-            fr.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
+            ' Not auto-sized: under Mono an auto-sized maximized MDI child lays itself out without end.
             ' Shown maximized inside Frm_MDI with no control box, so it fills the MDI client area
             ' and has no minimize, maximize or close buttons of its own.
             fr.MdiParent = Frm_MDI

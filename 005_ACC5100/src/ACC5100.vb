@@ -470,8 +470,7 @@ Public Class ACC5100
         ' The window caption takes the node text, like the header.
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        ' Not auto-sized: under Mono an auto-sized maximized MDI child lays itself out without end.
         ' The page becomes a maximized child of Frm_MDI with no control box. It can only be left
         ' by picking another node, which closes it at the top of this sub.
         fr.MdiParent = Frm_MDI

@@ -562,8 +562,7 @@ Public Class ACC7200
         If fr Is Nothing Then Exit Sub
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
+        ' Not auto-sized: under Mono an auto-sized maximized MDI child lays itself out without end.
         ' MdiParent is set before Show, so the page opens inside the main window. Maximized with
         ' no control box makes it fill that window without its own close button.
         fr.MdiParent = Frm_MDI

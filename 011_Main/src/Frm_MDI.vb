@@ -117,14 +117,7 @@ Public Class Frm_MDI
     End Sub
 
     Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles TreeView1.AfterSelect
-        If Plugin IsNot Nothing Then OpenPage(Plugin, e)
-    End Sub
-
-    ''' <summary>Opens the page of a node. A maximized page fills the MDI area; under Mono an auto-sized
-    ''' maximized child lays itself out without end, and the comm code's DoEvents would never return.</summary>
-    Public Shared Sub OpenPage(ByVal Plugin As Common, ByVal e As TreeViewEventArgs)
-        Plugin.TreeViewEvents(e)
-        fr.AutoSize = False
+        If Plugin IsNot Nothing Then Plugin.TreeViewEvents(e)
     End Sub
 
     Private Sub MnuLanguage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuChinese.Click, MnuEnglish.Click, MnuTraditional.Click
@@ -185,6 +178,8 @@ Public Class Frm_MDI
 
     Private Sub MnuWrite_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuWrite.Click
         ComCmd.WConfig = True
+        ' a start picture loaded from a file goes with the configuration
+        If isLoadPicture Then ComCmd.WritePicture = True
     End Sub
 
     Private Sub BtnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCancel.Click

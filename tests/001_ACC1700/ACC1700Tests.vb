@@ -53,7 +53,7 @@ Public Class ACC1700Tests
                 p.LoadTree(tv)
                 Assert.Single(tv.Nodes.Find("DataAdjust", True))
                 For Each n As TreeNode In AllNodes(tv.Nodes)
-                    Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(n))
+                    p.TreeViewEvents(New TreeViewEventArgs(n))
                     Assert.True(Common.fr.Visible, n.Name)
                     Assert.Equal(n.Text, Common.TopLable.Text)
                 Next
@@ -70,11 +70,11 @@ Public Class ACC1700Tests
         Dim tv As New TreeView
         p.LoadTree(tv)
         Dim timer As TreeNode = tv.Nodes.Find("Timer", True)(0)
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(timer))
+        p.TreeViewEvents(New TreeViewEventArgs(timer))
         FirstEdit(Common.fr).CValue = 33
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(tv.Nodes.Find("Module", True)(0)))
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Module", True)(0)))
         Assert.Equal(CUShort(33), Define_ACC1700.BigConfig_Timer.ConfigList(0).IndataValue)
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(timer))
+        p.TreeViewEvents(New TreeViewEventArgs(timer))
         Assert.Equal(33L, FirstEdit(Common.fr).CValue)
         Common.fr.Close()
     End Sub

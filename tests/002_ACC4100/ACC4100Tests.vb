@@ -55,7 +55,7 @@ Public Class ACC4100Tests
                 Dim nodes As List(Of TreeNode) = AllNodes(tv.Nodes)
                 For i As Integer = 0 To nodes.Count - 1
                     If model <> "ACC4100" AndAlso i Mod 3 <> k Then Continue For
-                    Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(nodes(i)))
+                    p.TreeViewEvents(New TreeViewEventArgs(nodes(i)))
                     Assert.True(Common.fr.Visible, nodes(i).Name)
                     Assert.Equal(nodes(i).Text, Common.TopLable.Text)
                 Next
@@ -73,12 +73,12 @@ Public Class ACC4100Tests
         Dim tv As New TreeView
         p.LoadTree(tv)
         Dim timer As TreeNode = tv.Nodes.Find("Timer", True)(0)
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(timer))
+        p.TreeViewEvents(New TreeViewEventArgs(timer))
         Dim ed As EditConfig_ = Common.fr.Controls(0).Controls(0).Controls.OfType(Of EditConfig_)().First()
         ed.CValue = 42
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(tv.Nodes.Find("Module", True)(0)))
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Module", True)(0)))
         Assert.Equal(CUShort(42), Define_ACC4100.BigConfig_Timer.ConfigList(0).IndataValue)
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(timer))
+        p.TreeViewEvents(New TreeViewEventArgs(timer))
         Assert.Equal(42L, Common.fr.Controls(0).Controls(0).Controls.OfType(Of EditConfig_)().First().CValue)
         Common.fr.Close()
     End Sub

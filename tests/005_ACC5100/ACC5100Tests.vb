@@ -44,7 +44,7 @@ Public Class ACC5100Tests
                 p.LoadTree(tv)
                 For Each n As TreeNode In AllNodes(tv.Nodes)
                     If n.Name = "Yun" Then Continue For ' lock password dialog first
-                    Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(n))
+                    p.TreeViewEvents(New TreeViewEventArgs(n))
                     Assert.True(Common.fr.Visible, n.Name)
                     Assert.Equal(n.Text, Common.TopLable.Text)
                 Next
@@ -61,11 +61,11 @@ Public Class ACC5100Tests
         Dim tv As New TreeView
         p.LoadTree(tv)
         Dim timer As TreeNode = tv.Nodes.Find("Timer", True)(0)
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(timer))
+        p.TreeViewEvents(New TreeViewEventArgs(timer))
         Common.fr.Controls(0).Controls.OfType(Of EditConfig_)().First().CValue = 33
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(tv.Nodes.Find("Module", True)(0)))
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Module", True)(0)))
         Assert.Equal(CUShort(33), Define_ACC5100.BigConfig_Timer.ConfigList(0).IndataValue)
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(timer))
+        p.TreeViewEvents(New TreeViewEventArgs(timer))
         Assert.Equal(33L, Common.fr.Controls(0).Controls.OfType(Of EditConfig_)().First().CValue)
         Common.fr.Close()
     End Sub

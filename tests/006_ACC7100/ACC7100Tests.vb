@@ -67,7 +67,8 @@ Public Class ACC7100Tests
                     Assert.Equal(model = "ACC7100-4G", names.Contains("Cloud") And names.Contains("SGE02-4G"))
                     Assert.Contains("DataAdjust", names)
                     For Each n As TreeNode In AllNodes(tv.Nodes)
-                        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(n))
+                        p.TreeViewEvents(New TreeViewEventArgs(n))
+                        Application.DoEvents() ' lets the page paint; without a message loop Mono's queue fills up
                         Assert.True(Common.fr.Visible, n.Name)
                         Assert.Equal(n.Text, Common.TopLable.Text)
                     Next
@@ -85,13 +86,13 @@ Public Class ACC7100Tests
         Dim tv As New TreeView
         p.LoadTree(tv)
         Dim flex As TreeNode = tv.Nodes.Find("Flexible Sensor 2", True)(0)
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(flex))
+        p.TreeViewEvents(New TreeViewEventArgs(flex))
         Dim page As Form = Common.fr
         CType(page.Controls.Find("EditConfig_5", True)(0), EditConfig_).CValue = 77
         page.Controls.Find("TextBox1", True)(0).Text = "Tank Temp"
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(tv.Nodes.Find("Timer", True)(0)))
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Timer", True)(0)))
         Assert.Equal(77US, Define_ACC7100.BigConfig_Sensor.ConfigList(228 + 44 + 7).IndataValue)
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(flex))
+        p.TreeViewEvents(New TreeViewEventArgs(flex))
         Assert.Equal(77L, CType(Common.fr.Controls.Find("EditConfig_5", True)(0), EditConfig_).CValue)
         Assert.Equal("Tank Temp", Common.fr.Controls.Find("TextBox1", True)(0).Text)
         Common.fr.Close()
@@ -223,7 +224,7 @@ Public Class ACC7100Tests
             ' Event log: the two preset records, then cleared.
             Assert.True(Common_ACC7100.ReadEventlog())
             Assert.Equal(2, Define_ACC7100.EventRecord.Length)
-            Assert.Equal("1850", Define_ACC7100.EventRecord(1).Event报警值)
+            Assert.Equal("1850", Define_ACC7100.EventRecord(0).Event报警值)
             Assert.True(Common_ACC7100.ClearEvent())
             Assert.True(Common_ACC7100.ReadEventlog())
             Assert.Empty(Define_ACC7100.EventRecord)

@@ -47,7 +47,7 @@ Public Class ACC7201Tests
                 p.LoadTree(tv)
                 For Each n As TreeNode In AllNodes(tv.Nodes)
                     If n.Name = "Lock" OrElse n.Name = "Deadline" Then Continue For ' password dialog first
-                    Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(n))
+                    p.TreeViewEvents(New TreeViewEventArgs(n))
                     Assert.True(Common.fr.Visible, n.Name)
                     Assert.Equal(n.Text, Common.TopLable.Text)
                 Next
@@ -64,12 +64,12 @@ Public Class ACC7201Tests
         Dim tv As New TreeView
         p.LoadTree(tv)
         Dim volt As TreeNode = tv.Nodes.Find("EngineBat", True)(0)
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(volt))
+        p.TreeViewEvents(New TreeViewEventArgs(volt))
         Dim ed As EditConfig_ = Common.fr.Controls(0).Controls.OfType(Of EditConfig_)().First()
         ed.CValue = 1234
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(tv.Nodes.Find("Timer", True)(0)))
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Timer", True)(0)))
         Assert.Equal(CUShort(1234), Define_ACC7200.BigConfig_Engine.ConfigList(14).IndataValue)
-        Main.Frm_MDI.OpenPage(p, New TreeViewEventArgs(volt))
+        p.TreeViewEvents(New TreeViewEventArgs(volt))
         Assert.Equal(1234L, Common.fr.Controls(0).Controls.OfType(Of EditConfig_)().First().CValue)
         Common.fr.Close()
     End Sub
