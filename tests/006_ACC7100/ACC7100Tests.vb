@@ -41,9 +41,6 @@ Public Class ACC7100Tests
         Common.BtnCancel = New Button
         Common.fr = New Form
         Common.ModName = model
-        ' a fresh start: no controller has been polled yet
-        Array.Clear(Define_ACC7100.RealTimeData, 0, Define_ACC7100.RealTimeData.Length)
-        Common.MonitorVersion = 0
         Return New ACC7100.ACC7100(model)
     End Function
 
@@ -101,7 +98,7 @@ Public Class ACC7100Tests
         Common.fr.Close()
     End Sub
 
-    <Fact(Skip:="Open fault: after the stand-in test has read a configuration, SaveFile meets a NUL character in a label and XmlWriter refuses it; passes when run alone")>
+    <Fact>
     Public Sub SaveAs_ThenOpen_GivesTheSameValues_AndAnotherModelsFileIsRefused()
         Dim p As Common = NewPlugin("ACC7100-4G")
         Dim f As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".hgm")
