@@ -182,4 +182,21 @@ Public Class ACC7201DeviceTests
             Common_ACC7200.ReadWriteData(1, 6, Mod_Enum_ACC7200.JianKongAddr + 65, 17201)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub FaultLog_ShowsEveryRecordInItsGrid()
+        Assert.True(Common_ACC7200.ReadWriteData(1, 6, 40000, 1))
+        Common.Frm_MDI.Show()
+        Dim tv As New TreeView
+        P.LoadTree(tv)
+        P.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Error Log", True)(0)))
+        Define_ACC7200.ErrorRead = True
+        Define_ACC7200.WorkNum = 6
+        Common.ComCmd.ReadEventLog = True
+        Cycle(Function() Not Common.ComCmd.ReadEventLog)
+        Dim g As DataGridView = Common.fr.Controls.Find("DataGridView1", True)(0)
+        Assert.Equal(1, g.Rows.Count)
+        Assert.Equal("1450r/min", g(5, 0).Value)
+        Common.fr.Close()
+    End Sub
 End Class
