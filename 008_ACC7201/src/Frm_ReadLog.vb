@@ -184,7 +184,7 @@ Public Class Frm_ReadLog
             YValue(i) = DisplayData(index, i)
         Next
         Series.AddArray(XValue.Length, YValue, XValue)
-        ' The rescale must follow AddArray, since the range is read back from the series points.
+        ' The rescale reads the rows of every set slot from DisplayData, loaded into its series or not yet.
         SetTChart_MaxMin()
         AxTChart1.Legend.Visible = True
     End Sub
@@ -200,16 +200,16 @@ Public Class Frm_ReadLog
 
         For PtIdx = 0 To DisplayData.GetLength(1) - 1
             If (My.Settings.Series0 <> -1) Then
-                If (AxTChart1.Series(0).PointValue(PtIdx) < MinY) Then MinY = AxTChart1.Series(0).PointValue(PtIdx)
-                If (AxTChart1.Series(0).PointValue(PtIdx) > MaxY) Then MaxY = AxTChart1.Series(0).PointValue(PtIdx)
+                If (DisplayData(My.Settings.Series0, PtIdx) < MinY) Then MinY = DisplayData(My.Settings.Series0, PtIdx)
+                If (DisplayData(My.Settings.Series0, PtIdx) > MaxY) Then MaxY = DisplayData(My.Settings.Series0, PtIdx)
             End If
             If (My.Settings.Series1 <> -1) Then
-                If (AxTChart1.Series(1).PointValue(PtIdx) < MinY) Then MinY = AxTChart1.Series(1).PointValue(PtIdx)
-                If (AxTChart1.Series(1).PointValue(PtIdx) > MaxY) Then MaxY = AxTChart1.Series(1).PointValue(PtIdx)
+                If (DisplayData(My.Settings.Series1, PtIdx) < MinY) Then MinY = DisplayData(My.Settings.Series1, PtIdx)
+                If (DisplayData(My.Settings.Series1, PtIdx) > MaxY) Then MaxY = DisplayData(My.Settings.Series1, PtIdx)
             End If
             If (My.Settings.Series2 <> -1) Then
-                If (AxTChart1.Series(2).PointValue(PtIdx) < MinY) Then MinY = AxTChart1.Series(2).PointValue(PtIdx)
-                If (AxTChart1.Series(2).PointValue(PtIdx) > MaxY) Then MaxY = AxTChart1.Series(2).PointValue(PtIdx)
+                If (DisplayData(My.Settings.Series2, PtIdx) < MinY) Then MinY = DisplayData(My.Settings.Series2, PtIdx)
+                If (DisplayData(My.Settings.Series2, PtIdx) > MaxY) Then MaxY = DisplayData(My.Settings.Series2, PtIdx)
             End If
         Next
         ' Example: points from 0 to 250 give MinY -20 and MaxY 300, so the axis spans -18 to 330.
