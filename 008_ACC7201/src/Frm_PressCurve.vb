@@ -1,7 +1,7 @@
 Imports NorleNix
 Imports TeeChart
 ''' <summary>
-''' Dialog that edits one six-point pressure/speed curve. Tag picks which block of
+''' Dialog that edits one pressure/speed curve, six points for Tag 0 and nine for Tag 1 to 3. Tag picks which block of
 ''' BigConfig_Exp.ConfigList is read on load and written back on OK.
 ''' </summary>
 Public Class Frm_PressCurve
@@ -28,14 +28,15 @@ Public Class Frm_PressCurve
     Private Sub Frm_curve_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
     Private Sub Frm_curve_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        XNums = New NumericUpDown() {NumericUpDown1, NumericUpDown2, NumericUpDown3, NumericUpDown4, NumericUpDown5, NumericUpDown6}
-        YNums = New NumericUpDown() {NumericUpDown9, NumericUpDown10, NumericUpDown11, NumericUpDown12, NumericUpDown13, NumericUpDown14}
+        XNums = New NumericUpDown() {NumericUpDown1, NumericUpDown2, NumericUpDown3, NumericUpDown4, NumericUpDown5, NumericUpDown6, NumericUpDown7, NumericUpDown8, NumericUpDown19}
+        YNums = New NumericUpDown() {NumericUpDown9, NumericUpDown10, NumericUpDown11, NumericUpDown12, NumericUpDown13, NumericUpDown14, NumericUpDown15, NumericUpDown16, NumericUpDown17}
 
         Linguister()
 
         ' Tag 0 reads X from ConfigList 4..9 and Y from ConfigList 10..15. Any Tag outside 0..3
         ' leaves every box at 0.
         frmTagStr = Tag
+        If frmTagStr > 0 Then XYNums = 9
         Dim xn As NumericUpDown
         ' Limits must be set before the config values go into the boxes, because
         ' NumericUpDown.Value throws when given a number outside Minimum..Maximum.
@@ -287,11 +288,10 @@ Public Class Frm_PressCurve
     End Sub
 
     Private Sub NumericUpDown8_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-        Handles NumericUpDown2.ValueChanged, NumericUpDown3.ValueChanged, NumericUpDown4.ValueChanged, NumericUpDown5.ValueChanged, NumericUpDown6.ValueChanged, NumericUpDown1.ValueChanged
+        Handles NumericUpDown2.ValueChanged, NumericUpDown3.ValueChanged, NumericUpDown4.ValueChanged, NumericUpDown5.ValueChanged, NumericUpDown6.ValueChanged, NumericUpDown1.ValueChanged, NumericUpDown7.ValueChanged, NumericUpDown8.ValueChanged, NumericUpDown19.ValueChanged
 
         If Not IsLoad Then Exit Sub
-        ' The name's last digit gives the index: NumericUpDown1 to NumericUpDown6 map to 0 to 5.
-        ' This only works while the suffix is a single digit.
+        ' The name's last digit gives the index: NumericUpDown1 to 8 and 19 map to 0 to 8.
         Dim xn As Byte = Strings.Right(DirectCast(sender, NumericUpDown).Name, 1) - 1
         Dim sn As Byte = xn
         Dim tMaxX, tMinX As Integer
@@ -361,7 +361,7 @@ Public Class Frm_PressCurve
     End Sub
 
     Private Sub NumericUpDown16_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown9.ValueChanged, NumericUpDown10.ValueChanged, _
-        NumericUpDown11.ValueChanged, NumericUpDown12.ValueChanged, NumericUpDown13.ValueChanged, NumericUpDown14.ValueChanged
+        NumericUpDown11.ValueChanged, NumericUpDown12.ValueChanged, NumericUpDown13.ValueChanged, NumericUpDown14.ValueChanged, NumericUpDown15.ValueChanged, NumericUpDown16.ValueChanged, NumericUpDown17.ValueChanged
         If Not IsLoad Then Exit Sub
         With CType(sender, NumericUpDown)
             ' "NumericUpDown" is 13 characters, so the number starts at position 14. Example:
@@ -388,7 +388,7 @@ Public Class Frm_PressCurve
     End Sub
 
     Private Sub NumericUpDown8_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
-        Handles NumericUpDown2.KeyUp, NumericUpDown3.KeyUp, NumericUpDown4.KeyUp, NumericUpDown5.KeyUp, NumericUpDown6.KeyUp, NumericUpDown1.KeyUp
+        Handles NumericUpDown2.KeyUp, NumericUpDown3.KeyUp, NumericUpDown4.KeyUp, NumericUpDown5.KeyUp, NumericUpDown6.KeyUp, NumericUpDown1.KeyUp, NumericUpDown7.KeyUp, NumericUpDown8.KeyUp, NumericUpDown19.KeyUp
         If e.KeyCode = Keys.Enter Then
             Dim xn As Byte = Strings.Right(DirectCast(sender, NumericUpDown).Name, 1) - 1
             ' Enter moves from a point's X box to the Y box of the same point.
@@ -398,13 +398,13 @@ Public Class Frm_PressCurve
     End Sub
 
     Private Sub NumericUpDown16_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles NumericUpDown9.KeyUp, NumericUpDown10.KeyUp, _
-        NumericUpDown11.KeyUp, NumericUpDown12.KeyUp, NumericUpDown13.KeyUp, NumericUpDown14.KeyUp
+        NumericUpDown11.KeyUp, NumericUpDown12.KeyUp, NumericUpDown13.KeyUp, NumericUpDown14.KeyUp, NumericUpDown15.KeyUp, NumericUpDown16.KeyUp, NumericUpDown17.KeyUp
         If e.KeyCode = Keys.Enter Then
             With CType(sender, NumericUpDown)
                 Dim xn As Byte = Mid(.Name, 14, Len(.Name) - 13) - 9
                 ' Enter in a Y box moves to the next point's X box. On the last point it does
                 ' nothing.
-                If xn < 6 - 1 Then
+                If xn < XYNums - 1 Then
                     XNums(xn + 1).Focus()
                     XNums(xn + 1).Select(0, Len(XNums(xn + 1).Value))
                 End If

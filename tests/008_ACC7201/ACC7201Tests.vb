@@ -95,4 +95,33 @@ Public Class ACC7201Tests
         Assert.False(NewPlugin(other).LoadFile(f))
         File.Delete(f)
     End Sub
+
+    ''' <summary>Runs act on the modal dialog of type T once it is open.</summary>
+    Private Shared Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
+        Dim tm As New Timer With {.Interval = 200}
+        AddHandler tm.Tick, Sub()
+                                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                If f Is Nothing Then Exit Sub
+                                tm.Stop()
+                                act(f)
+                            End Sub
+        tm.Start()
+    End Sub
+
+    Private Shared Sub SetBox(ByVal f As Form, ByVal name As String, ByVal v As Decimal)
+        CType(f.Controls.Find(name, True)(0), NumericUpDown).Value = v
+        CType(f.Controls.Find("Button1", True)(0), Button).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub PressRiseCurve_OfAlt1_EditsItsNinthPoint()
+        Dim p As Common = NewPlugin("ACC7201")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Alt1", True)(0)))
+        OnDialog(Of Frm_PressCurve)(Sub(f) SetBox(f, "NumericUpDown17", 1234))
+        CType(Common.fr.Controls.Find("Button1", True)(0), Button).PerformClick()
+        Common.fr.Close()
+        Assert.Equal(CUShort(1234), Define_ACC7200.BigConfig_Exp.ConfigList(25 + 8).IndataValue)
+    End Sub
 End Class
