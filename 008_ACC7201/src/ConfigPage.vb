@@ -21,6 +21,9 @@ Public Class ConfigPage
     Protected ReadOnly Fields As New List(Of Field)
     Protected ReadOnly Panel1 As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False}
     Private Built As Boolean
+    ' Set while a button's dialog is open: Mono disables the page meanwhile, and its EnabledChanged
+    ' must not write the page's old values over the dialog's.
+    Private InAction As Boolean
 
     ''' <summary>Each page adds its registers here (AddNum / AddList).</summary>
     Protected Overridable Sub DefineFields()
@@ -49,7 +52,9 @@ Public Class ConfigPage
         Dim b As New Button With {.Size = New Size(120, 25)}
         AddHandler b.Click, Sub()
                                 WriteValue()
+                                InAction = True
                                 action()
+                                InAction = False
                                 ReadValue()
                             End Sub
         Fields.Add(New Field With {.Names = {c, tw, e}, .Ctl = b})
@@ -152,7 +157,7 @@ Public Class ConfigPage
     End Sub
 
     Private Sub ConfigPage_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
-        If Not Built OrElse Not Me.Enabled Then Exit Sub
+        If Not Built OrElse Not Me.Enabled OrElse InAction Then Exit Sub
         If ReadValueFlag Then
             ReadValue()
         Else

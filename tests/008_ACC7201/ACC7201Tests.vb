@@ -124,4 +124,18 @@ Public Class ACC7201Tests
         Common.fr.Close()
         Assert.Equal(CUShort(1234), Define_ACC7200.BigConfig_Exp.ConfigList(25 + 8).IndataValue)
     End Sub
+
+    <Fact>
+    Public Sub CurveDialogEdit_IsKeptByTheSensorPage()
+        Dim p As Common = NewPlugin("ACC7201")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        Define_ACC7200.BigConfig_Sensor.ConfigList(2).IndataValue = 1
+        Define_ACC7200.BigConfig_Sensor.ConfigList(33).IndataValue = 80
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("TemperatureSensor", True)(0)))
+        OnDialog(Of Frm_curve)(Sub(f) SetBox(f, "NumericUpDown16", 95))
+        Common.fr.Controls(0).Controls.OfType(Of Button)().Last().PerformClick()
+        Common.fr.Close()
+        Assert.Equal(CUShort(95), Define_ACC7200.BigConfig_Sensor.ConfigList(33).IndataValue)
+    End Sub
 End Class
