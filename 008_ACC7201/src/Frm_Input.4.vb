@@ -131,7 +131,7 @@ Partial Public Class Frm_Input
     End Sub
 
     ''' <summary>"+" shows or hides the input's second label (the hidden text box in the same group).</summary>
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click, Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button10.Click
         For Each t As TextBox In CType(sender, Control).Parent.Controls.OfType(Of TextBox)()
             If Array.IndexOf(txts, t) >= 10 Then t.Visible = Not t.Visible
         Next
