@@ -1506,7 +1506,7 @@ Public Class Frm_curve
             GroupBox1.Text = "坐标个数"
             GroupBox2.Text = "坐标值"
             Label1.Text = "注：在曲线界面按下鼠标右键，可拖动显示区域"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             Button1.Text = "確定"
             Button2.Text = "取消"
             Button3.Text = "單位"
