@@ -745,7 +745,7 @@ Module ParaSet_ACC7200
     ''' </summary>
     Public LockOption_C() As String = {"解锁", "锁机"}
     Public LockOption_TW() As String = {"解锁", "锁机"}
-    Public LockOption_E() As String = {"Uulock", "Lock"}
+    Public LockOption_E() As String = {"Unlock", "Lock"}
 
     ''' <summary>
     ''' Five actions, with the two trip kinds at 2 and 3 and indication at 4. The first two codes
