@@ -68,6 +68,7 @@ Partial Class Frm_AIN8monitor
         '
         Me.Panel1.Controls.Add(Me.GroupBox2)
         Me.Panel1.Controls.Add(Me.GroupBox1)
+        Me.Panel1.AutoScroll = True
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"
@@ -76,7 +77,7 @@ Partial Class Frm_AIN8monitor
         '
         'GroupBox2
         '
-        Me.GroupBox2.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.GroupBox2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.GroupBox2.Controls.Add(Me.LblV_16)
         Me.GroupBox2.Controls.Add(Me.LblV_15)
         Me.GroupBox2.Controls.Add(Me.LblV_14)
@@ -304,7 +305,7 @@ Partial Class Frm_AIN8monitor
         '
         'GroupBox1
         '
-        Me.GroupBox1.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.GroupBox1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.GroupBox1.Controls.Add(Me.LblV_8)
         Me.GroupBox1.Controls.Add(Me.LblV_7)
         Me.GroupBox1.Controls.Add(Me.LblV_6)
