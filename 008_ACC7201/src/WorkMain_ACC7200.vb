@@ -455,7 +455,7 @@ Module WorkMain_ACC7200
                                                     End If
 
                                                     If MonitorVersion >= 31 Then
-                                                        If BigConfig_Str.ReadConfig = False OrElse BigConfig_GSM.ReadConfig = False OrElse BigConfig_Cloud.ReadConfig = False Then
+                                                        If BigConfig_Str.ReadConfig = False Then
                                                             WorkNum = 0
                                                             ComCmd.RConfig = False
                                                             ProgressBar.Visible = False
@@ -654,7 +654,7 @@ Module WorkMain_ACC7200
                     End If
                 End If
                 If MonitorVersion >= 31 Then
-                    If BigConfig_Str.ReadModValue() = False OrElse BigConfig_GSM.ReadModValue() = False OrElse BigConfig_Cloud.ReadModValue() = False Then
+                    If BigConfig_Str.ReadModValue() = False Then
                         WorkNum = 0
                         ComCmd.WConfig = False
                         ProgressBar.Visible = False
@@ -778,7 +778,7 @@ Module WorkMain_ACC7200
                     End If
                 End If
                 If MonitorVersion >= 31 Then
-                    If BigConfig_Str.WriteConfig(71, 1) = False OrElse BigConfig_GSM.WriteConfig(71, 1) = False OrElse BigConfig_Cloud.WriteConfig(71, 1) = False Then
+                    If BigConfig_Str.WriteConfig(71, 1) = False Then
                         WorkNum = 0
                         ComCmd.WConfig = False
                         ProgressBar.Visible = False

@@ -743,25 +743,6 @@ Public Class ACC7201_MITARO
             Next
             writer.WriteEndElement()
 
-            writer.WriteStartElement(BigConfig_GSM.Name)
-            cnt = 0
-            For Each item As Config In Define_ACC7201_MITARO.BigConfig_GSM.ConfigList
-                cnt += 1
-                writer.WriteStartElement("N" & Format(cnt, "0000"))
-                writer.WriteAttributeString("Value", item.IndataValue)
-                writer.WriteEndElement()
-            Next
-            writer.WriteEndElement()
-            writer.WriteStartElement(BigConfig_Cloud.Name)
-            cnt = 0
-            For Each item As Config In Define_ACC7201_MITARO.BigConfig_Cloud.ConfigList
-                cnt += 1
-                writer.WriteStartElement("N" & Format(cnt, "0000"))
-                writer.WriteAttributeString("Value", item.IndataValue)
-                writer.WriteEndElement()
-            Next
-            writer.WriteEndElement()
-
 
             ' Strs sits inside Config, and each label is stored as a Value attribute. Element
             ' names must match the XPath names in LoadFile exactly.
@@ -1021,8 +1002,6 @@ Public Class ACC7201_MITARO
             LoadBigConfig(BigConfig_AIN8, xmlDoc)
             LoadBigConfig(BigConfig_Exp, xmlDoc)
             LoadBigConfig(BigConfig_AIN8_2, xmlDoc)
-            LoadBigConfig(BigConfig_GSM, xmlDoc)
-            LoadBigConfig(BigConfig_Cloud, xmlDoc)
             ' Each missing string element throws and is swallowed here. Labels read before it keep
             ' the file's values, and labels after it keep their current values. The rest of the
             ' load still continues, so files lacking the later groups, such as AIN8_2 or the _Str

@@ -489,7 +489,7 @@ Module WorkMain_ACC7201_MITARO
                     End If
                 End If
                 If Common.MonitorVersion >= 31 Then '#Str
-                    If Not BigConfig_Str.ReadConfig() OrElse Not BigConfig_GSM.ReadConfig() OrElse Not BigConfig_Cloud.ReadConfig() Then
+                    If Not BigConfig_Str.ReadConfig() Then
                         Define_ACC7201_MITARO.WorkNum = 0
                         Common.ComCmd.RConfig = False
                         Common.ProgressBar.Visible = False
@@ -693,7 +693,7 @@ Module WorkMain_ACC7201_MITARO
                     End If
                 End If
                 If Common.MonitorVersion >= 31 Then '#Str
-                    If Not BigConfig_Str.ReadModValue() OrElse Not BigConfig_GSM.ReadModValue() OrElse Not BigConfig_Cloud.ReadModValue() Then
+                    If Not BigConfig_Str.ReadModValue() Then
                         Define_ACC7201_MITARO.WorkNum = 0
                         Common.ComCmd.WConfig = False
                         Common.ProgressBar.Visible = False
@@ -816,7 +816,7 @@ Module WorkMain_ACC7201_MITARO
                     End If
                 End If
                 If Common.MonitorVersion >= 31 Then '#Str
-                    If Not BigConfig_Str.WriteConfig(71, 1) OrElse Not BigConfig_GSM.WriteConfig(71, 1) OrElse Not BigConfig_Cloud.WriteConfig(71, 1) Then
+                    If Not BigConfig_Str.WriteConfig(71, 1) Then
                         Define_ACC7201_MITARO.WorkNum = 0
                         Common.ComCmd.WConfig = False
                         Common.ProgressBar.Visible = False

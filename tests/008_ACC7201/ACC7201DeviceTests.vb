@@ -110,11 +110,9 @@ Public Class ACC7201DeviceTests
         Cycle(Function() Not Common.ComCmd.RConfig)
         Assert.Equal(CUShort(3), Define_ACC7200.BigConfig_Module.ConfigList(6).IndataValue)
         Define_ACC7200.BigConfig_Timer.ConfigList(4).IndataValue = 33
-        Define_ACC7200.BigConfig_GSM.ConfigList(2).IndataValue = 44
         Common.ComCmd.WConfig = True
         Cycle(Function() Not Common.ComCmd.WConfig)
         Assert.Equal(CUShort(33), ReadReg(Mod_Enum_ACC7200.Addr_Config_Timer + 4))
-        Assert.Equal(CUShort(44), ReadReg(3202))
     End Sub
 
     <Fact>

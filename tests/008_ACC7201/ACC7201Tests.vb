@@ -82,16 +82,13 @@ Public Class ACC7201Tests
         Dim f As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".hgm")
         Define_ACC7200.BigConfig_Timer.ConfigList(3).IndataValue = 77
         Define_ACC7200.BigConfig_Sensor.ConfigList(471).IndataValue = 2
-        Define_ACC7200.BigConfig_GSM.ConfigList(5).IndataValue = 55
         Assert.True(p.SaveFile(f))
         Assert.Equal(model, Common.LoadConfigsName(f))
         Define_ACC7200.BigConfig_Timer.ConfigList(3).IndataValue = 1
         Define_ACC7200.BigConfig_Sensor.ConfigList(471).IndataValue = 0
-        Define_ACC7200.BigConfig_GSM.ConfigList(5).IndataValue = 0
         Assert.True(p.LoadFile(f))
         Assert.Equal(CUShort(77), Define_ACC7200.BigConfig_Timer.ConfigList(3).IndataValue)
         Assert.Equal(CUShort(2), Define_ACC7200.BigConfig_Sensor.ConfigList(471).IndataValue)
-        Assert.Equal(CUShort(55), Define_ACC7200.BigConfig_GSM.ConfigList(5).IndataValue)
         Assert.False(NewPlugin(other).LoadFile(f))
         File.Delete(f)
     End Sub
