@@ -206,8 +206,8 @@ Module Mod_MoreEvent
     Public Function ClearMoreEvent() As Boolean
         ' The second write is attempted only if the first succeeds. Clear_MoreEvent is raised only
         ' when both writes succeed.
-        If Not ReadWriteData(ModAddr, 6, MoreEventAddr, 0) Then Return False
-        If Not ReadWriteData(ModAddr, 6, MoreEventAddr + 1, 0) Then Return False
+        If Not ReadWriteData(0, 6, MoreEventAddr, 0) Then Return False
+        If Not ReadWriteData(0, 6, MoreEventAddr + 1, 0) Then Return False
         RaiseEvent Clear_MoreEvent()
         Return True
     End Function
