@@ -70,9 +70,8 @@ Public Class Frm_MDI
         Me.Text = IIf(ModName = "", "", ModName & "  V" & Application.ProductVersion)
     End Sub
 
-    ''' <summary>Closes the page of the previous plug-in and shows the tree of the new one.</summary>
+    ''' <summary>Shows the tree of the new plug-in. The callers close the old page before they build it, so the page writes into the old blocks.</summary>
     Private Sub UsePlugin(ByVal NewPlugin As Common)
-        fr.Close()
         Plugin = NewPlugin
         TreeView1.Nodes.Clear()
         Plugin.LoadTree(TreeView1)
@@ -81,6 +80,7 @@ Public Class Frm_MDI
     End Sub
 
     Private Sub MnuModel_Click(ByVal sender As Object, ByVal e As EventArgs)
+        fr.Close()
         UsePlugin(CreatePlugin(CType(sender, ToolStripMenuItem).Text))
     End Sub
 
@@ -90,12 +90,12 @@ Public Class Frm_MDI
             If dlg.ShowDialog() <> DialogResult.OK Then Return
             Dim name As String = LoadConfigsName(dlg.FileName)
             If name Is Nothing Then Return
+            fr.Close()
             Dim p As Common = CreatePlugin(name)
             If p Is Nothing Then
                 MsgBox(name, MsgBoxStyle.Exclamation)
                 Return
             End If
-            fr.Close()
             If p.LoadFile(dlg.FileName) Then UsePlugin(p)
         End Using
     End Sub
