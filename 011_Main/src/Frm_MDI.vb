@@ -29,12 +29,14 @@ Public Class Frm_MDI
         Return Type.GetType(Models(Model), False)
     End Function
 
-    ''' <summary>Sets ModName and constructs the plug-in of the model, as File > New and Open do.</summary>
+    ''' <summary>Sets ModName, fresh command flags and no start picture (LoadFile loads one), and constructs the plug-in of the model, as File > New and Open do.</summary>
     Public Shared Function CreatePlugin(ByVal Model As String) As Common
         Dim t As Type = PluginType(Model)
         If t Is Nothing Then Return Nothing
         If Model = ContrType.ACC4000 Then Model = ContrType.ACC4100A
         ModName = Model
+        ComCmd = New Cmd With {.RLCDDisPlay = True, .RModeConfig = True, .ReadUcode = True} ' as each part's WorkMain case 1 leaves them
+        isLoadPicture = False : isLoadPicture7200 = False
         Return CType(Activator.CreateInstance(t, Model), Common)
     End Function
 
@@ -136,6 +138,7 @@ Public Class Frm_MDI
     End Sub
 
     Private Sub MnuConnect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuConnect.Click
+        ComCmd = New Cmd With {.RLCDDisPlay = True, .RModeConfig = True, .ReadUcode = True} ' as in CreatePlugin: the font table is read again
         Dim addr As Integer
         If Not Integer.TryParse(TxtAddr.Text, addr) OrElse addr < 0 OrElse addr > 255 Then addr = 1
         ModAddr = CByte(addr)
@@ -178,8 +181,8 @@ Public Class Frm_MDI
 
     Private Sub MnuWrite_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuWrite.Click
         ComCmd.WConfig = True
-        ' a start picture loaded from a file goes with the configuration
-        If isLoadPicture Then ComCmd.WritePicture = True
+        ' a start picture loaded from a file goes with the configuration; the ACC4100 family's ReadWritePic sends over USB only
+        If isLoadPicture AndAlso (USB_Com OrElse Not ModName.StartsWith(ContrType.ACC4100)) Then ComCmd.WritePicture = True
     End Sub
 
     Private Sub BtnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCancel.Click
