@@ -98,7 +98,7 @@ Public Class Frm_MDI
                 MsgBox(name, MsgBoxStyle.Exclamation)
                 Return
             End If
-            If p.LoadFile(dlg.FileName) Then UsePlugin(p)
+            If p.LoadFile(dlg.FileName) Then UsePlugin(p) Else MsgBox(Info(info_Text.打开文件时出错), MsgBoxStyle.Exclamation, Info(info_Text.提示))
         End Using
     End Sub
 
@@ -146,6 +146,7 @@ Public Class Frm_MDI
         ComStyle = IIf(USB_Com, _ComType.USB, _ComType.COM)
         If USB_Com Then
             Com_Err = Not USB_HID.Open()
+            If Com_Err Then MsgBox(Info(info_Text.通讯失败), MsgBoxStyle.Exclamation, Info(info_Text.提示))
         Else
             Try
                 If COM.IsOpen Then COM.Close()
@@ -198,7 +199,8 @@ Public Class Frm_MDI
         Finally
             Busy = False
         End Try
-        LblStatus.Text = MonitorName & "  " & MonitorVersion & "  " & IIf(ComData_Err, "- - -", AlarmType.ToString())
+        Dim A As String = GetLanString(AlarmType, {"停机报警", "警告报警", "散热停机报警", "故障怠速报警", "指示", "无报警"}, {"停機報警", "警告報警", "散熱停機報警", "故障怠速報警", "指示", "無報警"}, {"Shutdown", "Warning", "Trip and Stop", "Fault Idle", "Indication", "No Alarm"})
+        LblStatus.Text = MonitorName & "  " & MonitorVersion & "  " & IIf(ComData_Err, "- - -", A)
     End Sub
 
     Private Sub Frm_MDI_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
