@@ -30,7 +30,7 @@ Partial Class EditConfig_
         '
         Me.LblName.Location = New System.Drawing.Point(0, 7)
         Me.LblName.Name = "LblName"
-        Me.LblName.Size = New System.Drawing.Size(170, 16)
+        Me.LblName.Size = New System.Drawing.Size(170, 18)
         Me.LblName.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'myTrackBar1

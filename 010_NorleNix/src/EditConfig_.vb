@@ -166,12 +166,18 @@ Public Class EditConfig_
         End Set
     End Property
 
-    ''' <summary>Numeric box, unit, range and value text left to right, moved by the offsets and never overlapping.</summary>
+    ''' <summary>Numeric box, unit, range and value text left to right, moved by the offsets and never overlapping; a box moved left shortens the track bar.</summary>
     Private Sub Arrange()
         myNumeric1.Left = 396 + _CNumRightMove
+        myTrackBar1.Width = 220 + Math.Min(0, _CNumRightMove)
         LblUnit.Left = myNumeric1.Right + 2
         LblRange.Left = Math.Max(LblUnit.Right + 4, 518 + _CRangeRightMove)
-        LblView.Left = Math.Max(LblRange.Right + 8, 640)
+        LblView.Left = LblRange.Right + 8
+    End Sub
+
+    ''' <summary>A page's Font comes after CUnit and CRange, and resizes their labels.</summary>
+    Private Sub Labels_SizeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles LblUnit.SizeChanged, LblRange.SizeChanged
+        Arrange()
     End Sub
 
     Private Sub ApplyLimits()
