@@ -175,9 +175,9 @@ Public Class EditConfig_
         LblView.Left = LblRange.Right + 8
     End Sub
 
-    ''' <summary>A page's Font comes after CUnit and CRange, and resizes their labels.</summary>
-    Private Sub Labels_SizeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles LblUnit.SizeChanged, LblRange.SizeChanged
-        Arrange()
+    ''' <summary>A page's Font comes after CRange and resizes its label: the value text follows it.</summary>
+    Private Sub LblRange_SizeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles LblRange.SizeChanged
+        LblView.Left = LblRange.Right + 8
     End Sub
 
     Private Sub ApplyLimits()
