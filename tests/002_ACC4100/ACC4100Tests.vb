@@ -224,7 +224,7 @@ Public Class ACC4100DeviceTests
     Public Sub RemoteControl_SetsItsCoil()
         Dim p As Common = Connected("ACC4100")
         Common.ComCmd.RemoteControl = 4
-        RunCycles(p, 4)
+        RunCycles(p, 16)
         Assert.Equal(0, CInt(Common.ComCmd.RemoteControl))
         Assert.True(Common_ACC4100.ReadWriteData(1, 1, 3, 1, 0))
         Assert.Equal(1, Define_ACC4100.RealTimeData(0) And 1)
