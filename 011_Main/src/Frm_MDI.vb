@@ -199,8 +199,7 @@ Public Class Frm_MDI
         Finally
             Busy = False
         End Try
-        Dim A As String = GetLanString(AlarmType, {"停机报警", "警告报警", "散热停机报警", "故障怠速报警", "指示", "无报警"}, {"停機報警", "警告報警", "散熱停機報警", "故障怠速報警", "指示", "無報警"}, {"Shutdown", "Warning", "Trip and Stop", "Fault Idle", "Indication", "No Alarm"})
-        LblStatus.Text = MonitorName & "  " & MonitorVersion & "  " & IIf(ComData_Err, "- - -", A)
+        LblStatus.Text = MonitorName & "  " & MonitorVersion & "  " & IIf(ComData_Err, "- - -", GetLanString(AlarmType, {"停机报警", "警告报警", "散热停机报警", "故障怠速报警", "指示", "无报警"}, {"停機報警", "警告報警", "散熱停機報警", "故障怠速報警", "指示", "無報警"}, {"Shutdown", "Warning", "Trip and Stop", "Fault Idle", "Indication", "No Alarm"}))
     End Sub
 
     Private Sub Frm_MDI_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
