@@ -29,12 +29,14 @@ Public Class Frm_MDI
         Return Type.GetType(Models(Model), False)
     End Function
 
-    ''' <summary>Sets ModName and constructs the plug-in of the model, as File > New and Open do.</summary>
+    ''' <summary>Sets ModName, fresh command flags and no start picture (LoadFile loads one), and constructs the plug-in of the model, as File > New and Open do.</summary>
     Public Shared Function CreatePlugin(ByVal Model As String) As Common
         Dim t As Type = PluginType(Model)
         If t Is Nothing Then Return Nothing
         If Model = ContrType.ACC4000 Then Model = ContrType.ACC4100A
         ModName = Model
+        ComCmd = New Cmd With {.RLCDDisPlay = True, .RModeConfig = True, .ReadUcode = True} ' as each part's WorkMain case 1 leaves them
+        isLoadPicture = False : isLoadPicture7200 = False
         Return CType(Activator.CreateInstance(t, Model), Common)
     End Function
 
@@ -70,9 +72,8 @@ Public Class Frm_MDI
         Me.Text = IIf(ModName = "", "", ModName & "  V" & Application.ProductVersion)
     End Sub
 
-    ''' <summary>Closes the page of the previous plug-in and shows the tree of the new one.</summary>
+    ''' <summary>Shows the tree of the new plug-in. The callers close the old page before they build it, so the page writes into the old blocks.</summary>
     Private Sub UsePlugin(ByVal NewPlugin As Common)
-        fr.Close()
         Plugin = NewPlugin
         TreeView1.Nodes.Clear()
         Plugin.LoadTree(TreeView1)
@@ -81,6 +82,7 @@ Public Class Frm_MDI
     End Sub
 
     Private Sub MnuModel_Click(ByVal sender As Object, ByVal e As EventArgs)
+        fr.Close()
         UsePlugin(CreatePlugin(CType(sender, ToolStripMenuItem).Text))
     End Sub
 
@@ -90,13 +92,13 @@ Public Class Frm_MDI
             If dlg.ShowDialog() <> DialogResult.OK Then Return
             Dim name As String = LoadConfigsName(dlg.FileName)
             If name Is Nothing Then Return
+            fr.Close()
             Dim p As Common = CreatePlugin(name)
             If p Is Nothing Then
                 MsgBox(name, MsgBoxStyle.Exclamation)
                 Return
             End If
-            fr.Close()
-            If p.LoadFile(dlg.FileName) Then UsePlugin(p)
+            If p.LoadFile(dlg.FileName) Then UsePlugin(p) Else MsgBox(Info(info_Text.打开文件时出错), MsgBoxStyle.Exclamation, Info(info_Text.提示))
         End Using
     End Sub
 
@@ -136,6 +138,7 @@ Public Class Frm_MDI
     End Sub
 
     Private Sub MnuConnect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuConnect.Click
+        ComCmd = New Cmd With {.RLCDDisPlay = True, .RModeConfig = True, .ReadUcode = True} ' as in CreatePlugin: the font table is read again
         Dim addr As Integer
         If Not Integer.TryParse(TxtAddr.Text, addr) OrElse addr < 0 OrElse addr > 255 Then addr = 1
         ModAddr = CByte(addr)
@@ -143,6 +146,7 @@ Public Class Frm_MDI
         ComStyle = IIf(USB_Com, _ComType.USB, _ComType.COM)
         If USB_Com Then
             Com_Err = Not USB_HID.Open()
+            If Com_Err Then MsgBox(Info(info_Text.通讯失败), MsgBoxStyle.Exclamation, Info(info_Text.提示))
         Else
             Try
                 If COM.IsOpen Then COM.Close()
@@ -178,8 +182,8 @@ Public Class Frm_MDI
 
     Private Sub MnuWrite_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuWrite.Click
         ComCmd.WConfig = True
-        ' a start picture loaded from a file goes with the configuration
-        If isLoadPicture Then ComCmd.WritePicture = True
+        ' a start picture loaded from a file goes with the configuration; the ACC4100 family's ReadWritePic sends over USB only
+        If isLoadPicture AndAlso (USB_Com OrElse Not ModName.StartsWith(ContrType.ACC4100)) Then ComCmd.WritePicture = True
     End Sub
 
     Private Sub BtnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCancel.Click
@@ -195,7 +199,7 @@ Public Class Frm_MDI
         Finally
             Busy = False
         End Try
-        LblStatus.Text = MonitorName & "  " & MonitorVersion & "  " & IIf(ComData_Err, "- - -", AlarmType.ToString())
+        LblStatus.Text = MonitorName & "  " & MonitorVersion & "  " & IIf(ComData_Err, "- - -", GetLanString(AlarmType, {"停机报警", "警告报警", "散热停机报警", "故障怠速报警", "指示", "无报警"}, {"停機報警", "警告報警", "散熱停機報警", "故障怠速報警", "指示", "無報警"}, {"Shutdown", "Warning", "Trip and Stop", "Fault Idle", "Indication", "No Alarm"}))
     End Sub
 
     Private Sub Frm_MDI_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
