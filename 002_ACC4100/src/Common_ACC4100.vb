@@ -665,7 +665,7 @@ ReadWritePic_Error:
                     ' 0x2C01 shows 300.
                     Select Case (InData(i) Mod 256 - 1)
                         Case 0, 1, 24, 25, 28, 29
-                            EventRecord(j).EventValue = CStr(InData(i + 4) Mod 256 * 256 + (InData(i + 4) >> 8))
+                            EventRecord(j).EventValue = CStr((InData(i + 4) Mod 256) * 256 + (InData(i + 4) >> 8))
                         Case Else
                             EventRecord(j).EventValue = " "
                     End Select

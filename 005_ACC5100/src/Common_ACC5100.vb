@@ -648,7 +648,7 @@ L1:
                                 ElseIf InData(eventPoint) Mod 256 = 29 Or InData(eventPoint) Mod 256 = 30 Then
                                     ' Same byte order, divided by 100. For example, 350 is shown
                                     ' as 3.50bar.
-                                    EventRecord(eventRecord_num).EventValue = Format((InData(eventPoint + 4) Mod 256 * 256 + ((InData(eventPoint + 4) >> 8) And &HFF)) / 100, "0.00") & "bar"
+                                    EventRecord(eventRecord_num).EventValue = Format(((InData(eventPoint + 4) Mod 256) * 256 + ((InData(eventPoint + 4) >> 8) And &HFF)) / 100, "0.00") & "bar"
                                 End If
                             Case 10 '加入DTC错误信息的显示
                                 ' SPN is built from registers 5 and 6, and FMI is the low byte of

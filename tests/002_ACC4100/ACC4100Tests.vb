@@ -236,6 +236,7 @@ Public Class ACC4100DeviceTests
         Assert.True(Common_ACC4100.ReadEventlog())
         Assert.Equal(3, Define_ACC4100.EventRecord.Length)
         Assert.Contains("2026-12-13", Define_ACC4100.EventRecord.Select(Function(r) r.EventDate))
+        Assert.Contains("350", Define_ACC4100.EventRecord.Select(Function(r) r.EventValue))
         Assert.Equal(Common_ACC4100.ReadPWResult.密码正确, Common_ACC4100.ReadModulePassword())
         Assert.True(Common_ACC4100.ClearEvent())
         Assert.True(Common_ACC4100.ReadEventlog())
