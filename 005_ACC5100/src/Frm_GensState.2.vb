@@ -404,7 +404,7 @@ Partial Public Class Frm_GensState
     End Sub
 
     Private Sub InitView()
-        For Each ctl As Control In New Control() {GroupBox1, GroupBox3, GroupBox5, GroupBox11, GroupBox12, PanelLblC_22}
+        For Each ctl As Control In New Control() {GroupBox1, GroupBox3, GroupBox5, GroupBox11, GroupBox12}
             For Each c As Control In ctl.Controls
                 If c.Name.StartsWith("LblV") Then c.Text = "- - -"
             Next

@@ -405,7 +405,6 @@ Partial Class Frm_GensState
         '
         Me.Panel1.Controls.Add(Me.Panel2)
         Me.Panel1.Controls.Add(Me.GroupBox11)
-        Me.Panel1.Controls.Add(Me.PanelLblC_22)
         Me.Panel1.Controls.Add(Me.GroupBox5)
         Me.Panel1.Controls.Add(Me.GroupBox10)
         Me.Panel1.Controls.Add(Me.GroupBox8)
@@ -1291,6 +1290,7 @@ Partial Class Frm_GensState
         '
         Me.FlowLayoutPanel1.Controls.Add(Me.PanelLblC_20)
         Me.FlowLayoutPanel1.Controls.Add(Me.PanelLblC_21)
+        Me.FlowLayoutPanel1.Controls.Add(Me.PanelLblC_22)
         Me.FlowLayoutPanel1.Controls.Add(Me.PanelLblC_23)
         Me.FlowLayoutPanel1.Controls.Add(Me.PanelLblC_24)
         Me.FlowLayoutPanel1.Controls.Add(Me.PanelLblC_25)
