@@ -33,7 +33,7 @@ Public Class Frm_Cloud
             End If
         End If
     End Sub
-    Private Sub Frm_Moudle_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Frm_Moudle_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         ' Closing always writes the controls back, so edits persist without an explicit save.
         Me.WriteValue()
