@@ -661,7 +661,7 @@ Module ParaSet_ACC5100
 
     Public LockOption_C() As String = {"解锁", "锁机"}
     Public LockOption_TW() As String = {"解锁", "锁机"}
-    Public LockOption_E() As String = {"Uulock", "Lock"}
+    Public LockOption_E() As String = {"Unlock", "Lock"}
 
     Public Action_C() As String = {"警告", "报警停机", "跳闸停机", "跳闸不停机", "指示"}
     Public Action_TW() As String = {"警告", "報警停機", "跳閘停機", "跳閘不停機", "指示"}
