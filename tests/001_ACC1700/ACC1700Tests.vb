@@ -1,37 +1,10 @@
 Imports System.IO
-Imports System.Threading
 Imports NorleNix
 Imports ACC1700
 
-''' <summary>
-''' ACC1700 (class ACC1700.ACC1700, assembly ACC1700) as the main window joins it. Needs the
-''' ProjectReference to 001_ACC1700/src/ACC1700.vbproj (and 010_NorleNix). The device tests start
-''' socat and the device stand-in (stubs/Controller with the ACC1700 preset) and need
-''' LD_PRELOAD=stubs/serial/libptyserial.so in the test process, as the main window does.
-''' </summary>
+''' <summary>ACC1700 (class ACC1700.ACC1700) as the main window joins it; the device tests use the stand-in's ACC1700 preset.</summary>
 <Collection("ACC1700")>
 Public Class ACC1700Tests
-
-    Private Shared Function NewPlugin() As Common
-        If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True}
-        Common.Frm_MDI.Show()
-        Common.frmMain = Common.Frm_MDI
-        Common.TopLable = New Label
-        Common.ProgressBar = New ToolStripProgressBar With {.Maximum = 100}
-        Common.BtnCancel = New Button
-        Common.fr = New Form
-        Common.ModName = "ACC1700"
-        Return New Global.ACC1700.ACC1700("ACC1700")
-    End Function
-
-    Private Shared Function AllNodes(ByVal nodes As TreeNodeCollection) As List(Of TreeNode)
-        Dim l As New List(Of TreeNode)
-        For Each n As TreeNode In nodes
-            l.Add(n)
-            l.AddRange(AllNodes(n.Nodes))
-        Next
-        Return l
-    End Function
 
     Private Shared Function FirstEdit(ByVal c As Control) As EditConfig_
         For Each ch As Control In c.Controls
@@ -44,29 +17,12 @@ Public Class ACC1700Tests
 
     <Fact>
     Public Sub EveryNodeOpensItsPage_InAllThreeLanguages()
-        Dim p As Common = NewPlugin()
-        Dim keep As Common._Language = Common.Language
-        Try
-            For Each lan As Common._Language In {Common._Language.简体中文, Common._Language.繁体中文, Common._Language.英文}
-                Common.Language = lan
-                Dim tv As New TreeView
-                p.LoadTree(tv)
-                Assert.Single(tv.Nodes.Find("DataAdjust", True))
-                For Each n As TreeNode In AllNodes(tv.Nodes)
-                    p.TreeViewEvents(New TreeViewEventArgs(n))
-                    Assert.True(Common.fr.Visible, n.Name)
-                    Assert.Equal(n.Text, Common.TopLable.Text)
-                Next
-                Common.fr.Close()
-            Next
-        Finally
-            Common.Language = keep
-        End Try
+        OpenEveryPage(NewPlugin("ACC1700"), Sub(tv) Assert.Single(tv.Nodes.Find("DataAdjust", True)))
     End Sub
 
     <Fact>
     Public Sub AnEditSurvivesLeavingThePageAndComingBack()
-        Dim p As Common = NewPlugin()
+        Dim p As Common = NewPlugin("ACC1700")
         Dim tv As New TreeView
         p.LoadTree(tv)
         Dim timer As TreeNode = tv.Nodes.Find("Timer", True)(0)
@@ -81,7 +37,7 @@ Public Class ACC1700Tests
 
     <Fact>
     Public Sub SaveAs_ThenOpen_GivesTheSameValues_AndAnotherModelsFileIsRefused()
-        Dim p As Common = NewPlugin()
+        Dim p As Common = NewPlugin("ACC1700")
         Dim f As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".hgm")
         Define_ACC1700.BigConfig_Timer.ConfigList(3).IndataValue = 7
         Define_ACC1700.BigConfig_Sensor.ConfigList(334).IndataValue = 250
@@ -104,67 +60,15 @@ Public Class ACC1700Tests
 
     ' ---- with the device stand-in ----
 
-    Private Shared Function RepoRoot() As String
-        Dim d As String = AppDomain.CurrentDomain.BaseDirectory
-        While d IsNot Nothing AndAlso Not Directory.Exists(Path.Combine(d, "stubs"))
-            d = Path.GetDirectoryName(d)
-        End While
-        Return d
-    End Function
-
-    ''' <summary>Starts a pty pair (and the stand-in on its far end when withDevice), opens COM on the near end.</summary>
-    Private Shared Function Connect(ByVal name As String, ByVal withDevice As Boolean) As List(Of Process)
-        Dim procs As New List(Of Process)
-        Dim near As String = "/tmp/ttyACC_" & name, far As String = "/tmp/ttyDEV_" & name
-        File.Delete(near)
-        File.Delete(far)
-        procs.Add(Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & near & " pty,raw,echo=0,link=" & far) With {.UseShellExecute = False}))
-        For i As Integer = 1 To 50
-            If File.Exists(near) AndAlso File.Exists(far) Then Exit For
-            Thread.Sleep(100)
-        Next
-        If withDevice Then
-            Dim psi As New ProcessStartInfo("mono", "bin/Debug/Controller.exe " & far & " ACC1700.txt") With {
-                .WorkingDirectory = Path.Combine(RepoRoot(), "stubs", "Controller"), .UseShellExecute = False}
-            psi.EnvironmentVariables("LD_PRELOAD") = Path.Combine(RepoRoot(), "stubs", "serial", "libptyserial.so")
-            procs.Add(Process.Start(psi))
-            Thread.Sleep(2500)
-        End If
-        If Common.COM.IsOpen Then Common.COM.Close()
-        Common.COM.PortName = near
-        Common.COM.BaudRate = 9600
-        Common.COM.Open()
-        Common.USB_Com = False
-        Common.ComStyle = Common._ComType.COM
-        Common.Com_Err = False
-        Return procs
-    End Function
-
-    Private Shared Sub Disconnect(ByVal procs As List(Of Process))
-        If Common.COM.IsOpen Then Common.COM.Close()
-        For Each pr As Process In procs
-            If Not pr.HasExited Then pr.Kill()
-            pr.WaitForExit(2000)
-        Next
-    End Sub
-
-    ''' <summary>Runs the state machine as the main window's timer does, until done() or 40 steps.</summary>
-    Private Shared Sub Cycle(ByVal p As Common, ByVal done As Func(Of Boolean))
-        For i As Integer = 1 To 40
-            p.Main_Cycle()
-            If done() Then Exit Sub
-        Next
-    End Sub
-
     <Fact>
     Public Sub WithTheStandIn_PollReadWriteRemoteControlEventLogClockPasswordsAndWrongModel()
-        Dim p As Common = NewPlugin()
-        Dim procs As List(Of Process) = Connect("t1", True)
+        Dim p As Common = NewPlugin("ACC1700")
+        Dim procs As List(Of Process) = Connect("t1", "ACC1700")
         Try
             ' Connect polls: identity, version, status words and monitor values of the preset.
             Define_ACC1700.WorkNum = 0
             Define_ACC1700.RealTimeData(2) = 0
-            Cycle(p, Function() Common.MonitorName = "ACC1700" AndAlso Define_ACC1700.RealTimeData(2) = 1500)
+            Cycle(p, 40, Function() Common.MonitorName = "ACC1700" AndAlso Define_ACC1700.RealTimeData(2) = 1500)
             Assert.Equal("ACC1700", Common.MonitorName)
             Assert.Equal(30, CInt(Common.MonitorVersion))
             Assert.Equal(514US, Define_ACC1700.BitData(0))
@@ -189,7 +93,7 @@ Public Class ACC1700Tests
             ' Remote control: output 1 on (code 21) sets coil 20.
             Define_ACC1700.RemoteContorlFlag = 1
             Common.ComCmd.RemoteControl = 21
-            Cycle(p, Function() Common.ComCmd.RemoteControl = 0)
+            Cycle(p, 40, Function() Common.ComCmd.RemoteControl = 0)
             Assert.Equal(0, CInt(Common.ComCmd.RemoteControl))
             Assert.True(Common_ACC1700.ReadWriteData(0, 1, 16, 8)) ' coil bytes land in RealTimeData
             Assert.Equal(16, CInt(Define_ACC1700.RealTimeData(0)) And 16)
@@ -211,13 +115,13 @@ Public Class ACC1700Tests
             Dim t() As Long = {27, 3, 4, 5, 6, 7, 8}
             Array.Copy(t, Define_ACC1700.JZDataBuf, 7)
             Common.ComCmd.WriteJZData = Mod_Enum_ACC1700.JianKongAddr + 73
-            Cycle(p, Function() Common.ComCmd.WriteJZData = 0)
+            Cycle(p, 40, Function() Common.ComCmd.WriteJZData = 0)
             Assert.True(Common_ACC1700.ReadWriteData(0, 3, Mod_Enum_ACC1700.JianKongAddr + 73, 7))
             Assert.Equal(New UShort() {27, 3, 4, 5, 6, 7, 8}, Define_ACC1700.InData.Take(7).ToArray())
 
             ' A controller of another model is not taken for an ACC1700.
             Assert.True(Common_ACC1700.ReadWriteData(0, 6, Mod_Enum_ACC1700.JianKongAddr + 65, 15100))
-            Cycle(p, Function() Common.MonitorName = "ACC5100")
+            Cycle(p, 40, Function() Common.MonitorName = "ACC5100")
             Assert.Equal("ACC5100", Common.MonitorName)
             Assert.Equal(1, CInt(Define_ACC1700.WorkNum))
             Assert.True(Common_ACC1700.ReadWriteData(0, 6, Mod_Enum_ACC1700.JianKongAddr + 65, 11700))
@@ -229,8 +133,8 @@ Public Class ACC1700Tests
 
     <Fact>
     Public Sub AFailedRead_SetsComData_Err_AndThePasswordCheckReportsTheFailure()
-        NewPlugin()
-        Dim procs As List(Of Process) = Connect("t1x", False)
+        NewPlugin("ACC1700")
+        Dim procs As List(Of Process) = Connect("t1x", Nothing)
         Try
             Assert.False(Common_ACC1700.ReadWriteData(0, 3, Mod_Enum_ACC1700.JianKongAddr + 65, 2))
             Assert.True(Common.ComData_Err)
