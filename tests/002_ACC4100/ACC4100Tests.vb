@@ -4,34 +4,10 @@ Imports ACC4100
 
 ''' <summary>
 ''' ACC4100 (class ACC4100.ACC4100), ACC4100A (ACC4100A.ACC4100A, also for ACC4000 files) and ACC4100B
-''' (ACC4100B.ACC4100B) as the main window joins them. Needs ProjectReferences to
-''' 002_ACC4100/src/ACC4100.vbproj, 003_ACC4100A/src/ACC4100A.vbproj, 004_ACC4100B/src/ACC4100B.vbproj
-''' and 011_Main/src/Main.vbproj. The device tests start socat and the device stand-in
-''' (stubs/Controller with the ACC4100 preset) and need LD_PRELOAD=stubs/serial/libptyserial.so in the
-''' test process, as the main window does.
+''' (ACC4100B.ACC4100B) as the main window joins them; the device tests use the stand-in's ACC4100 preset.
 ''' </summary>
 <Collection("ACC4100")>
 Public Class ACC4100Tests
-
-    Friend Shared Function NewPlugin(ByVal model As String) As Common
-        If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True, .Size = New Size(1280, 900)}
-        Common.Frm_MDI.Show()
-        Common.frmMain = Common.Frm_MDI
-        Common.TopLable = New Label
-        Common.ProgressBar = New ToolStripProgressBar With {.Maximum = 100}
-        Common.BtnCancel = New Button
-        Common.fr = New Form
-        Return Main.Frm_MDI.CreatePlugin(model)
-    End Function
-
-    Private Shared Function AllNodes(ByVal nodes As TreeNodeCollection) As List(Of TreeNode)
-        Dim l As New List(Of TreeNode)
-        For Each n As TreeNode In nodes
-            l.Add(n)
-            l.AddRange(AllNodes(n.Nodes))
-        Next
-        Return l
-    End Function
 
     ''' <summary>
     ''' The pages are shared by the three models, so ACC4100 opens every page in all three languages and
@@ -44,27 +20,7 @@ Public Class ACC4100Tests
     Public Sub EveryNodeOpensItsPage_InAllThreeLanguages(ByVal model As String, ByVal cls As String)
         Dim p As Common = NewPlugin(model)
         Assert.Equal(cls, p.GetType().FullName)
-        Dim keep As Common._Language = Common.Language
-        Try
-            Dim k As Integer = 0
-            For Each lan As Common._Language In {Common._Language.简体中文, Common._Language.繁体中文, Common._Language.英文}
-                Common.Language = lan
-                Dim tv As New TreeView
-                p.LoadTree(tv)
-                Assert.NotEmpty(tv.Nodes.Find("DataAdjust", True))
-                Dim nodes As List(Of TreeNode) = AllNodes(tv.Nodes)
-                For i As Integer = 0 To nodes.Count - 1
-                    If model <> "ACC4100" AndAlso i Mod 3 <> k Then Continue For
-                    p.TreeViewEvents(New TreeViewEventArgs(nodes(i)))
-                    Assert.True(Common.fr.Visible, nodes(i).Name)
-                    Assert.Equal(nodes(i).Text, Common.TopLable.Text)
-                Next
-                Common.fr.Close()
-                k += 1
-            Next
-        Finally
-            Common.Language = keep
-        End Try
+        OpenEveryPage(p, Sub(tv) Assert.NotEmpty(tv.Nodes.Find("DataAdjust", True)), Function(n, i, k) model = "ACC4100" OrElse i Mod 3 = k)
     End Sub
 
     <Fact>
@@ -120,43 +76,13 @@ Public Class ACC4100Tests
     End Sub
 End Class
 
-''' <summary>socat pair plus the device stand-in with the ACC4100 preset; COM opened on the program's end.</summary>
+''' <summary>The stand-in with the ACC4100 preset, COM open on the program's end.</summary>
 Public Class ACC4100Device
     Implements IDisposable
-    Private ReadOnly Procs As New List(Of Process)
-
-    Private Shared Function Root(<Runtime.CompilerServices.CallerFilePath> Optional ByVal here As String = "") As String
-        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(here), "..", ".."))
-    End Function
-
-    Public Sub New()
-        Dim root As String = ACC4100Device.Root()
-        Dim id As Integer = Process.GetCurrentProcess().Id
-        Dim a As String = "/tmp/ttyACC_t4100_" & id, d As String = "/tmp/ttyDEV_t4100_" & id
-        Procs.Add(Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & a & " pty,raw,echo=0,link=" & d) With {.UseShellExecute = False}))
-        For i As Integer = 1 To 50
-            If File.Exists(a) AndAlso File.Exists(d) Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Dim psi As New ProcessStartInfo("mono", root & "/stubs/Controller/bin/Debug/Controller.exe " & d & " " & root & "/stubs/Controller/ACC4100.txt") With {.UseShellExecute = False}
-        psi.EnvironmentVariables("LD_PRELOAD") = root & "/stubs/serial/libptyserial.so"
-        Procs.Add(Process.Start(psi))
-        Threading.Thread.Sleep(2000)
-        If Common.COM.IsOpen Then Common.COM.Close()
-        Common.COM.PortName = a
-        Common.COM.BaudRate = 9600
-        Common.COM.Open()
-        Common.USB_Com = False
-        Common.ComStyle = Common._ComType.COM
-        Common.ModAddr = 1
-        Common.Com_Err = False
-    End Sub
+    Private ReadOnly Procs As List(Of Process) = Connect("t4100", "ACC4100")
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Common.COM.IsOpen Then Common.COM.Close()
-        For Each p As Process In Procs
-            If Not p.HasExited Then p.Kill()
-        Next
+        Disconnect(Procs)
     End Sub
 End Class
 
@@ -164,17 +90,11 @@ End Class
 Public Class ACC4100DeviceTests
     Implements IClassFixture(Of ACC4100Device)
 
-    Private Shared Sub RunCycles(ByVal p As Common, ByVal n As Integer)
-        For i As Integer = 1 To n
-            p.Main_Cycle()
-        Next
-    End Sub
-
     Private Shared Function Connected(ByVal model As String) As Common
-        Dim p As Common = ACC4100Tests.NewPlugin(model)
+        Dim p As Common = NewPlugin(model)
         Define_ACC4100.WorkNum = 0
         Define_ACC4100.SoftPassword = 1234
-        RunCycles(p, 6)
+        Cycle(p, 6)
         Return p
     End Function
 
@@ -193,7 +113,7 @@ Public Class ACC4100DeviceTests
     Public Sub AnotherModelOnTheLine_IsNotPolledFurther()
         Dim p As Common = Connected("ACC4100B")
         Define_ACC4100.BitData(1) = 0
-        RunCycles(p, 3)
+        Cycle(p, 3)
         Assert.Equal("ACC4100", Common.MonitorName)
         Assert.Equal(CUShort(0), Define_ACC4100.BitData(1))
     End Sub
@@ -224,7 +144,7 @@ Public Class ACC4100DeviceTests
     Public Sub RemoteControl_SetsItsCoil()
         Dim p As Common = Connected("ACC4100")
         Common.ComCmd.RemoteControl = 4
-        RunCycles(p, 16)
+        Cycle(p, 16)
         Assert.Equal(0, CInt(Common.ComCmd.RemoteControl))
         Assert.True(Common_ACC4100.ReadWriteData(1, 1, 3, 1, 0))
         Assert.Equal(1, Define_ACC4100.RealTimeData(0) And 1)
@@ -248,7 +168,7 @@ Public Class ACC4100DeviceTests
         Dim p As Common = Connected("ACC4100")
         Define_ACC4100.JZDataBuf = New Long() {27, 1, 2, 5, 3, 4, 5}
         Common.ComCmd.WriteJZData = Mod_Enum_ACC4100.JianKongAddr + 73
-        RunCycles(p, 2)
+        Cycle(p, 2)
         Assert.Equal(0UI, Common.ComCmd.WriteJZData)
         Assert.True(Common_ACC4100.ReadWriteData(1, 3, Mod_Enum_ACC4100.JianKongAddr + 73, 7, 0))
         Assert.Equal(New UShort() {27, 1, 2, 5, 3, 4, 5}, Common.InData.Take(7).ToArray())
