@@ -1,58 +1,14 @@
 Imports System.IO
-Imports System.Threading
 Imports NorleNix
 Imports ACC5100
 
-''' <summary>
-''' ACC5100 (class ACC5100.ACC5100) as the main window joins it. Needs the ProjectReference to
-''' 005_ACC5100/src/ACC5100.vbproj (and 010_NorleNix). The device tests start socat and the device
-''' stand-in (stubs/Controller with the ACC5100 preset) and need LD_PRELOAD=stubs/serial/libptyserial.so
-''' in the test process, as the main window does.
-''' </summary>
+''' <summary>ACC5100 (class ACC5100.ACC5100) as the main window joins it; the device tests use the stand-in's ACC5100 preset.</summary>
 <Collection("ACC5100")>
 Public Class ACC5100Tests
 
-    Private Shared Function NewPlugin(ByVal model As String) As Common
-        If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True}
-        Common.Frm_MDI.Show()
-        Common.frmMain = Common.Frm_MDI
-        Common.TopLable = New Label
-        Common.ProgressBar = New ToolStripProgressBar With {.Maximum = 100}
-        Common.BtnCancel = New Button
-        Common.fr = New Form
-        Common.ModName = model
-        Return New ACC5100.ACC5100(model)
-    End Function
-
-    Private Shared Function AllNodes(ByVal nodes As TreeNodeCollection) As List(Of TreeNode)
-        Dim l As New List(Of TreeNode)
-        For Each n As TreeNode In nodes
-            l.Add(n)
-            l.AddRange(AllNodes(n.Nodes))
-        Next
-        Return l
-    End Function
-
     <Fact>
     Public Sub EveryNodeOpensItsPage_InAllThreeLanguages()
-        Dim p As Common = NewPlugin("ACC5100")
-        Dim keep As Common._Language = Common.Language
-        Try
-            For Each lan As Common._Language In {Common._Language.简体中文, Common._Language.繁体中文, Common._Language.英文}
-                Common.Language = lan
-                Dim tv As New TreeView
-                p.LoadTree(tv)
-                For Each n As TreeNode In AllNodes(tv.Nodes)
-                    If n.Name = "Yun" Then Continue For ' lock password dialog first
-                    p.TreeViewEvents(New TreeViewEventArgs(n))
-                    Assert.True(Common.fr.Visible, n.Name)
-                    Assert.Equal(n.Text, Common.TopLable.Text)
-                Next
-                Common.fr.Close()
-            Next
-        Finally
-            Common.Language = keep
-        End Try
+        OpenEveryPage(NewPlugin("ACC5100"), open:=Function(n, i, k) n.Name <> "Yun") ' lock password dialog first
     End Sub
 
     <Fact>
@@ -99,67 +55,15 @@ Public Class ACC5100Tests
 
     ' ---- with the device stand-in ----
 
-    Private Shared Function RepoRoot() As String
-        Dim d As String = AppDomain.CurrentDomain.BaseDirectory
-        While d IsNot Nothing AndAlso Not Directory.Exists(Path.Combine(d, "stubs"))
-            d = Path.GetDirectoryName(d)
-        End While
-        Return d
-    End Function
-
-    ''' <summary>Starts a pty pair (and the stand-in on its far end when withDevice), opens COM on the near end.</summary>
-    Private Shared Function Connect(ByVal name As String, ByVal withDevice As Boolean) As List(Of Process)
-        Dim procs As New List(Of Process)
-        Dim near As String = "/tmp/ttyACC_" & name, far As String = "/tmp/ttyDEV_" & name
-        File.Delete(near)
-        File.Delete(far)
-        procs.Add(Process.Start("socat", "pty,raw,echo=0,link=" & near & " pty,raw,echo=0,link=" & far))
-        For i As Integer = 1 To 50
-            If File.Exists(near) AndAlso File.Exists(far) Then Exit For
-            Thread.Sleep(100)
-        Next
-        If withDevice Then
-            Dim psi As New ProcessStartInfo("mono", "bin/Debug/Controller.exe " & far & " ACC5100.txt") With {
-                .WorkingDirectory = Path.Combine(RepoRoot(), "stubs", "Controller"), .UseShellExecute = False}
-            psi.EnvironmentVariables("LD_PRELOAD") = Path.Combine(RepoRoot(), "stubs", "serial", "libptyserial.so")
-            procs.Add(Process.Start(psi))
-            Thread.Sleep(2500)
-        End If
-        If Common.COM.IsOpen Then Common.COM.Close()
-        Common.COM.PortName = near
-        Common.COM.BaudRate = 9600
-        Common.COM.Open()
-        Common.USB_Com = False
-        Common.ComStyle = Common._ComType.COM
-        Common.ModAddr = 1
-        Common.Com_Err = False
-        Return procs
-    End Function
-
-    Private Shared Sub Disconnect(ByVal procs As List(Of Process))
-        If Common.COM.IsOpen Then Common.COM.Close()
-        For Each pr As Process In procs
-            If Not pr.HasExited Then pr.Kill()
-        Next
-    End Sub
-
-    ''' <summary>Runs the state machine as the main window's timer does, until done() or 40 steps.</summary>
-    Private Shared Sub Cycle(ByVal p As Common, ByVal done As Func(Of Boolean))
-        For i As Integer = 1 To 40
-            p.Main_Cycle()
-            If done() Then Exit Sub
-        Next
-    End Sub
-
     <Fact>
     Public Sub WithTheStandIn_PollReadConfigWriteConfigRemoteControlEventLogAndPasswords()
         Dim p As Common = NewPlugin("ACC5100")
-        Dim procs As List(Of Process) = Connect("t5", True)
+        Dim procs As List(Of Process) = Connect("t5", "ACC5100")
         Try
             ' Connect polls: identity, the version of this poll (24, not the previous one), status and monitor values.
             Common.MonitorVersion = 0
             Define_ACC5100.RealTimeData(66) = 0
-            Cycle(p, Function() Common.MonitorName = "ACC5100" AndAlso Define_ACC5100.RealTimeData(2) = 1500)
+            Cycle(p, 40, Function() Common.MonitorName = "ACC5100" AndAlso Define_ACC5100.RealTimeData(2) = 1500)
             Assert.Equal("ACC5100", Common.MonitorName)
             Assert.Equal(1500US, Define_ACC5100.RealTimeData(2))
             Assert.Equal(24, CInt(Common.MonitorVersion))
@@ -178,7 +82,7 @@ Public Class ACC5100Tests
             ' Remote control: start (code 1) sets coil 0.
             Define_ACC5100.RemoteContorlFlag = 1
             Common.ComCmd.RemoteControl = 1
-            Cycle(p, Function() Common.ComCmd.RemoteControl = 0)
+            Cycle(p, 40, Function() Common.ComCmd.RemoteControl = 0)
             Assert.Equal(0, CInt(Common.ComCmd.RemoteControl))
             Assert.True(Common_ACC5100.ReadWriteData(1, 1, 0, 8)) ' coil bytes land in RealTimeData
             Assert.Equal(1, CInt(Define_ACC5100.RealTimeData(0)) And 1)
@@ -199,7 +103,7 @@ Public Class ACC5100Tests
 
             ' A controller of another model is not taken for an ACC5100.
             Assert.True(Common_ACC5100.ReadWriteData(0, 6, Mod_Enum_ACC5100.JianKongAddr + 65, 11700))
-            Cycle(p, Function() Common.MonitorName = "ACC1700")
+            Cycle(p, 40, Function() Common.MonitorName = "ACC1700")
             Assert.Equal("ACC1700", Common.MonitorName)
             Assert.True(Common_ACC5100.ReadWriteData(0, 6, Mod_Enum_ACC5100.JianKongAddr + 65, 15100))
         Finally
@@ -211,7 +115,7 @@ Public Class ACC5100Tests
     <Fact>
     Public Sub AFailedRead_SetsCom_Err_AndTheResetStateClearsIt()
         Dim p As Common = NewPlugin("ACC5100")
-        Dim procs As List(Of Process) = Connect("t5x", False)
+        Dim procs As List(Of Process) = Connect("t5x", Nothing)
         Try
             Assert.False(Common_ACC5100.ReadWriteData(1, 3, Mod_Enum_ACC5100.JianKongAddr + 65, 2))
             Assert.True(Common.Com_Err)
