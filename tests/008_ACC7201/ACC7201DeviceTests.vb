@@ -1,40 +1,13 @@
-Imports System.IO
 Imports NorleNix
 Imports ACC7201
 
-''' <summary>
-''' Starts a serial pair (socat) and the device stand-in with the ACC7201 preset; the tests talk to it
-''' through the plug-in as the main window does (Main_Cycle steps, ComCmd requests). The test process
-''' needs LD_PRELOAD=stubs/serial/libptyserial.so (Mono's SerialPort on a pseudo-terminal).
-''' </summary>
+''' <summary>The stand-in with the ACC7201 preset, COM open on the program's end; the tests talk to it through the plug-in as the main window does.</summary>
 Public Class ACC7201Device
     Implements IDisposable
-    Private ReadOnly Procs As New List(Of Process)
-    Public ReadOnly Port As String = "/tmp/ttyACC_t7201_" & Process.GetCurrentProcess().Id
-
-    Public Sub New()
-        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..")) 
-        If Not File.Exists(Path.Combine(root, "stubs", "Controller", "ACC7201.txt")) Then root = "/work/main"
-        Dim dev As String = Port.Replace("ttyACC", "ttyDEV")
-        Procs.Add(Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & Port & " pty,raw,echo=0,link=" & dev) With {.UseShellExecute = False}))
-        Dim t As Integer = 0
-        While Not File.Exists(dev) AndAlso t < 50
-            Threading.Thread.Sleep(100) : t += 1
-        End While
-        Dim psi As New ProcessStartInfo("mono", Path.Combine(root, "stubs", "Controller", "bin", "Debug", "Controller.exe") & " " & dev & " " & Path.Combine(root, "stubs", "Controller", "ACC7201.txt")) With {.UseShellExecute = False}
-        psi.EnvironmentVariables("LD_PRELOAD") = Path.Combine(root, "stubs", "serial", "libptyserial.so")
-        Procs.Add(Process.Start(psi))
-        Threading.Thread.Sleep(1500)
-    End Sub
+    Private ReadOnly Procs As List(Of Process) = Connect("t7201", "ACC7201")
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Common.COM.IsOpen Then Common.COM.Close()
-        For Each p As Process In Procs
-            Try
-                p.Kill()
-            Catch
-            End Try
-        Next
+        Disconnect(Procs)
     End Sub
 End Class
 
@@ -45,50 +18,15 @@ End Class
 
 <Collection("ACC7201")>
 Public Class ACC7201DeviceTests
-    Private ReadOnly Dev As ACC7201Device
-    Private ReadOnly P As ACC7200
-    Private WithEvents OkClicker As New Timer With {.Interval = 200}
-
-    ''' <summary>The jobs end with a message box; the tests answer it with OK.</summary>
-    Private Sub OkClicker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles OkClicker.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If f.GetType().Name.Contains("MessageBox") Then f.Close()
-        Next
-    End Sub
+    Private ReadOnly P As Common
 
     Public Sub New(ByVal dev As ACC7201Device)
-        Me.Dev = dev
-        If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True, .Size = New Size(1200, 900)}
-        Common.frmMain = Common.Frm_MDI
-        Common.TopLable = New Label
-        Common.ProgressBar = New ToolStripProgressBar With {.Maximum = 100}
-        Common.BtnCancel = New Button
-        Common.fr = New Form
-        Common.ModName = "ACC7201"
-        OkClicker.Start()
-        P = New ACC7200("ACC7201")
-        Common.ModAddr = 1
-        Common.USB_Com = False
-        Common.ComStyle = Common._ComType.COM
-        If Not Common.COM.IsOpen Then
-            Common.COM.PortName = dev.Port
-            Common.COM.BaudRate = 9600
-            Common.COM.Open()
-        End If
+        P = NewPlugin("ACC7201")
         Define_ACC7200.SoftPassword = 2460
         Define_ACC7200.WorkNum = 0
         Common.ComCmd = New Common.Cmd
         ' Identify the device: cycle until the poll has read the model.
-        Cycle(Function() Common.MonitorName = "ACC7201" AndAlso Define_ACC7200.WorkNum >= 3)
-    End Sub
-
-    ''' <summary>Calls Main_Cycle as the main window's timer does, until done() or 400 steps.</summary>
-    Private Sub Cycle(ByVal done As Func(Of Boolean))
-        For i As Integer = 1 To 400
-            P.Main_Cycle()
-            Application.DoEvents()
-            If done() Then Exit Sub
-        Next
+        Cycle(P, 400, Function() Common.MonitorName = "ACC7201" AndAlso Define_ACC7200.WorkNum >= 3)
     End Sub
 
     Private Function ReadReg(ByVal addr As UShort) As UShort
@@ -107,11 +45,11 @@ Public Class ACC7201DeviceTests
     <Fact>
     Public Sub ReadConfiguration_ThenWriteConfiguration()
         Common.ComCmd.RConfig = True
-        Cycle(Function() Not Common.ComCmd.RConfig)
+        Cycle(P, 400, Function() Not Common.ComCmd.RConfig)
         Assert.Equal(CUShort(3), Define_ACC7200.BigConfig_Module.ConfigList(6).IndataValue)
         Define_ACC7200.BigConfig_Timer.ConfigList(4).IndataValue = 33
         Common.ComCmd.WConfig = True
-        Cycle(Function() Not Common.ComCmd.WConfig)
+        Cycle(P, 400, Function() Not Common.ComCmd.WConfig)
         Assert.Equal(CUShort(33), ReadReg(Mod_Enum_ACC7200.Addr_Config_Timer + 4))
     End Sub
 
@@ -119,29 +57,29 @@ Public Class ACC7201DeviceTests
     Public Sub EventLog_ReadsAndClears_FaultLogClearLeavesItAlone()
         Define_ACC7200.WorkNum = 6
         Common.ComCmd.ReadEventLog = True
-        Cycle(Function() Not Common.ComCmd.ReadEventLog)
+        Cycle(P, 400, Function() Not Common.ComCmd.ReadEventLog)
         Assert.Equal(2, Define_ACC7200.EventRecord.Length)
         Define_ACC7200.ErrorRead = True
         Common.ComCmd.ClrEventLog = True
-        Cycle(Function() Not Common.ComCmd.ClrEventLog)
+        Cycle(P, 400, Function() Not Common.ComCmd.ClrEventLog)
         Assert.Equal(CUShort(0), ReadReg(40000))
         Assert.Equal(CUShort(2), ReadReg(10000))
         Common.ComCmd.ClrEventLog = True
-        Cycle(Function() Not Common.ComCmd.ClrEventLog)
+        Cycle(P, 400, Function() Not Common.ComCmd.ClrEventLog)
         Assert.Equal(CUShort(0), ReadReg(10000))
     End Sub
 
     <Fact>
     Public Sub BlackBox_ReadsTheEventAndItsSamples_ThenClears()
         Common.ComCmd.ReadMoreEventLog_Big = True
-        Cycle(Function() Not Common.ComCmd.ReadMoreEventLog_Big)
+        Cycle(P, 400, Function() Not Common.ComCmd.ReadMoreEventLog_Big)
         Assert.Equal(1, Mod_MoreEvent.MoreEventRecord_Big.Length)
         Mod_MoreEvent.MoreEventRecord_SmallAddr = Mod_MoreEvent.MoreEventRecord_Big(0).MoreEvent_SmallAddr
         Common.ComCmd.ReadMoreEventLog_Small = True
-        Cycle(Function() Not Common.ComCmd.ReadMoreEventLog_Small)
+        Cycle(P, 400, Function() Not Common.ComCmd.ReadMoreEventLog_Small)
         Assert.Equal("1500", Mod_MoreEvent.MoreEventRecord_Small(0).转速)
         Common.ComCmd.ClrMoreEventLog = True
-        Cycle(Function() Not Common.ComCmd.ClrMoreEventLog)
+        Cycle(P, 400, Function() Not Common.ComCmd.ClrMoreEventLog)
         Assert.Equal(CUShort(0), ReadReg(30000))
     End Sub
 
@@ -149,11 +87,11 @@ Public Class ACC7201DeviceTests
     Public Sub RemoteControl_SetsTheCoil_AndTheClockIsWritten()
         Define_ACC7200.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 22
-        Cycle(Function() Common.ComCmd.RemoteControl = 0)
+        Cycle(P, 400, Function() Common.ComCmd.RemoteControl = 0)
         Assert.Equal(CUShort(&HFF00), Define_ACC7200.InData(0)) ' the device's echo: coil 21 on
         Define_ACC7200.JZDataBuf = New Long() {27}
         Common.ComCmd.WriteJZData = Mod_Enum_ACC7200.JianKongAddr + 73
-        Cycle(Function() Common.ComCmd.WriteJZData = 0)
+        Cycle(P, 400, Function() Common.ComCmd.WriteJZData = 0)
         Assert.Equal(CUShort(27), ReadReg(Mod_Enum_ACC7200.JianKongAddr + 73))
     End Sub
 
@@ -162,7 +100,7 @@ Public Class ACC7201DeviceTests
         Mod_WriteFont.ZiKu_StrList.Clear()
         Mod_WriteFont.ZiKu_StrList.AddRange({"Manual Start", "Manual Stop"})
         Common.ComCmd.WriteLangString = True
-        Cycle(Function() Not Common.ComCmd.WriteLangString)
+        Cycle(P, 400, Function() Not Common.ComCmd.WriteLangString)
         Assert.False(Common.ComCmd.WriteLangString)
         Assert.False(Common.ComData_Err)
     End Sub
@@ -173,7 +111,7 @@ Public Class ACC7201DeviceTests
         Try
             Common.MonitorName = ""
             Define_ACC7200.WorkNum = 0
-            Cycle(Function() Define_ACC7200.WorkNum > 2)
+            Cycle(P, 400, Function() Define_ACC7200.WorkNum > 2)
             Assert.Equal("ACC7201-ZB-ZJ", Common.MonitorName)
             Assert.True(Define_ACC7200.WorkNum <= 2)
         Finally
@@ -191,7 +129,7 @@ Public Class ACC7201DeviceTests
         Define_ACC7200.ErrorRead = True
         Define_ACC7200.WorkNum = 6
         Common.ComCmd.ReadEventLog = True
-        Cycle(Function() Not Common.ComCmd.ReadEventLog)
+        Cycle(P, 400, Function() Not Common.ComCmd.ReadEventLog)
         Dim g As DataGridView = Common.fr.Controls.Find("DataGridView1", True)(0)
         Assert.Equal(1, g.Rows.Count)
         Assert.Equal("1450r/min", g(5, 0).Value)

@@ -2,60 +2,15 @@ Imports System.IO
 Imports NorleNix
 Imports ACC7201
 
-''' <summary>
-''' ACC7201 (class ACC7201.ACC7200) and ACC7201-ZB-ZJ (class ACC7201_MITARO.ACC7201_MITARO) as the main
-''' window joins them. Needs ProjectReferences to 008_ACC7201/src/ACC7201.vbproj and
-''' 009_ACC7201MITARO/src/ACC7201MITARO.vbproj. The device tests start socat and the device stand-in
-''' (stubs/Controller with the ACC7201 preset) and need LD_PRELOAD=stubs/serial/libptyserial.so in the
-''' test process, as the main window does.
-''' </summary>
+''' <summary>ACC7201 (class ACC7201.ACC7200) and ACC7201-ZB-ZJ (class ACC7201_MITARO.ACC7201_MITARO) as the main window joins them.</summary>
 <Collection("ACC7201")>
 Public Class ACC7201Tests
-
-    Private Shared Function NewPlugin(ByVal model As String) As Common
-        If Common.Frm_MDI Is Nothing OrElse Common.Frm_MDI.IsDisposed Then Common.Frm_MDI = New Form With {.IsMdiContainer = True, .Size = New Size(1200, 900)}
-        Common.Frm_MDI.Show()
-        Common.frmMain = Common.Frm_MDI
-        Common.TopLable = New Label
-        Common.ProgressBar = New ToolStripProgressBar With {.Maximum = 100}
-        Common.BtnCancel = New Button
-        Common.fr = New Form
-        Common.ModName = model
-        If model = "ACC7201" Then Return New ACC7200(model)
-        Return New ACC7201_MITARO.ACC7201_MITARO(model)
-    End Function
-
-    Private Shared Function AllNodes(ByVal nodes As TreeNodeCollection) As List(Of TreeNode)
-        Dim l As New List(Of TreeNode)
-        For Each n As TreeNode In nodes
-            l.Add(n)
-            l.AddRange(AllNodes(n.Nodes))
-        Next
-        Return l
-    End Function
 
     <Theory>
     <InlineData("ACC7201")>
     <InlineData("ACC7201-ZB-ZJ")>
     Public Sub EveryNodeOpensItsPage_InAllThreeLanguages(ByVal model As String)
-        Dim p As Common = NewPlugin(model)
-        Dim keep As Common._Language = Common.Language
-        Try
-            For Each lan As Common._Language In {Common._Language.简体中文, Common._Language.繁体中文, Common._Language.英文}
-                Common.Language = lan
-                Dim tv As New TreeView
-                p.LoadTree(tv)
-                For Each n As TreeNode In AllNodes(tv.Nodes)
-                    If n.Name = "Lock" OrElse n.Name = "Deadline" Then Continue For ' password dialog first
-                    p.TreeViewEvents(New TreeViewEventArgs(n))
-                    Assert.True(Common.fr.Visible, n.Name)
-                    Assert.Equal(n.Text, Common.TopLable.Text)
-                Next
-                Common.fr.Close()
-            Next
-        Finally
-            Common.Language = keep
-        End Try
+        OpenEveryPage(NewPlugin(model), open:=Function(n, i, k) n.Name <> "Lock" AndAlso n.Name <> "Deadline") ' password dialog first
     End Sub
 
     <Fact>
