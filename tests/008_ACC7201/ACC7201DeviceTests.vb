@@ -101,8 +101,10 @@ Public Class ACC7201DeviceTests
         Mod_WriteFont.ZiKu_StrList.AddRange({"Manual Start", "Manual Stop"})
         Common.ComCmd.WriteLangString = True
         Cycle(P, 400, Function() Not Common.ComCmd.WriteLangString)
-        Assert.False(Common.ComCmd.WriteLangString)
-        Assert.False(Common.ComData_Err)
+        ' Flash at &H8160000 holds the two pointers (past the table: +8, +21), then the strings, each ending in 0.
+        Dim r() As Byte = Ask(42, 1, 11, 8, &H16, 0, 0, 33)
+        Assert.Equal(New Byte() {8, 0, &H16, 8, 21, 0, &H16, 8}, r.Skip(7).Take(8).ToArray())
+        Assert.Equal("Manual Start" & vbNullChar & "Manual Stop" & vbNullChar, Text.Encoding.ASCII.GetString(r, 15, 25))
     End Sub
 
     <Fact>
