@@ -95,13 +95,6 @@ Partial Public Class Frm_Compressor
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents EditConfig_39 As NorleNix.EditConfig_
 
-    ''' <summary>
-    ''' Copies every setting on this screen into the in-memory configuration tables. Each assignment
-    ''' names its table and index directly, so a slot moved in a table must be moved here too. Every
-    ''' control is written on each call, including those inside a panel disabled by its checkbox, so
-    ''' a disabled feature still stores whatever values its fields hold. A check box is stored as 1
-    ''' when checked and 0 when not. For example, a checked CheckBox1 sets Compressor slot 5 to 1.
-    ''' </summary>
     Private Sub Frm_Compressor_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Common_ACC7100.AddComboItem(ComboBox1, ParaSet_ACC7100.CorrelateSensorSet1_C, ParaSet_ACC7100.CorrelateSensorSet1_TW, ParaSet_ACC7100.CorrelateSensorSet1_E)
         Common_ACC7100.AddComboItem(ComboBox2, ParaSet_ACC7100.CorrelateSensorSet_C, ParaSet_ACC7100.CorrelateSensorSet_TW, ParaSet_ACC7100.CorrelateSensorSet_E)
@@ -187,6 +180,13 @@ Partial Public Class Frm_Compressor
         If Define_ACC7100.BigConfig_Module.ConfigList(20).IndataValue < Me.ComboBox4.Items.Count Then Me.ComboBox4.SelectedIndex = Define_ACC7100.BigConfig_Module.ConfigList(20).IndataValue
     End Sub
 
+    ''' <summary>
+    ''' Copies every setting on this screen into the in-memory configuration tables. Each assignment
+    ''' names its table and index directly, so a slot moved in a table must be moved here too. Every
+    ''' control is written on each call, including those inside a panel disabled by its checkbox, so
+    ''' a disabled feature still stores whatever values its fields hold. A check box is stored as 1
+    ''' when checked and 0 when not. For example, a checked CheckBox1 sets Compressor slot 5 to 1.
+    ''' </summary>
     Private Sub WriteValue()
         '空压机选项
         Define_ACC7100.BigConfig_Compressor.ConfigList(0).IndataValue = Me.EditConfig_1.CValue
