@@ -771,7 +771,7 @@ Module ParaSet_ACC5100
     End Enum
 
 
-    ''' <summary>ACC5100 lists the 7100 template lacks.</summary>
+    ''' <summary>Choice lists of the ACC5100 pages: correlated sensors, temperature protection, charge source and flexible sensor type.</summary>
     Public CorrelateSensorSet_ECU_C() As String = {"0 ECU", "1 可编程传感器1", "2 可编程传感器2", "3 可编程传感器3", "4 可编程传感器4", "5 可编程传感器5", "6 可编程传感器6"}
     Public CorrelateSensorSet_ECU_TW() As String = {"0 ECU", "1 可編程傳感器1", "2 可編程傳感器2", "3 可編程傳感器3", "4 可編程傳感器4", "5 可編程傳感器5", "6 可編程傳感器6"}
     Public CorrelateSensorSet_ECU_E() As String = {"0 ECU", "1 Flexible Sensor 1", "2 Flexible Sensor 2", "3 Flexible Sensor 3", "4 Flexible Sensor 4", "5 Flexible Sensor 5", "6 Flexible Sensor 6"}
