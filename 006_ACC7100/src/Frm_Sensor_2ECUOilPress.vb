@@ -1,11 +1,27 @@
 Imports NorleNix
 
+''' <summary>
+''' One sensor's 34 words from word B() of Cfg(). The discharge pressure, discharge temperature,
+''' fuel level, flexible sensor and AIN8 pages inherit this page and differ in what they bind.
+''' </summary>
 Public Class Frm_Sensor_2ECUOilPress
+
+    Protected Overridable Function Cfg() As BigConfig
+        Return Define_ACC7100.BigConfig_Sensor
+    End Function
+
+    Protected Overridable Function B() As Integer
+        Return 52
+    End Function
+
+    Protected Overridable Sub AddUnitItems()
+        Common_ACC7100.AddComboItem(ComboBox3, ParaSet_ACC7100.PressureUnit_C, ParaSet_ACC7100.PressureUnit_TW, ParaSet_ACC7100.PressureUnit_E)
+    End Sub
 
     Private Sub Frm_Sensor_2ECUOilPress_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Common_ACC7100.AddComboItem(ComboBox1, ParaSet_ACC7100.SensorType_C, ParaSet_ACC7100.SensorType_TW, ParaSet_ACC7100.SensorType_E)
         Common_ACC7100.AddComboItem(ComboBox2, ParaSet_ACC7100.SensorAction_C, ParaSet_ACC7100.SensorAction_TW, ParaSet_ACC7100.SensorAction_E)
-        Common_ACC7100.AddComboItem(ComboBox3, ParaSet_ACC7100.PressureUnit_C, ParaSet_ACC7100.PressureUnit_TW, ParaSet_ACC7100.PressureUnit_E)
+        AddUnitItems()
         Linguister()
         ReadValue()
     End Sub
@@ -20,94 +36,89 @@ Public Class Frm_Sensor_2ECUOilPress
         WriteValue()
     End Sub
 
-    Private Reading As Boolean
-
-    Private Sub ReadValue()
-        Reading = True
+    Protected Overridable Sub ReadValue()
         Try
-            If Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 0).IndataValue < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 0).IndataValue
-            EditConfig_1.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 1).IndataValue
-            If Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 2).IndataValue < ComboBox2.Items.Count Then ComboBox2.SelectedIndex = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 2).IndataValue
-            If Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 3).IndataValue < ComboBox3.Items.Count Then ComboBox3.SelectedIndex = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 3).IndataValue
-            EditConfig_2.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 4).IndataValue
-            EditConfig_3.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 5).IndataValue
-            EditConfig_4.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 6).IndataValue
-            EditConfig_5.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 7).IndataValue
-            EditConfig_6.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 8).IndataValue
-            EditConfig_7.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 9).IndataValue
-            EditConfig_8.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 10).IndataValue
-            EditConfig_9.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 11).IndataValue
-            EditConfig_10.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 12).IndataValue
-            EditConfig_11.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 13).IndataValue
-            EditConfig_12.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 14).IndataValue
-            EditConfig_13.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 15).IndataValue
-            EditConfig_14.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 16).IndataValue
-            EditConfig_15.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 17).IndataValue
-            EditConfig_16.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 18).IndataValue
-            EditConfig_17.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 19).IndataValue
-            EditConfig_18.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 20).IndataValue
-            EditConfig_19.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 21).IndataValue
-            EditConfig_20.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 22).IndataValue
-            EditConfig_21.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 23).IndataValue
-            EditConfig_22.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 24).IndataValue
-            EditConfig_23.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 25).IndataValue
-            EditConfig_24.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 26).IndataValue
-            EditConfig_25.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 27).IndataValue
-            EditConfig_26.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 28).IndataValue
-            EditConfig_27.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 29).IndataValue
-            EditConfig_28.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 30).IndataValue
-            EditConfig_29.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 31).IndataValue
-            EditConfig_30.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 32).IndataValue
-            EditConfig_31.CValue = Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 33).IndataValue
+            If Cfg.ConfigList(B + 0).IndataValue < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = Cfg.ConfigList(B + 0).IndataValue
+            EditConfig_1.CValue = Cfg.ConfigList(B + 1).IndataValue
+            If Cfg.ConfigList(B + 2).IndataValue < ComboBox2.Items.Count Then ComboBox2.SelectedIndex = Cfg.ConfigList(B + 2).IndataValue
+            If Cfg.ConfigList(B + 3).IndataValue < ComboBox3.Items.Count Then ComboBox3.SelectedIndex = Cfg.ConfigList(B + 3).IndataValue
+            EditConfig_2.CValue = Cfg.ConfigList(B + 4).IndataValue
+            EditConfig_3.CValue = Cfg.ConfigList(B + 5).IndataValue
+            EditConfig_4.CValue = Cfg.ConfigList(B + 6).IndataValue
+            EditConfig_5.CValue = Cfg.ConfigList(B + 7).IndataValue
+            EditConfig_6.CValue = Cfg.ConfigList(B + 8).IndataValue
+            EditConfig_7.CValue = Cfg.ConfigList(B + 9).IndataValue
+            EditConfig_8.CValue = Cfg.ConfigList(B + 10).IndataValue
+            EditConfig_9.CValue = Cfg.ConfigList(B + 11).IndataValue
+            EditConfig_10.CValue = Cfg.ConfigList(B + 12).IndataValue
+            EditConfig_11.CValue = Cfg.ConfigList(B + 13).IndataValue
+            EditConfig_12.CValue = Cfg.ConfigList(B + 14).IndataValue
+            EditConfig_13.CValue = Cfg.ConfigList(B + 15).IndataValue
+            EditConfig_14.CValue = Cfg.ConfigList(B + 16).IndataValue
+            EditConfig_15.CValue = Cfg.ConfigList(B + 17).IndataValue
+            EditConfig_16.CValue = Cfg.ConfigList(B + 18).IndataValue
+            EditConfig_17.CValue = Cfg.ConfigList(B + 19).IndataValue
+            EditConfig_18.CValue = Cfg.ConfigList(B + 20).IndataValue
+            EditConfig_19.CValue = Cfg.ConfigList(B + 21).IndataValue
+            EditConfig_20.CValue = Cfg.ConfigList(B + 22).IndataValue
+            EditConfig_21.CValue = Cfg.ConfigList(B + 23).IndataValue
+            EditConfig_22.CValue = Cfg.ConfigList(B + 24).IndataValue
+            EditConfig_23.CValue = Cfg.ConfigList(B + 25).IndataValue
+            EditConfig_24.CValue = Cfg.ConfigList(B + 26).IndataValue
+            EditConfig_25.CValue = Cfg.ConfigList(B + 27).IndataValue
+            EditConfig_26.CValue = Cfg.ConfigList(B + 28).IndataValue
+            EditConfig_27.CValue = Cfg.ConfigList(B + 29).IndataValue
+            EditConfig_28.CValue = Cfg.ConfigList(B + 30).IndataValue
+            EditConfig_29.CValue = Cfg.ConfigList(B + 31).IndataValue
+            EditConfig_30.CValue = Cfg.ConfigList(B + 32).IndataValue
+            EditConfig_31.CValue = Cfg.ConfigList(B + 33).IndataValue
         Catch ex As Exception
             MsgBox(ex.Message & vbCr & "Error:" & Me.Name & ".ReadValue", MsgBoxStyle.Critical)
-        Finally
-            Reading = False
         End Try
     End Sub
 
-    Private Sub WriteValue()
+    Protected Overridable Sub WriteValue()
         Try
-            If ComboBox1.SelectedIndex >= 0 Then Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 0).IndataValue = ComboBox1.SelectedIndex
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 1).IndataValue = EditConfig_1.CValue
-            If ComboBox2.SelectedIndex >= 0 Then Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 2).IndataValue = ComboBox2.SelectedIndex
-            If ComboBox3.SelectedIndex >= 0 Then Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 3).IndataValue = ComboBox3.SelectedIndex
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 4).IndataValue = EditConfig_2.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 5).IndataValue = EditConfig_3.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 6).IndataValue = EditConfig_4.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 7).IndataValue = EditConfig_5.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 8).IndataValue = EditConfig_6.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 9).IndataValue = EditConfig_7.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 10).IndataValue = EditConfig_8.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 11).IndataValue = EditConfig_9.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 12).IndataValue = EditConfig_10.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 13).IndataValue = EditConfig_11.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 14).IndataValue = EditConfig_12.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 15).IndataValue = EditConfig_13.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 16).IndataValue = EditConfig_14.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 17).IndataValue = EditConfig_15.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 18).IndataValue = EditConfig_16.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 19).IndataValue = EditConfig_17.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 20).IndataValue = EditConfig_18.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 21).IndataValue = EditConfig_19.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 22).IndataValue = EditConfig_20.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 23).IndataValue = EditConfig_21.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 24).IndataValue = EditConfig_22.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 25).IndataValue = EditConfig_23.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 26).IndataValue = EditConfig_24.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 27).IndataValue = EditConfig_25.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 28).IndataValue = EditConfig_26.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 29).IndataValue = EditConfig_27.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 30).IndataValue = EditConfig_28.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 31).IndataValue = EditConfig_29.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 32).IndataValue = EditConfig_30.CValue
-            Define_ACC7100.BigConfig_Sensor.ConfigList(52 + 33).IndataValue = EditConfig_31.CValue
+            If ComboBox1.SelectedIndex >= 0 Then Cfg.ConfigList(B + 0).IndataValue = ComboBox1.SelectedIndex
+            Cfg.ConfigList(B + 1).IndataValue = EditConfig_1.CValue
+            If ComboBox2.SelectedIndex >= 0 Then Cfg.ConfigList(B + 2).IndataValue = ComboBox2.SelectedIndex
+            If ComboBox3.SelectedIndex >= 0 Then Cfg.ConfigList(B + 3).IndataValue = ComboBox3.SelectedIndex
+            Cfg.ConfigList(B + 4).IndataValue = EditConfig_2.CValue
+            Cfg.ConfigList(B + 5).IndataValue = EditConfig_3.CValue
+            Cfg.ConfigList(B + 6).IndataValue = EditConfig_4.CValue
+            Cfg.ConfigList(B + 7).IndataValue = EditConfig_5.CValue
+            Cfg.ConfigList(B + 8).IndataValue = EditConfig_6.CValue
+            Cfg.ConfigList(B + 9).IndataValue = EditConfig_7.CValue
+            Cfg.ConfigList(B + 10).IndataValue = EditConfig_8.CValue
+            Cfg.ConfigList(B + 11).IndataValue = EditConfig_9.CValue
+            Cfg.ConfigList(B + 12).IndataValue = EditConfig_10.CValue
+            Cfg.ConfigList(B + 13).IndataValue = EditConfig_11.CValue
+            Cfg.ConfigList(B + 14).IndataValue = EditConfig_12.CValue
+            Cfg.ConfigList(B + 15).IndataValue = EditConfig_13.CValue
+            Cfg.ConfigList(B + 16).IndataValue = EditConfig_14.CValue
+            Cfg.ConfigList(B + 17).IndataValue = EditConfig_15.CValue
+            Cfg.ConfigList(B + 18).IndataValue = EditConfig_16.CValue
+            Cfg.ConfigList(B + 19).IndataValue = EditConfig_17.CValue
+            Cfg.ConfigList(B + 20).IndataValue = EditConfig_18.CValue
+            Cfg.ConfigList(B + 21).IndataValue = EditConfig_19.CValue
+            Cfg.ConfigList(B + 22).IndataValue = EditConfig_20.CValue
+            Cfg.ConfigList(B + 23).IndataValue = EditConfig_21.CValue
+            Cfg.ConfigList(B + 24).IndataValue = EditConfig_22.CValue
+            Cfg.ConfigList(B + 25).IndataValue = EditConfig_23.CValue
+            Cfg.ConfigList(B + 26).IndataValue = EditConfig_24.CValue
+            Cfg.ConfigList(B + 27).IndataValue = EditConfig_25.CValue
+            Cfg.ConfigList(B + 28).IndataValue = EditConfig_26.CValue
+            Cfg.ConfigList(B + 29).IndataValue = EditConfig_27.CValue
+            Cfg.ConfigList(B + 30).IndataValue = EditConfig_28.CValue
+            Cfg.ConfigList(B + 31).IndataValue = EditConfig_29.CValue
+            Cfg.ConfigList(B + 32).IndataValue = EditConfig_30.CValue
+            Cfg.ConfigList(B + 33).IndataValue = EditConfig_31.CValue
         Catch ex As Exception
             MsgBox(ex.Message & vbCr & "Error:" & Me.Name & ".WriteValue", MsgBoxStyle.Critical)
         End Try
     End Sub
 
-    Private Sub Linguister()
+    Protected Overridable Sub Linguister()
         If Common.Language = Common._Language.简体中文 Then
             GroupBox1.Text = "油压传感器"
             Label1.Text = "传感器类型"
