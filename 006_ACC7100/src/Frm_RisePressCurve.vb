@@ -1,6 +1,11 @@
 Imports NorleNix
 
+''' <summary>The rise pressure curve's 48 points; the capacity adjust curve page inherits it over its own block.</summary>
 Public Class Frm_RisePressCurve
+
+    Protected Overridable Function Cfg() As BigConfig
+        Return Define_ACC7100.BigConfig_RisePressCurve
+    End Function
 
     Private Sub Frm_RisePressCurve_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
@@ -18,122 +23,117 @@ Public Class Frm_RisePressCurve
         WriteValue()
     End Sub
 
-    Private Reading As Boolean
-
-    Private Sub ReadValue()
-        Reading = True
+    Protected Overridable Sub ReadValue()
         Try
-            EditConfig_1.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(0).IndataValue
-            EditConfig_2.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(1).IndataValue
-            EditConfig_3.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(2).IndataValue
-            EditConfig_4.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(3).IndataValue
-            EditConfig_5.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(4).IndataValue
-            EditConfig_6.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(5).IndataValue
-            EditConfig_7.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(6).IndataValue
-            EditConfig_8.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(7).IndataValue
-            EditConfig_9.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(8).IndataValue
-            EditConfig_10.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(9).IndataValue
-            EditConfig_11.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(10).IndataValue
-            EditConfig_12.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(11).IndataValue
-            EditConfig_13.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(12).IndataValue
-            EditConfig_14.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(13).IndataValue
-            EditConfig_15.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(14).IndataValue
-            EditConfig_16.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(15).IndataValue
-            EditConfig_17.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(16).IndataValue
-            EditConfig_18.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(17).IndataValue
-            EditConfig_19.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(18).IndataValue
-            EditConfig_20.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(19).IndataValue
-            EditConfig_21.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(20).IndataValue
-            EditConfig_22.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(21).IndataValue
-            EditConfig_23.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(22).IndataValue
-            EditConfig_24.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(23).IndataValue
-            EditConfig_25.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(24).IndataValue
-            EditConfig_26.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(25).IndataValue
-            EditConfig_27.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(26).IndataValue
-            EditConfig_28.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(27).IndataValue
-            EditConfig_29.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(28).IndataValue
-            EditConfig_30.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(29).IndataValue
-            EditConfig_31.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(30).IndataValue
-            EditConfig_32.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(31).IndataValue
-            EditConfig_33.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(32).IndataValue
-            EditConfig_34.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(33).IndataValue
-            EditConfig_35.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(34).IndataValue
-            EditConfig_36.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(35).IndataValue
-            EditConfig_37.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(36).IndataValue
-            EditConfig_38.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(37).IndataValue
-            EditConfig_39.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(38).IndataValue
-            EditConfig_40.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(39).IndataValue
-            EditConfig_41.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(40).IndataValue
-            EditConfig_42.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(41).IndataValue
-            EditConfig_43.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(42).IndataValue
-            EditConfig_44.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(43).IndataValue
-            EditConfig_45.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(44).IndataValue
-            EditConfig_46.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(45).IndataValue
-            EditConfig_47.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(46).IndataValue
-            EditConfig_48.CValue = Define_ACC7100.BigConfig_RisePressCurve.ConfigList(47).IndataValue
+            EditConfig_1.CValue = Cfg.ConfigList(0).IndataValue
+            EditConfig_2.CValue = Cfg.ConfigList(1).IndataValue
+            EditConfig_3.CValue = Cfg.ConfigList(2).IndataValue
+            EditConfig_4.CValue = Cfg.ConfigList(3).IndataValue
+            EditConfig_5.CValue = Cfg.ConfigList(4).IndataValue
+            EditConfig_6.CValue = Cfg.ConfigList(5).IndataValue
+            EditConfig_7.CValue = Cfg.ConfigList(6).IndataValue
+            EditConfig_8.CValue = Cfg.ConfigList(7).IndataValue
+            EditConfig_9.CValue = Cfg.ConfigList(8).IndataValue
+            EditConfig_10.CValue = Cfg.ConfigList(9).IndataValue
+            EditConfig_11.CValue = Cfg.ConfigList(10).IndataValue
+            EditConfig_12.CValue = Cfg.ConfigList(11).IndataValue
+            EditConfig_13.CValue = Cfg.ConfigList(12).IndataValue
+            EditConfig_14.CValue = Cfg.ConfigList(13).IndataValue
+            EditConfig_15.CValue = Cfg.ConfigList(14).IndataValue
+            EditConfig_16.CValue = Cfg.ConfigList(15).IndataValue
+            EditConfig_17.CValue = Cfg.ConfigList(16).IndataValue
+            EditConfig_18.CValue = Cfg.ConfigList(17).IndataValue
+            EditConfig_19.CValue = Cfg.ConfigList(18).IndataValue
+            EditConfig_20.CValue = Cfg.ConfigList(19).IndataValue
+            EditConfig_21.CValue = Cfg.ConfigList(20).IndataValue
+            EditConfig_22.CValue = Cfg.ConfigList(21).IndataValue
+            EditConfig_23.CValue = Cfg.ConfigList(22).IndataValue
+            EditConfig_24.CValue = Cfg.ConfigList(23).IndataValue
+            EditConfig_25.CValue = Cfg.ConfigList(24).IndataValue
+            EditConfig_26.CValue = Cfg.ConfigList(25).IndataValue
+            EditConfig_27.CValue = Cfg.ConfigList(26).IndataValue
+            EditConfig_28.CValue = Cfg.ConfigList(27).IndataValue
+            EditConfig_29.CValue = Cfg.ConfigList(28).IndataValue
+            EditConfig_30.CValue = Cfg.ConfigList(29).IndataValue
+            EditConfig_31.CValue = Cfg.ConfigList(30).IndataValue
+            EditConfig_32.CValue = Cfg.ConfigList(31).IndataValue
+            EditConfig_33.CValue = Cfg.ConfigList(32).IndataValue
+            EditConfig_34.CValue = Cfg.ConfigList(33).IndataValue
+            EditConfig_35.CValue = Cfg.ConfigList(34).IndataValue
+            EditConfig_36.CValue = Cfg.ConfigList(35).IndataValue
+            EditConfig_37.CValue = Cfg.ConfigList(36).IndataValue
+            EditConfig_38.CValue = Cfg.ConfigList(37).IndataValue
+            EditConfig_39.CValue = Cfg.ConfigList(38).IndataValue
+            EditConfig_40.CValue = Cfg.ConfigList(39).IndataValue
+            EditConfig_41.CValue = Cfg.ConfigList(40).IndataValue
+            EditConfig_42.CValue = Cfg.ConfigList(41).IndataValue
+            EditConfig_43.CValue = Cfg.ConfigList(42).IndataValue
+            EditConfig_44.CValue = Cfg.ConfigList(43).IndataValue
+            EditConfig_45.CValue = Cfg.ConfigList(44).IndataValue
+            EditConfig_46.CValue = Cfg.ConfigList(45).IndataValue
+            EditConfig_47.CValue = Cfg.ConfigList(46).IndataValue
+            EditConfig_48.CValue = Cfg.ConfigList(47).IndataValue
         Catch ex As Exception
             MsgBox(ex.Message & vbCr & "Error:" & Me.Name & ".ReadValue", MsgBoxStyle.Critical)
-        Finally
-            Reading = False
         End Try
     End Sub
 
-    Private Sub WriteValue()
+    Protected Overridable Sub WriteValue()
         Try
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(0).IndataValue = EditConfig_1.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(1).IndataValue = EditConfig_2.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(2).IndataValue = EditConfig_3.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(3).IndataValue = EditConfig_4.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(4).IndataValue = EditConfig_5.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(5).IndataValue = EditConfig_6.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(6).IndataValue = EditConfig_7.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(7).IndataValue = EditConfig_8.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(8).IndataValue = EditConfig_9.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(9).IndataValue = EditConfig_10.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(10).IndataValue = EditConfig_11.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(11).IndataValue = EditConfig_12.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(12).IndataValue = EditConfig_13.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(13).IndataValue = EditConfig_14.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(14).IndataValue = EditConfig_15.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(15).IndataValue = EditConfig_16.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(16).IndataValue = EditConfig_17.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(17).IndataValue = EditConfig_18.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(18).IndataValue = EditConfig_19.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(19).IndataValue = EditConfig_20.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(20).IndataValue = EditConfig_21.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(21).IndataValue = EditConfig_22.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(22).IndataValue = EditConfig_23.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(23).IndataValue = EditConfig_24.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(24).IndataValue = EditConfig_25.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(25).IndataValue = EditConfig_26.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(26).IndataValue = EditConfig_27.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(27).IndataValue = EditConfig_28.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(28).IndataValue = EditConfig_29.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(29).IndataValue = EditConfig_30.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(30).IndataValue = EditConfig_31.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(31).IndataValue = EditConfig_32.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(32).IndataValue = EditConfig_33.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(33).IndataValue = EditConfig_34.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(34).IndataValue = EditConfig_35.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(35).IndataValue = EditConfig_36.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(36).IndataValue = EditConfig_37.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(37).IndataValue = EditConfig_38.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(38).IndataValue = EditConfig_39.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(39).IndataValue = EditConfig_40.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(40).IndataValue = EditConfig_41.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(41).IndataValue = EditConfig_42.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(42).IndataValue = EditConfig_43.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(43).IndataValue = EditConfig_44.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(44).IndataValue = EditConfig_45.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(45).IndataValue = EditConfig_46.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(46).IndataValue = EditConfig_47.CValue
-            Define_ACC7100.BigConfig_RisePressCurve.ConfigList(47).IndataValue = EditConfig_48.CValue
+            Cfg.ConfigList(0).IndataValue = EditConfig_1.CValue
+            Cfg.ConfigList(1).IndataValue = EditConfig_2.CValue
+            Cfg.ConfigList(2).IndataValue = EditConfig_3.CValue
+            Cfg.ConfigList(3).IndataValue = EditConfig_4.CValue
+            Cfg.ConfigList(4).IndataValue = EditConfig_5.CValue
+            Cfg.ConfigList(5).IndataValue = EditConfig_6.CValue
+            Cfg.ConfigList(6).IndataValue = EditConfig_7.CValue
+            Cfg.ConfigList(7).IndataValue = EditConfig_8.CValue
+            Cfg.ConfigList(8).IndataValue = EditConfig_9.CValue
+            Cfg.ConfigList(9).IndataValue = EditConfig_10.CValue
+            Cfg.ConfigList(10).IndataValue = EditConfig_11.CValue
+            Cfg.ConfigList(11).IndataValue = EditConfig_12.CValue
+            Cfg.ConfigList(12).IndataValue = EditConfig_13.CValue
+            Cfg.ConfigList(13).IndataValue = EditConfig_14.CValue
+            Cfg.ConfigList(14).IndataValue = EditConfig_15.CValue
+            Cfg.ConfigList(15).IndataValue = EditConfig_16.CValue
+            Cfg.ConfigList(16).IndataValue = EditConfig_17.CValue
+            Cfg.ConfigList(17).IndataValue = EditConfig_18.CValue
+            Cfg.ConfigList(18).IndataValue = EditConfig_19.CValue
+            Cfg.ConfigList(19).IndataValue = EditConfig_20.CValue
+            Cfg.ConfigList(20).IndataValue = EditConfig_21.CValue
+            Cfg.ConfigList(21).IndataValue = EditConfig_22.CValue
+            Cfg.ConfigList(22).IndataValue = EditConfig_23.CValue
+            Cfg.ConfigList(23).IndataValue = EditConfig_24.CValue
+            Cfg.ConfigList(24).IndataValue = EditConfig_25.CValue
+            Cfg.ConfigList(25).IndataValue = EditConfig_26.CValue
+            Cfg.ConfigList(26).IndataValue = EditConfig_27.CValue
+            Cfg.ConfigList(27).IndataValue = EditConfig_28.CValue
+            Cfg.ConfigList(28).IndataValue = EditConfig_29.CValue
+            Cfg.ConfigList(29).IndataValue = EditConfig_30.CValue
+            Cfg.ConfigList(30).IndataValue = EditConfig_31.CValue
+            Cfg.ConfigList(31).IndataValue = EditConfig_32.CValue
+            Cfg.ConfigList(32).IndataValue = EditConfig_33.CValue
+            Cfg.ConfigList(33).IndataValue = EditConfig_34.CValue
+            Cfg.ConfigList(34).IndataValue = EditConfig_35.CValue
+            Cfg.ConfigList(35).IndataValue = EditConfig_36.CValue
+            Cfg.ConfigList(36).IndataValue = EditConfig_37.CValue
+            Cfg.ConfigList(37).IndataValue = EditConfig_38.CValue
+            Cfg.ConfigList(38).IndataValue = EditConfig_39.CValue
+            Cfg.ConfigList(39).IndataValue = EditConfig_40.CValue
+            Cfg.ConfigList(40).IndataValue = EditConfig_41.CValue
+            Cfg.ConfigList(41).IndataValue = EditConfig_42.CValue
+            Cfg.ConfigList(42).IndataValue = EditConfig_43.CValue
+            Cfg.ConfigList(43).IndataValue = EditConfig_44.CValue
+            Cfg.ConfigList(44).IndataValue = EditConfig_45.CValue
+            Cfg.ConfigList(45).IndataValue = EditConfig_46.CValue
+            Cfg.ConfigList(46).IndataValue = EditConfig_47.CValue
+            Cfg.ConfigList(47).IndataValue = EditConfig_48.CValue
         Catch ex As Exception
             MsgBox(ex.Message & vbCr & "Error:" & Me.Name & ".WriteValue", MsgBoxStyle.Critical)
         End Try
     End Sub
 
-    Private Sub Linguister()
+    Protected Overridable Sub Linguister()
         If Common.Language = Common._Language.简体中文 Then
             GroupBox1.Text = "升压曲线"
             EditConfig_1.CName = "点1"
