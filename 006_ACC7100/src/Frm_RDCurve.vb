@@ -2,6 +2,14 @@ Imports NorleNix
 
 ''' <summary>The capacity adjust curve: the rise pressure curve page over BigConfig_RDPressCurve, with words 49 to 51 (word 48, the curve chosen, is on the compressor page).</summary>
 Public Class Frm_RDCurve
+    Inherits Frm_RisePressCurve
+
+    Public Sub New()
+        Me.Text = "Frm_RDCurve"
+        EditConfig_49.Visible = True
+        EditConfig_50.Visible = True
+        EditConfig_51.Visible = True
+    End Sub
 
     Protected Overrides Function Cfg() As BigConfig
         Return Define_ACC7100.BigConfig_RDPressCurve

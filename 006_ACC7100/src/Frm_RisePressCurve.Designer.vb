@@ -67,6 +67,9 @@ Partial Class Frm_RisePressCurve
         Me.EditConfig_46 = New NorleNix.EditConfig_()
         Me.EditConfig_47 = New NorleNix.EditConfig_()
         Me.EditConfig_48 = New NorleNix.EditConfig_()
+        Me.EditConfig_49 = New NorleNix.EditConfig_()
+        Me.EditConfig_50 = New NorleNix.EditConfig_()
+        Me.EditConfig_51 = New NorleNix.EditConfig_()
         Me.GroupBox1.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -131,6 +134,9 @@ Partial Class Frm_RisePressCurve
         Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_46)
         Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_47)
         Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_48)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_49)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_50)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_51)
         Me.EditConfig_1.CNTScale = CType(1, Long)
         Me.EditConfig_1.CNumIncrement = 1
         Me.EditConfig_1.CNumMax = 65535
@@ -707,6 +713,45 @@ Partial Class Frm_RisePressCurve
         Me.EditConfig_48.Name = "EditConfig_48"
         Me.EditConfig_48.Size = New System.Drawing.Size(660, 29)
 
+        Me.EditConfig_49.CNTScale = CType(1, Long)
+        Me.EditConfig_49.CNumIncrement = 1
+        Me.EditConfig_49.CNumMax = 65535
+        Me.EditConfig_49.CNumMin = 0
+        Me.EditConfig_49.CNumPoint = 0
+        Me.EditConfig_49.CRange = "(0-65535)"
+        Me.EditConfig_49.CTrackMax = 65535
+        Me.EditConfig_49.CTrackMin = 0
+        Me.EditConfig_49.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_49.Name = "EditConfig_49"
+        Me.EditConfig_49.Size = New System.Drawing.Size(660, 29)
+        Me.EditConfig_49.Visible = False
+
+        Me.EditConfig_50.CNTScale = CType(1, Long)
+        Me.EditConfig_50.CNumIncrement = 1
+        Me.EditConfig_50.CNumMax = 65535
+        Me.EditConfig_50.CNumMin = 0
+        Me.EditConfig_50.CNumPoint = 0
+        Me.EditConfig_50.CRange = "(0-65535)"
+        Me.EditConfig_50.CTrackMax = 65535
+        Me.EditConfig_50.CTrackMin = 0
+        Me.EditConfig_50.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_50.Name = "EditConfig_50"
+        Me.EditConfig_50.Size = New System.Drawing.Size(660, 29)
+        Me.EditConfig_50.Visible = False
+
+        Me.EditConfig_51.CNTScale = CType(1, Long)
+        Me.EditConfig_51.CNumIncrement = 1
+        Me.EditConfig_51.CNumMax = 65535
+        Me.EditConfig_51.CNumMin = 0
+        Me.EditConfig_51.CNumPoint = 0
+        Me.EditConfig_51.CRange = "(0-65535)"
+        Me.EditConfig_51.CTrackMax = 65535
+        Me.EditConfig_51.CTrackMin = 0
+        Me.EditConfig_51.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_51.Name = "EditConfig_51"
+        Me.EditConfig_51.Size = New System.Drawing.Size(660, 29)
+        Me.EditConfig_51.Visible = False
+
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
@@ -772,4 +817,8 @@ Partial Class Frm_RisePressCurve
     Friend WithEvents EditConfig_46 As NorleNix.EditConfig_
     Friend WithEvents EditConfig_47 As NorleNix.EditConfig_
     Friend WithEvents EditConfig_48 As NorleNix.EditConfig_
+    ''' <summary>Words 49 to 51 of the capacity adjust curve, shown by that page.</summary>
+    Friend WithEvents EditConfig_49 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_50 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_51 As NorleNix.EditConfig_
 End Class

@@ -59,6 +59,11 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_29 = New NorleNix.EditConfig_()
         Me.EditConfig_30 = New NorleNix.EditConfig_()
         Me.EditConfig_31 = New NorleNix.EditConfig_()
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.EditConfig_32 = New NorleNix.EditConfig_()
+        Me.Panel4 = New System.Windows.Forms.Panel()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.GroupBox1.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -109,6 +114,9 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_29)
         Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_30)
         Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_31)
+        Me.FlowLayoutPanel1.Controls.Add(Me.CheckBox1)
+        Me.FlowLayoutPanel1.Controls.Add(Me.EditConfig_32)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Panel4)
         Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Controls.Add(Me.ComboBox1)
         Me.Panel1.Name = "Panel1"
@@ -523,6 +531,39 @@ Partial Class Frm_Sensor_2ECUOilPress
         Me.EditConfig_31.Name = "EditConfig_31"
         Me.EditConfig_31.Size = New System.Drawing.Size(660, 29)
 
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(420, 24)
+        Me.CheckBox1.Margin = New System.Windows.Forms.Padding(10, 3, 3, 3)
+        Me.CheckBox1.Visible = False
+
+        Me.EditConfig_32.CNTScale = CType(1, Long)
+        Me.EditConfig_32.CNumIncrement = 1
+        Me.EditConfig_32.CNumMax = 60000
+        Me.EditConfig_32.CNumMin = 0
+        Me.EditConfig_32.CNumPoint = 0
+        Me.EditConfig_32.CRange = "(0-60000)"
+        Me.EditConfig_32.CTrackMax = 60000
+        Me.EditConfig_32.CTrackMin = 0
+        Me.EditConfig_32.Margin = New System.Windows.Forms.Padding(0)
+        Me.EditConfig_32.Name = "EditConfig_32"
+        Me.EditConfig_32.Size = New System.Drawing.Size(660, 29)
+        Me.EditConfig_32.Visible = False
+
+        Me.Panel4.Controls.Add(Me.Label4)
+        Me.Panel4.Controls.Add(Me.TextBox1)
+        Me.Panel4.Name = "Panel4"
+        Me.Panel4.Size = New System.Drawing.Size(660, 29)
+        Me.Panel4.Margin = New System.Windows.Forms.Padding(0)
+        Me.Panel4.Visible = False
+        Me.Label4.Location = New System.Drawing.Point(10, 6)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(250, 20)
+        Me.TextBox1.Location = New System.Drawing.Point(270, 3)
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Size = New System.Drawing.Size(300, 23)
+
+        Me.TextBox1.MaxLength = 20
+
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
@@ -580,4 +621,11 @@ Partial Class Frm_Sensor_2ECUOilPress
     Friend WithEvents EditConfig_29 As NorleNix.EditConfig_
     Friend WithEvents EditConfig_30 As NorleNix.EditConfig_
     Friend WithEvents EditConfig_31 As NorleNix.EditConfig_
+    ''' <summary>The fuel level page's litres display and tank capacity, shown by that page.</summary>
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents EditConfig_32 As NorleNix.EditConfig_
+    ''' <summary>The sensor name of the flexible sensor and AIN8 pages, shown by those pages.</summary>
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
 End Class

@@ -2,6 +2,12 @@ Imports NorleNix
 
 ''' <summary>The fuel level sensor: the oil pressure page over words 96 to 129, in level units, with the litres display and tank capacity (words 496 and 497).</summary>
 Public Class Frm_Sensor_3FuelLevel
+    Inherits Frm_Sensor_2ECUOilPress
+
+    Public Sub New()
+        CheckBox1.Visible = True
+        EditConfig_32.Visible = True
+    End Sub
 
     Protected Overrides Function B() As Integer
         Return 96

@@ -2,6 +2,11 @@ Imports NorleNix
 
 ''' <summary>Flexible sensor Tag + 1 (Tag 0 to 4): the oil pressure page over words 228 + 44 * Tag on, with the sensor's name.</summary>
 Public Class Frm_Sensor_6_10
+    Inherits Frm_Sensor_2ECUOilPress
+
+    Public Sub New()
+        Panel4.Visible = True
+    End Sub
 
     Protected Overrides Function B() As Integer
         Return 228 + 44 * CInt(Me.Tag)
