@@ -35,10 +35,13 @@ Public Class Frm_MDI
         If t Is Nothing Then Return Nothing
         If Model = ContrType.ACC4000 Then Model = ContrType.ACC4100A
         ModName = Model
-        ComCmd = New Cmd With {.RLCDDisPlay = True, .RModeConfig = True, .ReadUcode = True} ' as each part's WorkMain case 1 leaves them
+        ComCmd = FreshCommands
         isLoadPicture = False : isLoadPicture7200 = False
         Return CType(Activator.CreateInstance(t, Model), Common)
     End Function
+
+    ''' <summary>The command flags as each part's WorkMain case 1 leaves them.</summary>
+    Private Shared ReadOnly FreshCommands As New Cmd With {.RLCDDisPlay = True, .RModeConfig = True, .ReadUcode = True}
 
     Private Sub Frm_MDI_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Common.Frm_MDI = Me
@@ -138,7 +141,7 @@ Public Class Frm_MDI
     End Sub
 
     Private Sub MnuConnect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuConnect.Click
-        ComCmd = New Cmd With {.RLCDDisPlay = True, .RModeConfig = True, .ReadUcode = True} ' as in CreatePlugin: the font table is read again
+        ComCmd = FreshCommands ' the font table is read again
         Dim addr As Integer
         If Not Integer.TryParse(TxtAddr.Text, addr) OrElse addr < 0 OrElse addr > 255 Then addr = 1
         ModAddr = CByte(addr)
