@@ -254,6 +254,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             ' Any exception, such as CUShort on a negative entry, cancels the whole write; error
             ' marks already set stay visible.
             Common.ComCmd.WriteJZData = 0
+            MsgBox(Common_ACC1700.Info(ParaSet_ACC1700.info_Text.误差太大_不能写入), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Common_ACC1700.Info(ParaSet_ACC1700.info_Text.提示))
         End Try
     End Sub
 
