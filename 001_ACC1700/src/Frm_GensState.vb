@@ -199,11 +199,11 @@ Partial Public Class Frm_GensState
                 '******************************************************************8
                 '发动机当前故障码
                 If RealTimeData(45) = 32767 Then
-                    LblV_314.Text = "++++ %"
+                    LblV_314.Text = "++++"
                 ElseIf RealTimeData(45) = 32766 Then
-                    LblV_314.Text = "#### %"
+                    LblV_314.Text = "####"
                 Else
-                    LblV_314.Text = Cint16(RealTimeData(45)) & " %"
+                    LblV_314.Text = Cint16(RealTimeData(45)).ToString()
                 End If
             End If
             '------------------------水寒，水位传感器---------------------------
@@ -634,6 +634,11 @@ Partial Public Class Frm_GensState
             Else
                 LblC_1207.Text = Monitor_string.维护7标签
             End If
+            If Trim(Monitor_string.维护8标签) = "" Or BigConfig_Maintain.ConfigList(140).ModValue = 0 Then
+                LblC_1208.Text = WHStr(7)
+            Else
+                LblC_1208.Text = Monitor_string.维护8标签
+            End If
             '----------------------------------------------------------
             If Trim(Monitor_string.维护9标签) = "" Or BigConfig_Maintain.ConfigList(160).ModValue = 0 Then
                 LblC_1209.Text = WHStr(8)
@@ -655,7 +660,7 @@ Partial Public Class Frm_GensState
             LblV_102.Text = Format((RealTimeData(77)) Mod 100, "00") & ":" & Format((RealTimeData(78)) Mod 100, "00") & ":" _
             & Format(RealTimeData(79) Mod 100, "00")
             '----------报警 停机类-------
-            Dim sStr(20), sAvrStr(20), sStrChar(20), sAvrStrChar(20), sStrDig(20) As String
+            Dim sStr(95), sAvrStr(95), sStrChar(63), sAvrStrChar(20), sStrDig(20) As String
             Dim StrLstChar As Byte = 0
             Common_ACC1700.InitUserCustomStringInArray()
             Dim Stop_Strs(95) As String
