@@ -267,7 +267,7 @@ Module RWWords_ACC1700
 
     ''' <summary>
     ''' Encodes a label into ConfigList(N) to N+9 and writes IndataValue only. A character with AscW
-    ''' from 0xFA up, or with a negative Asc, takes two bytes. CommonStr position p gives 64000 + p
+    ''' from 0xF0 up, or with a negative Asc, takes two bytes. CommonStr position p gives 64000 + p
     ''' - 1, so position 6 is 0xFA05 (bytes FA 05). AddFontStr positions start at 61440 (0xF000). A
     ''' character in neither table becomes two spaces. Any other character takes its single Asc
     ''' byte.
@@ -284,7 +284,7 @@ Module RWWords_ACC1700
             getstring_Lens = Len(inString)
             For off_Num = 1 To getstring_Lens
                 getstr = Mid$(inString, off_Num, 1) '确定要转换的字符,单个字符
-                If AscW(getstr) >= &HFA Or Asc(getstr) < 0 Then
+                If AscW(getstr) >= &HF0 Or Asc(getstr) < 0 Then
                     n2 = InStr(CommonStr, getstr, CompareMethod.Binary)
                     If n2 > 0 Then
                         di_Num = 64000 + n2 - 1
@@ -475,8 +475,10 @@ Module RWWords_ACC1700
                         Application.DoEvents()
                     Loop
                     Tmr_Rxd.Enabled = False
-                    ' Over USB the reply is awaited for at most 300 ms but not checked, and the
-                    ' chunk then counts as done.
+                    ' Over USB the reply is awaited for at most 300 ms. A read reply goes through
+                    ' the CRC check below; any other reply is not checked, and the chunk then
+                    ' counts as done.
+                    If FunNum = 11 Then GoTo CheckRead
                     GoTo NextBlock
                 End If
                 Tmr_Rxd_Flag = False
@@ -495,6 +497,7 @@ Module RWWords_ACC1700
                 Else
                     debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据", False)
                 End If
+CheckRead:
                 If FunNum = 11 Then
                     CRCH = 255
                     CRCL = 255
