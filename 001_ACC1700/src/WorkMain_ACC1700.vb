@@ -450,7 +450,7 @@ Module WorkMain_ACC1700
                 ' 保护配置
                 If Not BigConfig_Module.WriteConfig(41, 5) Then
                     WorkNum = 0 : ComCmd.WConfig = False
-                    ProgressBar.Visible = False
+                    ProgressBar.Visible = False : BtnCancel.Visible = False
                     RestoreInitPassword()
                     MsgBox(Info(ParaSet_ACC1700.info_Text.写入数据失败), vbInformation, Info(ParaSet_ACC1700.info_Text.提示))
                     Exit Sub
