@@ -92,7 +92,7 @@ TryReadInfo1:
                         If j > 8 And j <= 16 Then
                             ByteNum = 7
                         Else
-                            ByteNum = j / 8 + IIf((j Mod 8) <> 0, 1, 0) + 5
+                            ByteNum = j \ 8 + IIf((j Mod 8) <> 0, 1, 0) + 5
                         End If
                     End If
                     ' StartPosition is the number of data bytes and SumRecByte is their offset in
@@ -875,6 +875,8 @@ ReadWritePic_Error:
             Com.DropDownWidth = Width
         Catch
             Com.DropDownWidth = Width
+        Finally
+            g.Dispose()
         End Try
     End Sub
 
