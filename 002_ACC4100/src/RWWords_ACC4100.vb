@@ -276,7 +276,8 @@ Module RWWords_ACC4100
                     If ch2 = 0 Then
                         ch2 = InStr(ZK.OtherStrWord, stringj) + Len(ZK.StrWord)
                         If ch2 = Len(ZK.StrWord) Then
-                            ch2 = InStr(ZK.LabelStrWord, stringj) + Len(ZK.StrWord) + Len(ZK.OtherStrWord)
+                            ch2 = InStr(ZK.LabelStrWord, stringj)
+                            If ch2 > 0 Then ch2 += Len(ZK.StrWord) + Len(ZK.OtherStrWord)
                         End If
                     End If
                     If ch2 = 0 Then
@@ -324,7 +325,7 @@ Module RWWords_ACC4100
             ch2 = &H20
             ch3 = &H20
             For k = j + I To 20
-                If (k + I - 1) Mod 2 = 1 Then
+                If (k - 1) Mod 2 = 1 Then
                     RWcon.ConfigList(N + cL).IndataValue = CType((ch2 << 8) + ch1, UInt16)
                     cL += 1
                     ch1 = &H20
@@ -479,12 +480,17 @@ LabPW:
             Tmr_Rxd_Flag = False
             Tmr_Rxd.Interval = 300
             Tmr_Rxd.Enabled = True
+            Dim usbReplied As Boolean = False
             Do While Not Tmr_Rxd_Flag
-                If USB_HID_ACC4100.ReadReport(writetemp) Then Exit Do
+                If USB_HID_ACC4100.ReadReport(writetemp) Then
+                    usbReplied = True
+                    Exit Do
+                End If
                 If Tmr_Rxd_Flag Then Exit Do
                 Application.DoEvents()
             Loop
             Tmr_Rxd.Enabled = False
+            If Not usbReplied Then GoTo GeterrorText
         Else
             Tmr_Rxd_Flag = False
             Tmr_Rxd.Interval = 1000
@@ -501,6 +507,7 @@ LabPW:
                 COM.DiscardInBuffer()
             Else
                 Common.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据")
+                GoTo GeterrorText
             End If
             Common.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu收到数据" & vbTab & ByteArray2HexString(writetemp))
         End If
