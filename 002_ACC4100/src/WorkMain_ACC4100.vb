@@ -611,6 +611,7 @@ Module WorkMain_ACC4100
                     WorkNum = 0
                     ComCmd.WConfig = False
                     ProgressBar.Visible = False
+                    BtnCancel.Visible = False
                     '没有密码，恢复初始密码
                     RestoreInitPassword()
                     MsgBox(Info(ParaSet_ACC4100.info_Text.写入数据失败), MsgBoxStyle.Information, Info(ParaSet_ACC4100.info_Text.提示))
