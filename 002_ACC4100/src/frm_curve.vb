@@ -194,9 +194,9 @@ Public Class Frm_curve
 
                 ElseIf .YScreenToValue(e.y) < AxTChart1.Axis.Left.Minimum And .YScreenToValue(e.y) > 0 Then
                     .PointValue(CurrentPoint) = AxTChart1.Axis.Left.Minimum
-                ElseIf .YScreenToValue(e.y) < 0 And Curve_Type = 1 And frmTagStr = 0 Then
+                ElseIf .YScreenToValue(e.y) < 0 And Curve_Type <> 0 Then
                     .PointValue(CurrentPoint) = 0
-                ElseIf .YScreenToValue(e.y) < -50 And Curve_Type = 0 And frmTagStr = 0 Then
+                ElseIf .YScreenToValue(e.y) < -50 And Curve_Type = 0 Then
                     .PointValue(CurrentPoint) = -50
                 ElseIf .YScreenToValue(e.y) < -32768 And frmTagStr <> 0 Then
                     .PointValue(CurrentPoint) = -32768
@@ -222,15 +222,14 @@ Public Class Frm_curve
 
                 ' This keeps X non-decreasing along the curve. A dragged point that passes a
                 ' neighbour is pinned to that neighbour's X.
-                If CurrentPoint > 0 And .ValueLists(0).Value(CurrentPoint - 1) > Format(.XScreenToValue(e.x), "0") Then
+                If CurrentPoint > 0 AndAlso .ValueLists(0).Value(CurrentPoint - 1) > Format(.XScreenToValue(e.x), "0") Then
                     .ValueLists(0).Value(CurrentPoint) = .ValueLists(0).Value(CurrentPoint - 1)
-                ElseIf CurrentPoint < XYNums - 1 And .ValueLists(0).Value(CurrentPoint + 1) < Format(.XScreenToValue(e.x), "0") Then
+                ElseIf CurrentPoint < XYNums - 1 AndAlso .ValueLists(0).Value(CurrentPoint + 1) < Format(.XScreenToValue(e.x), "0") Then
                     .ValueLists(0).Value(CurrentPoint) = .ValueLists(0).Value(CurrentPoint + 1)
                 End If
                 AxTChart1.Repaint()
                 ' NumericUpDown.Value throws outside Minimum..Maximum. The Y lower bounds above
-                ' match the box minimums set on load for tag "0": -50 for temperature and 0
-                ' otherwise.
+                ' match the box minimums set on load: -50 for temperature and 0 otherwise.
                 XNums(CurrentPoint).Value = .ValueLists(0).Value(CurrentPoint)
                 YNums(CurrentPoint).Value = .PointValue(CurrentPoint)
             End If
@@ -826,7 +825,7 @@ Public Class Frm_curve
             If AxTChart1.Tools.Items(1).asAnnotation.Text = "psi" Then
                 AxTChart1.Tools.Items(1).asAnnotation.Text = "kPa"
 
-                For i = 0 To XYNums
+                For i = 0 To CInt(XYNums) - 1
 
                     AxTChart1.Series(0).ValueLists(0).Value(i) = AxTChart1.Series(0).ValueLists(0).Value(i)
                     AxTChart1.Series(0).PointValue(i) = AxTChart1.Series(0).PointValue(i) / 14.5 * 100
@@ -843,7 +842,7 @@ Public Class Frm_curve
 
             ElseIf AxTChart1.Tools.Items(1).asAnnotation.Text = "kPa" Then
                 AxTChart1.Tools.Items(1).asAnnotation.Text = "bar"
-                For i = 0 To XYNums
+                For i = 0 To CInt(XYNums) - 1
 
                     AxTChart1.Series(0).ValueLists(0).Value(i) = AxTChart1.Series(0).ValueLists(0).Value(i)
                     AxTChart1.Series(0).PointValue(i) = AxTChart1.Series(0).PointValue(i) / 100
@@ -858,7 +857,7 @@ Public Class Frm_curve
 
             ElseIf AxTChart1.Tools.Items(1).asAnnotation.Text = "bar" Then
                 AxTChart1.Tools.Items(1).asAnnotation.Text = "psi"
-                For i = 0 To XYNums
+                For i = 0 To CInt(XYNums) - 1
 
                     AxTChart1.Series(0).ValueLists(0).Value(i) = AxTChart1.Series(0).ValueLists(0).Value(i)
                     AxTChart1.Series(0).PointValue(i) = AxTChart1.Series(0).PointValue(i) * 14.5
@@ -874,16 +873,19 @@ Public Class Frm_curve
             ElseIf AxTChart1.Tools.Items(1).asAnnotation.Text = "°C" Then
                 AxTChart1.Tools.Items(1).asAnnotation.Text = "°F"
 
-                For i = 0 To XYNums
+                For i = 0 To CInt(XYNums) - 1
                     AxTChart1.Series(0).ValueLists(0).Value(i) = AxTChart1.Series(0).ValueLists(0).Value(i)
                     AxTChart1.Series(0).PointValue(i) = AxTChart1.Series(0).PointValue(i) * 1.8 + 32
                 Next
                 AxTChart1.Axis.Left.SetMinMax((AxTChart1.Axis.Left.Minimum + 1) * 1.8 + 32 - 5, AxTChart1.Axis.Left.Maximum * 1.8 + 32)
+                For Each MyValue In YNums
+                    MyValue.Minimum = -50 * 1.8 + 32
+                Next
 
 
             ElseIf AxTChart1.Tools.Items(1).asAnnotation.Text = "°F" Then
                 AxTChart1.Tools.Items(1).asAnnotation.Text = "°C"
-                For i = 0 To XYNums
+                For i = 0 To CInt(XYNums) - 1
 
                     AxTChart1.Series(0).ValueLists(0).Value(i) = AxTChart1.Series(0).ValueLists(0).Value(i)
                     AxTChart1.Series(0).PointValue(i) = (AxTChart1.Series(0).PointValue(i) - 32) / 1.8
@@ -899,6 +901,11 @@ Public Class Frm_curve
                 YNums(i).Value = AxTChart1.Series(0).PointValue(i)
             Next
             SetOtherValue()
+            If AxTChart1.Tools.Items(1).asAnnotation.Text = "°C" Then
+                For Each MyValue In YNums
+                    MyValue.Minimum = -50
+                Next
+            End If
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information, ModName)
         End Try
@@ -1028,7 +1035,7 @@ Public Class Frm_curve
             With AxTChart1.Series(0)
                 ' Only the edited point's X is pushed to the chart, after it has been clamped
                 ' between its neighbours.
-                .ValueLists(0).Value(i) = XNums(i).Value
+                If i < XYNums Then .ValueLists(0).Value(i) = XNums(i).Value
             End With
 
             ' MaxLoc and MinLoc start at 0, so the range always includes 0. CInt rounds to even,
@@ -1096,7 +1103,7 @@ Public Class Frm_curve
         With AxTChart1.Series(0)
             ' Only the edited point's Y changes on the chart. X ordering is enforced by the X
             ' handler alone.
-            .PointValue(i) = YNums(i).Value
+            If i < XYNums Then .PointValue(i) = YNums(i).Value
         End With
         For i = 0 To CInt(XYNums) - 1
             If MaxLoc < YNums(i).Value Then
