@@ -409,7 +409,7 @@ Partial Public Class Frm_Engine
     ''' </summary>
     Private Sub EditConfig_1_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_2.CValueChange, EditConfig_3.CValueChange, EditConfig_5.CValueChange, EditConfig_23.CValueChange, EditConfig_28.CValueChange, EditConfig_29.CValueChange
         Dim x As EditConfig_ = CType(sender, EditConfig_)
-        x.CView = CStr(x.CValue) & "kPa(" & Format(x.CValue * 0.145, "0.0#") & "psi," & Format(x.CValue / 100.0, "0.0#") & "bar," & Format(x.CValue / 10.0, "0.0#") & "MPa)"
+        x.CView = CStr(x.CValue) & "kPa(" & Format(x.CValue * 0.145, "0.0#") & "psi," & Format(x.CValue / 100.0, "0.0#") & "bar," & Format(x.CValue / 1000.0, "0.0#") & "MPa)"
     End Sub
 
     ''' <summary>
@@ -452,6 +452,7 @@ Partial Public Class Frm_Engine
         ' that.
         x.ShowDialog()
         x.Close()
+        x.Dispose()
     End Sub
 
     Private Sub CheckBox15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox15.CheckedChanged
