@@ -424,7 +424,7 @@ Start_WriteZiKu:
             TempArr(4) = (StartAddr + (ByteOffset / 2)) >> 8 And &HFF
             TempArr(5) = (StartAddr + (ByteOffset / 2)) And &HFF
             TempArr(6) = Int(j / 2)
-            If ZK.WritingZK Then
+            If ZK.WritingZK AndAlso DLeng1 \ TempNum > 0 Then
                 If ZK.WritingLang Then
                     ' Progress runs from 15 to 45 here and from 30 to 70 below. DLeng1 of 520 on
                     ' serial is 10 frames; with 364 left, the value is 30 + 3 × 40 / 10 = 42.
@@ -490,6 +490,7 @@ Start_WriteZiKu:
                 System.Windows.Forms.Application.DoEvents() '转让控制权
             Loop
             Tmr_Rxd.Enabled = False
+            If Tmr_Rxd_Flag Then GoTo reWriteZiKu1
         Else
             Tmr_Rxd_Flag = False
             Tmr_Rxd.Interval = 1000
@@ -508,6 +509,7 @@ Start_WriteZiKu:
                 COM.DiscardInBuffer()
             Else
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据", False)
+                GoTo reWriteZiKu1
             End If
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu收到数据" & vbTab & ByteArray2HexString(TempArr))
         End If
@@ -639,6 +641,7 @@ reWriteZiKu1:
         ' Keeps StrWord plus LabelStrWord to at most 341 characters by cutting the end of
         ' LabelStrWord.
         If Len(ZK.StrWord) + Len(ZK.LabelStrWord) > 341 Then
+            ZK.LabelStrWordUcode = Strings.Left(ZK.LabelStrWordUcode, 4 * (341 - Len(ZK.StrWord)))
             ZK.LabelStrWord = ZK.LabelStrWord.Remove(341 - Len(ZK.StrWord))
         End If
 
