@@ -174,7 +174,7 @@ Module Common_ACC5100
                 End If
                 ' With a function code other than 1, 3, 4, 5 or 6 and no ByteNum given, the
                 ' request is sent and the function returns False without reading any reply.
-                If ByteNum = 0 Then Exit Function
+                If ByteNum = 0 Then GoTo L1
                 ReDim RevArray(ByteNum - 1)
                 ' The flag is cleared before the timer starts, so each wait gets its own window.
                 ' Tmr_Rxd_Tick sets the flag from a thread-pool thread while this loop keeps the
@@ -653,7 +653,7 @@ L1:
                             Case 10 '加入DTC错误信息的显示
                                 ' SPN is built from registers 5 and 6, and FMI is the low byte of
                                 ' register 7.
-                                EventRecord(eventRecord_num).EventValue = "SPN:" & CUInt((InData(eventPoint + 6) << 0) + InData(eventPoint + 5)) & " " & "FMI:" & InData(eventPoint + 7) Mod 256
+                                EventRecord(eventRecord_num).EventValue = "SPN:" & CUInt((CUInt(InData(eventPoint + 6)) << 16) + InData(eventPoint + 5)) & " " & "FMI:" & InData(eventPoint + 7) Mod 256
                             Case Else
                                 EventRecord(eventRecord_num).EventValue = " "
                         End Select
@@ -757,11 +757,12 @@ L1:
             PicData(n) = PicData2(n / 2) Mod 256
             PicData(n + 1) = PicData2(n / 2) >> 8 And &HFF
         Next n
-        ' An exception during the data write is swallowed, and the closing command below still
-        ' runs.
+        ' An exception during the data write returns False, and the closing command below is
+        ' then not sent.
         Try    ' 写数据
             If Not ReadWriteDataShow(0, 10, &H80740000UL, PicData.Length, PicData, 0, 80) Then Return False
         Catch ex As Exception
+            Return False
         End Try
         ProgressBar.Value = 90
         If Not ReadWriteDataShow(0, 9, &H80740000UL, 2, Nothing, -1, -1) Then Return False
@@ -889,6 +890,8 @@ L1:
             Com.DropDownWidth = fDropWidth
         Catch ex As Exception
             Com.DropDownWidth = fDropWidth
+        Finally
+            g.Dispose()
         End Try
     End Sub
     ''' <summary>
