@@ -35,9 +35,6 @@ Public Class Frm_12FuelLevelCorrelate
     ''' </summary>
     Private Sub ReadValue()
         Try
-            ' The stored value is used directly as the list position. An out-of-range value throws
-            ' and is reported by the Catch.
-            ComboBox1.SelectedIndex = Define_ACC5100.BigConfig_Sensor.ConfigList(557).IndataValue
             ' Only a stored 1 checks the box; any other value leaves it unchecked.
             CheckBox3.Checked = IIf(Define_ACC5100.BigConfig_Sensor.ConfigList(549).IndataValue = 1, True, False)
             EditConfig_6.CValue = Define_ACC5100.BigConfig_Sensor.ConfigList(550).IndataValue
@@ -45,6 +42,9 @@ Public Class Frm_12FuelLevelCorrelate
             EditConfig_8.CValue = Define_ACC5100.BigConfig_Sensor.ConfigList(552).IndataValue
             CheckBox4.Checked = IIf(Define_ACC5100.BigConfig_Sensor.ConfigList(553).IndataValue = 1, True, False)
             EditConfig_9.CValue = Define_ACC5100.BigConfig_Sensor.ConfigList(554).IndataValue
+            ' The stored value is used directly as the list position. An out-of-range value throws
+            ' and is reported by the Catch.
+            ComboBox1.SelectedIndex = Define_ACC5100.BigConfig_Sensor.ConfigList(557).IndataValue
         Catch ex As Exception
             MsgBox(ex.Message & vbCr & "Error:" & Me.Name & ".ReadValue", MsgBoxStyle.Critical)
         End Try
