@@ -870,7 +870,7 @@ Partial Public Class Frm_GensState
                 '显示告警 --------------------------------------------------------------------------------------
                 Dim alarm As Byte = 0, alarm4 As Byte = 0, alarm5 As Byte = 0
                 Dim k As UShort
-                Dim eve(20) As String, eve4(20) As String, eve5(20) As String
+                Dim eve(95) As String, eve4(95) As String, eve5(63) As String
                 ' This runs before the shutdown, warning and indication texts are copied
                 ' below.
                 InitUserCustomStringInArray()
