@@ -255,19 +255,19 @@ Public Class Frm_RDCurve
             If (NumIndex = 0) Then
                 If (XNums(NumIndex).Value >= XNums(NumIndex + 1).Value) Then
                     For j = NumIndex To 4
-                        If (XNums(j).Value >= XNums(j + 1).Value) Then XNums(j + 1).Value = XNums(j).Value + 1
+                        If (XNums(j).Value >= XNums(j + 1).Value) Then XNums(j + 1).Value = Math.Min(XNums(j).Value + 1, XNums(j + 1).Maximum)
                     Next
                 End If
             End If
             ' Middle points push both ways: the next one up and the previous one down by one unit.
             If ((NumIndex > 0) And (NumIndex < XYNums - 1)) Then
                 For j = NumIndex To 4
-                    If (XNums(j).Value >= XNums(j + 1).Value) Then XNums(j + 1).Value = XNums(j).Value + 1
-                    If (XNums(j).Value <= XNums(j - 1).Value) Then XNums(j - 1).Value = XNums(j).Value - 1
+                    If (XNums(j).Value >= XNums(j + 1).Value) Then XNums(j + 1).Value = Math.Min(XNums(j).Value + 1, XNums(j + 1).Maximum)
+                    If (XNums(j).Value <= XNums(j - 1).Value) Then XNums(j - 1).Value = Math.Max(XNums(j).Value - 1, XNums(j - 1).Minimum)
                 Next
             End If
             If (NumIndex = XYNums - 1) Then
-                If (XNums(NumIndex).Value <= XNums(NumIndex - 1).Value) Then XNums(NumIndex - 1).Value = XNums(NumIndex).Value - 1
+                If (XNums(NumIndex).Value <= XNums(NumIndex - 1).Value) Then XNums(NumIndex - 1).Value = Math.Max(XNums(NumIndex).Value - 1, XNums(NumIndex - 1).Minimum)
             End If
             With AxTChart1.Series(0)              '有点的变化都需要将将和低轴数据画出来
                 ' Only the edited point is copied to the chart here. Neighbours moved above reach
