@@ -169,6 +169,7 @@ Public Class Frm_UserConfig
         frm.Tag = 0
         frm.ShowDialog()
         frm.Close()
+        frm.Dispose()
 
     End Sub
 
@@ -178,5 +179,6 @@ Public Class Frm_UserConfig
         frm.Tag = 0
         frm.ShowDialog()
         frm.Close()
+        frm.Dispose()
     End Sub
 End Class
