@@ -265,6 +265,10 @@ Module RWWords_ACC5100
         string_Conversion_A(Config_string.传感器7字符串, BigConfig_Sensor, 366)
         WriteZiKu(Config_string.传感器8字符串, True)
         string_Conversion_A(Config_string.传感器8字符串, BigConfig_Sensor, 420)
+        WriteZiKu(Config_string.传感器9字符串, True)
+        string_Conversion_A(Config_string.传感器9字符串, BigConfig_Sensor, 474)
+        WriteZiKu(Config_string.传感器10字符串, True)
+        string_Conversion_A(Config_string.传感器10字符串, BigConfig_Sensor, 528)
 
         WriteZiKu(Config_string.开关量输入口1显示字符串, True)
         string_Conversion_A(Config_string.开关量输入口1显示字符串, BigConfig_Input, 6)
@@ -670,6 +674,7 @@ Lab1:
                     COM.DiscardInBuffer()
                 Else
                     debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据", False)
+                    GoTo Lab1
                 End If
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu收到数据" & vbTab & ByteArray2HexString(RcvedBytes), False)
             End If
