@@ -521,8 +521,10 @@ Module WorkMain_ACC5100
 
                     If BigConfig_OtherString.ReadModValue() = False Then
                         WorkNum = 0
-                        ComCmd.RConfig = False
+                        ComCmd.WConfig = False
                         ProgressBar.Visible = False
+                        BtnCancel.Visible = False
+                        RestoreInitPassword()
                         MsgBox(Info(info_Text.读取数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                         Exit Sub
                     End If
@@ -533,8 +535,10 @@ Module WorkMain_ACC5100
 
                     If BigConfig_RDCurve.ReadModValue() = False Then
                         WorkNum = 0
-                        ComCmd.RConfig = False
+                        ComCmd.WConfig = False
                         ProgressBar.Visible = False
+                        BtnCancel.Visible = False
+                        RestoreInitPassword()
                         MsgBox(Info(info_Text.读取数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                         Exit Sub
                     End If
@@ -562,6 +566,7 @@ Module WorkMain_ACC5100
                     WorkNum = 0
                     ComCmd.WConfig = False
                     ProgressBar.Visible = False
+                    BtnCancel.Visible = False
                     RestoreInitPassword()
                     MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
