@@ -972,54 +972,53 @@ Public Class ACC7100 : Inherits Common
             LoadBigConfig(BigConfig_RDPressCurve, xmlDoc)
             LoadBigConfig(BigConfig_6000, xmlDoc)
             Try
-                ' All label reads share one Try. If the file lacks any of these elements,
-                ' SelectSingleNode returns Nothing and the exception stops the rest. Labels read
-                ' before the missing one take the file's values, and those after it keep what they
-                ' held. The error is swallowed and loading goes on with the picture.
-                Config_string.传感器6字符串 = xmlDoc.SelectSingleNode("//Sensor1Str").Attributes("Value").Value
-                Config_string.传感器7字符串 = xmlDoc.SelectSingleNode("//Sensor2Str").Attributes("Value").Value
-                Config_string.传感器8字符串 = xmlDoc.SelectSingleNode("//Sensor3Str").Attributes("Value").Value
-                Config_string.传感器9字符串 = xmlDoc.SelectSingleNode("//Sensor4Str").Attributes("Value").Value
-                Config_string.传感器10字符串 = xmlDoc.SelectSingleNode("//Sensor5Str").Attributes("Value").Value
-                Config_string.开关量输入口1显示字符串 = xmlDoc.SelectSingleNode("//Input1Str").Attributes("Value").Value
-                Config_string.开关量输入口2显示字符串 = xmlDoc.SelectSingleNode("//Input2Str").Attributes("Value").Value
-                Config_string.开关量输入口3显示字符串 = xmlDoc.SelectSingleNode("//Input3Str").Attributes("Value").Value
-                Config_string.开关量输入口4显示字符串 = xmlDoc.SelectSingleNode("//Input4Str").Attributes("Value").Value
-                Config_string.开关量输入口5显示字符串 = xmlDoc.SelectSingleNode("//Input5Str").Attributes("Value").Value
-                Config_string.开关量输入口6显示字符串 = xmlDoc.SelectSingleNode("//Input6Str").Attributes("Value").Value
-                Config_string.维护8标签 = xmlDoc.SelectSingleNode("//Maintain8Str").Attributes("Value").Value
-                Config_string.维护9标签 = xmlDoc.SelectSingleNode("//Maintain9Str").Attributes("Value").Value
-                Config_string.维护10标签 = xmlDoc.SelectSingleNode("//Maintain10Str").Attributes("Value").Value
-                Config_string.AIN8传感器1字符串 = xmlDoc.SelectSingleNode("//AIN8Sensor1Str").Attributes("Value").Value
-                Config_string.AIN8传感器2字符串 = xmlDoc.SelectSingleNode("//AIN8Sensor2Str").Attributes("Value").Value
-                Config_string.AIN8传感器3字符串 = xmlDoc.SelectSingleNode("//AIN8Sensor3Str").Attributes("Value").Value
-                Config_string.AIN8传感器4字符串 = xmlDoc.SelectSingleNode("//AIN8Sensor4Str").Attributes("Value").Value
-                Config_string.AIN8传感器5字符串 = xmlDoc.SelectSingleNode("//AIN8Sensor5Str").Attributes("Value").Value
-                Config_string.AIN8传感器6字符串 = xmlDoc.SelectSingleNode("//AIN8Sensor6Str").Attributes("Value").Value
-                Config_string.AIN8传感器7字符串 = xmlDoc.SelectSingleNode("//AIN8Sensor7Str").Attributes("Value").Value
-                Config_string.AIN8传感器8字符串 = xmlDoc.SelectSingleNode("//AIN8Sensor8Str").Attributes("Value").Value
-                Config_string.传感器6字符串ZDY = xmlDoc.SelectSingleNode("//Sensor1StrZDY").Attributes("Value").Value
-                Config_string.传感器7字符串ZDY = xmlDoc.SelectSingleNode("//Sensor2StrZDY").Attributes("Value").Value
-                Config_string.传感器8字符串ZDY = xmlDoc.SelectSingleNode("//Sensor3StrZDY").Attributes("Value").Value
-                Config_string.传感器9字符串ZDY = xmlDoc.SelectSingleNode("//Sensor4StrZDY").Attributes("Value").Value
-                Config_string.传感器10字符串ZDY = xmlDoc.SelectSingleNode("//Sensor5StrZDY").Attributes("Value").Value
-                Config_string.开关量输入口1显示字符串ZDY = xmlDoc.SelectSingleNode("//Input1StrZDY").Attributes("Value").Value
-                Config_string.开关量输入口2显示字符串ZDY = xmlDoc.SelectSingleNode("//Input2StrZDY").Attributes("Value").Value
-                Config_string.开关量输入口3显示字符串ZDY = xmlDoc.SelectSingleNode("//Input3StrZDY").Attributes("Value").Value
-                Config_string.开关量输入口4显示字符串ZDY = xmlDoc.SelectSingleNode("//Input4StrZDY").Attributes("Value").Value
-                Config_string.开关量输入口5显示字符串ZDY = xmlDoc.SelectSingleNode("//Input5StrZDY").Attributes("Value").Value
-                Config_string.开关量输入口6显示字符串ZDY = xmlDoc.SelectSingleNode("//Input6StrZDY").Attributes("Value").Value
-                Config_string.维护8标签ZDY = xmlDoc.SelectSingleNode("//Maintain8StrZDY").Attributes("Value").Value
-                Config_string.维护9标签ZDY = xmlDoc.SelectSingleNode("//Maintain9StrZDY").Attributes("Value").Value
-                Config_string.维护10标签ZDY = xmlDoc.SelectSingleNode("//Maintain10StrZDY").Attributes("Value").Value
-                Config_string.AIN8传感器1字符串ZDY = xmlDoc.SelectSingleNode("//AIN8Sensor1StrZDY").Attributes("Value").Value
-                Config_string.AIN8传感器2字符串ZDY = xmlDoc.SelectSingleNode("//AIN8Sensor2StrZDY").Attributes("Value").Value
-                Config_string.AIN8传感器3字符串ZDY = xmlDoc.SelectSingleNode("//AIN8Sensor3StrZDY").Attributes("Value").Value
-                Config_string.AIN8传感器4字符串ZDY = xmlDoc.SelectSingleNode("//AIN8Sensor4StrZDY").Attributes("Value").Value
-                Config_string.AIN8传感器5字符串ZDY = xmlDoc.SelectSingleNode("//AIN8Sensor5StrZDY").Attributes("Value").Value
-                Config_string.AIN8传感器6字符串ZDY = xmlDoc.SelectSingleNode("//AIN8Sensor6StrZDY").Attributes("Value").Value
-                Config_string.AIN8传感器7字符串ZDY = xmlDoc.SelectSingleNode("//AIN8Sensor7StrZDY").Attributes("Value").Value
-                Config_string.AIN8传感器8字符串ZDY = xmlDoc.SelectSingleNode("//AIN8Sensor8StrZDY").Attributes("Value").Value
+                ' Each label is read on its own. A label whose element or Value attribute is
+                ' missing from the file is set to an empty string, so no label keeps the previous
+                ' file's value. Loading then goes on with the picture.
+                Config_string.传感器6字符串 = ReadLabel(xmlDoc, "//Sensor1Str")
+                Config_string.传感器7字符串 = ReadLabel(xmlDoc, "//Sensor2Str")
+                Config_string.传感器8字符串 = ReadLabel(xmlDoc, "//Sensor3Str")
+                Config_string.传感器9字符串 = ReadLabel(xmlDoc, "//Sensor4Str")
+                Config_string.传感器10字符串 = ReadLabel(xmlDoc, "//Sensor5Str")
+                Config_string.开关量输入口1显示字符串 = ReadLabel(xmlDoc, "//Input1Str")
+                Config_string.开关量输入口2显示字符串 = ReadLabel(xmlDoc, "//Input2Str")
+                Config_string.开关量输入口3显示字符串 = ReadLabel(xmlDoc, "//Input3Str")
+                Config_string.开关量输入口4显示字符串 = ReadLabel(xmlDoc, "//Input4Str")
+                Config_string.开关量输入口5显示字符串 = ReadLabel(xmlDoc, "//Input5Str")
+                Config_string.开关量输入口6显示字符串 = ReadLabel(xmlDoc, "//Input6Str")
+                Config_string.维护8标签 = ReadLabel(xmlDoc, "//Maintain8Str")
+                Config_string.维护9标签 = ReadLabel(xmlDoc, "//Maintain9Str")
+                Config_string.维护10标签 = ReadLabel(xmlDoc, "//Maintain10Str")
+                Config_string.AIN8传感器1字符串 = ReadLabel(xmlDoc, "//AIN8Sensor1Str")
+                Config_string.AIN8传感器2字符串 = ReadLabel(xmlDoc, "//AIN8Sensor2Str")
+                Config_string.AIN8传感器3字符串 = ReadLabel(xmlDoc, "//AIN8Sensor3Str")
+                Config_string.AIN8传感器4字符串 = ReadLabel(xmlDoc, "//AIN8Sensor4Str")
+                Config_string.AIN8传感器5字符串 = ReadLabel(xmlDoc, "//AIN8Sensor5Str")
+                Config_string.AIN8传感器6字符串 = ReadLabel(xmlDoc, "//AIN8Sensor6Str")
+                Config_string.AIN8传感器7字符串 = ReadLabel(xmlDoc, "//AIN8Sensor7Str")
+                Config_string.AIN8传感器8字符串 = ReadLabel(xmlDoc, "//AIN8Sensor8Str")
+                Config_string.传感器6字符串ZDY = ReadLabel(xmlDoc, "//Sensor1StrZDY")
+                Config_string.传感器7字符串ZDY = ReadLabel(xmlDoc, "//Sensor2StrZDY")
+                Config_string.传感器8字符串ZDY = ReadLabel(xmlDoc, "//Sensor3StrZDY")
+                Config_string.传感器9字符串ZDY = ReadLabel(xmlDoc, "//Sensor4StrZDY")
+                Config_string.传感器10字符串ZDY = ReadLabel(xmlDoc, "//Sensor5StrZDY")
+                Config_string.开关量输入口1显示字符串ZDY = ReadLabel(xmlDoc, "//Input1StrZDY")
+                Config_string.开关量输入口2显示字符串ZDY = ReadLabel(xmlDoc, "//Input2StrZDY")
+                Config_string.开关量输入口3显示字符串ZDY = ReadLabel(xmlDoc, "//Input3StrZDY")
+                Config_string.开关量输入口4显示字符串ZDY = ReadLabel(xmlDoc, "//Input4StrZDY")
+                Config_string.开关量输入口5显示字符串ZDY = ReadLabel(xmlDoc, "//Input5StrZDY")
+                Config_string.开关量输入口6显示字符串ZDY = ReadLabel(xmlDoc, "//Input6StrZDY")
+                Config_string.维护8标签ZDY = ReadLabel(xmlDoc, "//Maintain8StrZDY")
+                Config_string.维护9标签ZDY = ReadLabel(xmlDoc, "//Maintain9StrZDY")
+                Config_string.维护10标签ZDY = ReadLabel(xmlDoc, "//Maintain10StrZDY")
+                Config_string.AIN8传感器1字符串ZDY = ReadLabel(xmlDoc, "//AIN8Sensor1StrZDY")
+                Config_string.AIN8传感器2字符串ZDY = ReadLabel(xmlDoc, "//AIN8Sensor2StrZDY")
+                Config_string.AIN8传感器3字符串ZDY = ReadLabel(xmlDoc, "//AIN8Sensor3StrZDY")
+                Config_string.AIN8传感器4字符串ZDY = ReadLabel(xmlDoc, "//AIN8Sensor4StrZDY")
+                Config_string.AIN8传感器5字符串ZDY = ReadLabel(xmlDoc, "//AIN8Sensor5StrZDY")
+                Config_string.AIN8传感器6字符串ZDY = ReadLabel(xmlDoc, "//AIN8Sensor6StrZDY")
+                Config_string.AIN8传感器7字符串ZDY = ReadLabel(xmlDoc, "//AIN8Sensor7StrZDY")
+                Config_string.AIN8传感器8字符串ZDY = ReadLabel(xmlDoc, "//AIN8Sensor8StrZDY")
             Catch ex As Exception
             End Try
             isLoadPicture = False

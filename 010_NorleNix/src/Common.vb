@@ -335,6 +335,12 @@ Partial Public Class Common
         End If
         Return str
     End Function
+    ''' <summary>The Value of a saved file's label element, or an empty string where the element or its Value is missing.</summary>
+    Protected Shared Function ReadLabel(ByVal xmlDoc As XmlDocument, ByVal path As String) As String
+        Dim node As XmlNode = xmlDoc.SelectSingleNode(path)
+        If node Is Nothing OrElse node.Attributes Is Nothing OrElse node.Attributes("Value") Is Nothing Then Return ""
+        Return node.Attributes("Value").Value
+    End Function
     ''' <summary>
     ''' The names match the ContrType constants. Any unknown code falls back to ACC4100.
     ''' </summary>
