@@ -92,13 +92,14 @@ Public Class Frm_Calibrate_DateTime
     Private Sub PCTime_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PCTime_Command.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         ReDim JZDataBuf(6)
-        JZDataBuf(0) = Val(Now.Year.ToString.Substring(2))
-        JZDataBuf(1) = Now.Month
-        JZDataBuf(2) = Now.Day
-        JZDataBuf(3) = CInt(Now.DayOfWeek)
-        JZDataBuf(4) = Now.Hour
-        JZDataBuf(5) = Now.Minute
-        JZDataBuf(6) = Now.Second
+        Dim pcNow As Date = Now
+        JZDataBuf(0) = Val(pcNow.Year.ToString.Substring(2))
+        JZDataBuf(1) = pcNow.Month
+        JZDataBuf(2) = pcNow.Day
+        JZDataBuf(3) = CInt(pcNow.DayOfWeek)
+        JZDataBuf(4) = pcNow.Hour
+        JZDataBuf(5) = pcNow.Minute
+        JZDataBuf(6) = pcNow.Second
         ComCmd.WriteJZData = JianKongAddr + 73
     End Sub
     Private Sub RuntimeSet_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RuntimeSet_Command.Click
