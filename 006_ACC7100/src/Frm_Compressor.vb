@@ -326,7 +326,7 @@ Partial Public Class Frm_Compressor
             Me.EditConfig_28.CName = "延时"
             Me.CheckBox12.Text = "目标压力补偿使能"
             Me.EditConfig_29.CName = "补偿系数"
-            DirectCast(Me.EditConfig_30, UserControl).Text = "自动停机压力"
+            Me.EditConfig_30.CName = "自动停机压力"
             Me.Label1.Text = "压力传感器关联"
             Me.GroupBox13.Text = "排气压力差设置"
             Me.EditConfig_31.CName = "设置值"
@@ -394,7 +394,7 @@ Partial Public Class Frm_Compressor
             Me.EditConfig_28.CName = "延時"
             Me.CheckBox12.Text = "目標壓力補償使能"
             Me.EditConfig_29.CName = "補償係數"
-            DirectCast(Me.EditConfig_30, UserControl).Text = "自動停機壓力"
+            Me.EditConfig_30.CName = "自動停機壓力"
             Me.Label1.Text = "壓力傳感器關聯"
             Me.GroupBox13.Text = "排氣壓力差設置"
             Me.EditConfig_31.CName = "設置值"
@@ -548,6 +548,7 @@ Partial Public Class Frm_Compressor
         form.Tag = 0
         form.ShowDialog()
         form.Close()
+        form.Dispose()
     End Sub
 
     Private Sub CheckBox14_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox14.CheckedChanged
@@ -563,6 +564,7 @@ Partial Public Class Frm_Compressor
         form.Tag = 0
         form.ShowDialog()
         form.Close()
+        form.Dispose()
     End Sub
 
     Private Sub CheckBox15_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox15.CheckedChanged
