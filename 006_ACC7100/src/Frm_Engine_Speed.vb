@@ -27,8 +27,8 @@ Public Class Frm_Engine_Speed
         ' The items must be added before ReadValue sets SelectedIndex. The item order is the
         ' number stored in ConfigList(6).
         Common_ACC7100.AddComboItem(ComboBox1, ParaSet_ACC7100.ActionType_C, ParaSet_ACC7100.ActionType_TW, ParaSet_ACC7100.ActionType_E)
-        ' Rated speed is read only here, so the r/min part of every label uses the rated speed as
-        ' it stood when the form loaded.
+        ' Rated speed is read here and again in ReadValue, so the r/min part of every label uses
+        ' the rated speed as it stood when the fields were last loaded.
         RateSpeed = Define_ACC7100.BigConfig_Engine.ConfigList(4).IndataValue
         Call Linguister()
         Call ReadValue()
@@ -39,6 +39,7 @@ Public Class Frm_Engine_Speed
     ''' </summary>
     Private Sub ReadValue()
         Try
+            RateSpeed = Define_ACC7100.BigConfig_Engine.ConfigList(4).IndataValue
             ' Only the value 1 counts as enabled; any other stored value shows unchecked.
             CheckBox1.Checked = IIf(Define_ACC7100.BigConfig_Engine.ConfigList(7).IndataValue = 1, True, False)
             EditConfig_1.CValue = Define_ACC7100.BigConfig_Engine.ConfigList(8).IndataValue
@@ -53,6 +54,10 @@ Public Class Frm_Engine_Speed
 
             EditConfig_3.CValue = Define_ACC7100.BigConfig_Engine.ConfigList(47).IndataValue
             EditConfig_4.CValue = Define_ACC7100.BigConfig_Engine.ConfigList(48).IndataValue
+
+            EditConfig_1_myTrackBar1_ValueChange(EditConfig_1, EventArgs.Empty)
+            EditConfig_1_myTrackBar1_ValueChange(EditConfig_5, EventArgs.Empty)
+            EditConfig_1_myTrackBar1_ValueChange(EditConfig_6, EventArgs.Empty)
 
         Catch ex As Exception
             MsgBox(ex.Message & vbCr & "Error:" & Me.Name & ".ReadValue", MsgBoxStyle.Critical)
