@@ -48,6 +48,7 @@ Public Class Frm_Event
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim saveaddr As String
         Dim notr As Integer = 0
+        Dim notes As Integer = 0
         Try
             ' An empty grid, or a blank first cell, counts as nothing to save.
             If DataGridView1.RowCount = 0 OrElse Trim(DataGridView1.Rows(0).Cells(0).Value) = "" Then
@@ -67,7 +68,6 @@ Public Class Frm_Event
             If Save_box.ShowDialog = Windows.Forms.DialogResult.Cancel Then Return
             saveaddr = Save_box.FileName
             '------------------------------------------------
-            Dim notes As Integer
             notes = FreeFile()
             ' Output mode replaces any existing file with the same name.
             FileOpen(notes, saveaddr, OpenMode.Output)
@@ -116,10 +116,12 @@ Public Class Frm_Event
                 Print(notes, vbCrLf)
             Next
             FileClose(notes)
+            notes = 0
             '----------------------------------------------
 
             MsgBox(Common_ACC7100.Info(ParaSet_ACC7100.info_Text.保存历史记录成功), MsgBoxStyle.Information, Common_ACC7100.Info(ParaSet_ACC7100.info_Text.提示))
         Catch ex As Exception
+            If notes <> 0 Then FileClose(notes)
             MsgBox(ex.ToString, MsgBoxStyle.Information, ModName)
         End Try
     End Sub
