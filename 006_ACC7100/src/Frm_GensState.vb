@@ -105,6 +105,7 @@ Partial Public Class Frm_GensState
                         End If
                     Next
                 Else
+                    GroupBox3.Visible = True
                     GroupBox3.Enabled = True
 
                     If RealTimeData(31) = &H7FFF Then      '机油压力
