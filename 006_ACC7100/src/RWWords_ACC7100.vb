@@ -622,7 +622,7 @@ Module RWWords_ACC7100
                                 ZK.MenuString = ZK.MenuString & Hex(InStr(ZK.OtherStrAsc, s) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrAsc) - 1)
                             Else
                                 If InStr(ZK.LabelStrWord, s) > 0 Then
-                                    ZK.MenuString = ZK.MenuString & Hex(InStr(ZK.LabelStrWord, s) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrAsc) + Len(ZK.LabelStrWord) - 1)
+                                    ZK.MenuString = ZK.MenuString & Hex(InStr(ZK.LabelStrWord, s) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrWord) - 1)
                                 Else
                                     If InStr(Russian_Str, s) > 0 Then '计算超过32的BUG
                                         ZK.MenuString = ZK.MenuString & Hex(InStr(Russian_Str, s) + 160 - 1)
@@ -1012,8 +1012,8 @@ LabItem20_0:
             Common_ACC7100.Tmr_Rxd.Interval = 1000
             Common_ACC7100.Tmr_Rxd.Enabled = True
             Do Until Tmr_Rxd_Flag
-                ' Serial replies are expected to be exactly 10 bytes. A missing reply is only
-                ' logged, and the transfer carries on.
+                ' Serial replies are expected to be exactly 10 bytes. A missing reply is
+                ' logged, and the transfer fails.
                 If COM.BytesToRead() = DatabufferTX.Length Then Exit Do
                 Application.DoEvents()
             Loop
@@ -1024,6 +1024,7 @@ LabItem20_0:
             Else
 
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据", False)
+                GoTo L8
             End If
         End If
 
