@@ -107,8 +107,7 @@ Module WorkMain_ACC7100
                     ZK_Info.Restore_BZZK = False
                     If Not ReadWriteData(0, 6, 20001, 0, 0, -1, 100) Then
                         MsgBox(Info(info_Text.恢复失败), MsgBoxStyle.Information, Info(info_Text.提示))
-                    End If
-                    If ClrFlashZK_New() Then
+                    ElseIf ClrFlashZK_New() Then
                         MsgBox(Info(info_Text.恢复成功), MsgBoxStyle.Information, Info(info_Text.提示))
                     Else
                         MsgBox(Info(info_Text.恢复失败), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -842,6 +841,7 @@ Module WorkMain_ACC7100
                     WorkNum = 0
                     ComCmd.WConfig = False
                     ProgressBar.Visible = False
+                    BtnCancel.Visible = False
                     RestoreInitPassword()
                     MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     Exit Sub
@@ -1346,6 +1346,10 @@ Module WorkMain_ACC7100
                 ' ReadConVer must run first.
                 If PD_ZK_NewMethod() = True Then
                     If ReadUnicode() = False Then
+                        If WorkNum <> 0 Then
+                            ComCmd.ReadUcode = False
+                            Exit Sub
+                        End If
                         WorkNum = 0
                         Exit Sub
                     End If
@@ -1392,6 +1396,7 @@ Module WorkMain_ACC7100
 
                     If (InData(0) > 1000) Then
                         ZK.WStrWordUcodeFlag = True
+                        ComCmd.ReadUcode = False
                         Exit Sub
                     End If
 
@@ -1434,7 +1439,8 @@ Module WorkMain_ACC7100
                         ZK.LabelStrWord = ZK.LabelStrWord + ChrW(CInt("&h" & btmp))
                     Next
                 End If
-                ' ReadUcode is cleared only here; every exit above keeps it set.
+                ' ReadUcode is cleared here; the exits above keep it set, except where the counts
+                ' are invalid.
                 ComCmd.ReadUcode = False
                 ' This read refreshes InData only; RealTimeData is not updated from it.
                 If Not ReadWriteData(ModAddr, 3, JianKongAddr, 127, 0, -1, 100) Then
