@@ -311,7 +311,7 @@ Module RWWords_ACC7100
                 ElseIf InStr(ZK.OtherStrAsc, str1) > 0 Then
                     ZK.MenuString &= Hex(InStr(ZK.OtherStrAsc, str1) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrAsc) - 1)
                 ElseIf InStr(ZK.LabelStrWord, str1) > 0 Then
-                    ZK.MenuString &= Hex(InStr(ZK.LabelStrWord, str1) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrAsc) + Len(ZK.LabelStrWord) - 1)
+                    ZK.MenuString &= Hex(InStr(ZK.LabelStrWord, str1) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrWord) - 1)
                 Else
                     ZK.MenuString &= Hex(Asc(str1))
                 End If
@@ -465,7 +465,7 @@ Module RWWords_ACC7100
             End If
 
             bRet = False
-            If Common.Com_Err Then Exit Function
+            If Common.Com_Err Then GoTo SendEnd
             If FunNum = &H9 Then
                 ReDim SendByte(9)
                 SendByte(0) = Addr
@@ -566,6 +566,7 @@ Module RWWords_ACC7100
                     Common.COM.DiscardInBuffer()
                 Else
                     debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据")
+                    GoTo SendEnd
                 End If
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu收到数据" & vbTab & ByteArray2HexString(SendByte))
             End If
