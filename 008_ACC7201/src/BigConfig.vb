@@ -154,7 +154,10 @@ Public Class BigConfig
 						End If
 					End If
 				Else
-					If CancelFlag Then Return False
+					If CancelFlag Then
+						CancelFlag = False
+						Return False
+					End If
 				End If
 
 			End If
