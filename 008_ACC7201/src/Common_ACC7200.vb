@@ -401,7 +401,7 @@ L1:
                     Application.DoEvents()
                 Next
 
-                If FunNum = &HA Or (SendData(SendData.Length - 2) = CRCL And SendData(SendData.Length - 1) = CRCH) Then
+                If SendData(SendData.Length - 2) = CRCL And SendData(SendData.Length - 1) = CRCH Then
                     BreakReg = True
                 End If
 
@@ -762,6 +762,8 @@ L1:
             Com.DropDownWidth = maxwidth
         Catch ex As Exception
             Com.DropDownWidth = maxwidth
+        Finally
+            g.Dispose()
         End Try
     End Sub
 
