@@ -100,7 +100,7 @@ Friend Module FontUtil
         Dim currentAddress As UInt32 = 0
         Dim addressDic As UInt32 = 0
         Dim lenght As Integer = 0
-        If fontsList Is Nothing Then
+        If fontsList Is Nothing OrElse fontsList.Count = 0 Then
             Return New Byte(0) {}
         End If
         Dim dicList As New List(Of Byte)
