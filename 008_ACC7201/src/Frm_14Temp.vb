@@ -25,7 +25,7 @@ Public Class Frm_14Temp
     Private Sub Frm_Sensor_Fuel_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' The items must be in the list before ReadValue sets SelectedIndex. An index outside the
-        ' list throws, and the Try then skips every later entry.
+        ' list is not applied, and the later entries are still read.
         AddComboItem(ComboBox1, CorrelateSensorSet_C, CorrelateSensorSet_TW, CorrelateSensorSet_E)
         Linguister()
         ReadValue()
@@ -33,7 +33,9 @@ Public Class Frm_14Temp
 
     Private Sub ReadValue()
         Try
-            ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(475).IndataValue
+            If BigConfig_Sensor.ConfigList(475).IndataValue >= -1 AndAlso BigConfig_Sensor.ConfigList(475).IndataValue < ComboBox1.Items.Count Then
+                ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(475).IndataValue
+            End If
             ' Any stored value other than 1 unchecks the box. The change event then enables or
             ' disables the matching panel.
             CheckBox5.Checked = IIf(BigConfig_Sensor.ConfigList(463).IndataValue = 1, True, False)
