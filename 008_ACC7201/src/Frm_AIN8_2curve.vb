@@ -212,7 +212,7 @@ Public Class Frm_AIN8_2curve
                     .PointValue(CurrentPoint) = AxTChart1.Axis.Left.Maximum
                 ElseIf (.YScreenToValue(e.y) < AxTChart1.Axis.Left.Minimum And .YScreenToValue(e.y) > 0) Then
                     .PointValue(CurrentPoint) = AxTChart1.Axis.Left.Minimum
-                ElseIf .YScreenToValue(e.y) < 0 And Curve_Type = 1 And frmTagStr = 0 Then
+                ElseIf .YScreenToValue(e.y) < 0 And Curve_Type <> 0 Then
                     .PointValue(CurrentPoint) = 0
                 ElseIf .YScreenToValue(e.y) < -50 And Curve_Type = 0 And frmTagStr = 0 Then
                     .PointValue(CurrentPoint) = -50
@@ -235,9 +235,9 @@ Public Class Frm_AIN8_2curve
                 End If
                 ' A dragged point cannot pass its neighbours. Its X is pinned to the previous or
                 ' next point's X, the same order rule the X ValueChanged handler keeps.
-                If CurrentPoint > 0 And .ValueLists.Items(0).Value(CurrentPoint - 1) > Format(.XScreenToValue(e.x), "0") Then
+                If CurrentPoint > 0 AndAlso .ValueLists.Items(0).Value(CurrentPoint - 1) > Format(.XScreenToValue(e.x), "0") Then
                     .ValueLists.Items(0).Value(CurrentPoint) = .ValueLists.Items(0).Value(CurrentPoint - 1)
-                ElseIf CurrentPoint < XYNums - 1 And .ValueLists.Items(0).Value(CurrentPoint + 1) < Format(.XScreenToValue(e.x), "0") Then
+                ElseIf CurrentPoint < XYNums - 1 AndAlso .ValueLists.Items(0).Value(CurrentPoint + 1) < Format(.XScreenToValue(e.x), "0") Then
                     .ValueLists.Items(0).Value(CurrentPoint) = .ValueLists.Items(0).Value(CurrentPoint + 1)
                 End If
                 AxTChart1.Repaint()
@@ -620,8 +620,8 @@ Public Class Frm_AIN8_2curve
             Button3.Visible = False
             If Not blnOilNi100 Then
                 For k = 0 To 7
-                    DisCurve.Points(k).X = Val(Mid(Edit_FuelIn_Curve(0, pcom), k * 5 + 1, 5))
-                    DisCurve.Points(k).Y = Val(Mid(Edit_FuelIn_Curve(1, pcom), k * 5 + 1, 5))
+                    DisCurve.Points(k).X = Val(Mid(Edit_FlowGeneral_Curve(0, pcom), k * 5 + 1, 5))
+                    DisCurve.Points(k).Y = Val(Mid(Edit_FlowGeneral_Curve(1, pcom), k * 5 + 1, 5))
                 Next
             Else
                 If frmTagStr = "0" Then
@@ -1277,7 +1277,7 @@ Public Class Frm_AIN8_2curve
         Dim k As Byte = I
         AxTChart1.Series(0).PointValue(I) = YNums(I).Value
 
-        Dim maxVal, minVal As Integer
+        Dim maxVal, minVal As Double
         For k = 0 To XYNums - 1
             If minVal > YNums(k).Value Then minVal = YNums(k).Value
             If maxVal < YNums(k).Value Then maxVal = YNums(k).Value
