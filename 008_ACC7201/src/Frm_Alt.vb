@@ -49,12 +49,13 @@ Public Class Frm_Alt
 
     '从控制器更新界面上数据
     Private Sub ReadValue()
-        ' Panel2 is enabled first. Setting the hidden CheckBox1 below can then disable it again
-        ' through CheckedChanged when entry 0 of the set is not 1.
+        ' Panel2 follows entry 0 of the set. It is set again right after the hidden CheckBox1,
+        ' because a box that keeps its value raises no CheckedChanged.
         Panel2.Enabled = True
         ' The Optional list holds 8 entries per set and the Exp list holds 13 per set starting at
         ' 79. For example, index 2 reads Optional 16..23 and Exp 105..117.
         Me.CheckBox1.Checked = IIf(Define_ACC7200.BigConfig_Optional.ConfigList(0 + index * 8).IndataValue = 1, True, False)
+        Panel2.Enabled = Me.CheckBox1.Checked
         ' The stored value must be -1 or a valid item index, or setting SelectedIndex throws.
         Me.ComboBox1.SelectedIndex = Define_ACC7200.BigConfig_Optional.ConfigList(5 + index * 8).IndataValue
         ' Converting to UInt16 throws if the stored value lies outside 0..65535.
@@ -227,7 +228,7 @@ Public Class Frm_Alt
         Dim fr As New Frm_PressCurve
         fr.Tag = index + 1
         fr.ShowDialog()
-        fr.Close()
+        fr.Dispose()
     End Sub
 
     ''' <summary>
