@@ -4,10 +4,10 @@ Imports NorleNix
 Public Class Frm_Cloud
     ''' <summary>
     ''' These hold the last in-range coordinates, used to restore the text box when an out-of-range
-    ''' value is typed. Being Long, they keep only whole degrees.
+    ''' value is typed. Being Double, they keep the fractional part.
     ''' </summary>
-    Dim longitude As Long = 0
-    Dim latitude As Long = 0
+    Dim longitude As Double = 0
+    Dim latitude As Double = 0
 
     Const charSet As String = _
         "0123456789ABCDEFGHIJKLMNOPQRSTUVWXYZabcedfghijklmnopqrstuvwxyz"
@@ -211,7 +211,7 @@ Public Class Frm_Cloud
     ''' </summary>
     Private Sub TextBox5_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox5.KeyPress, TextBox6.KeyPress
         ' filter input
-        If latitudeCharSet.IndexOf(e.KeyChar) = -1 _
+        If (latitudeCharSet.IndexOf(e.KeyChar) = -1 And e.KeyChar <> vbBack) _
             Or e.KeyChar = Chr(37) _
             Or e.KeyChar = Chr(39) Then
             e.Handled = True
