@@ -392,5 +392,6 @@ Public Class Frm_Compressor
         frm.Tag = 0
         frm.ShowDialog()
         frm.Close()
+        frm.Dispose()
     End Sub
 End Class
