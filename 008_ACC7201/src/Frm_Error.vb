@@ -128,6 +128,7 @@ Public Class Frm_Error
 
 
         Catch ex As Exception
+            If FileNumber <> 0 Then FileClose(FileNumber)
             MsgBox(ex.ToString(), MsgBoxStyle.Information, NorleNix.Common.ModName)
         End Try
 
