@@ -122,6 +122,7 @@ Public Class Frm_Event
             MsgBox(Info(ParaSet_ACC7200.info_Text.保存历史记录成功), MsgBoxStyle.Information, Info(ParaSet_ACC7200.info_Text.提示))
 
         Catch ex As Exception
+            If nFileNum <> 0 Then FileClose(nFileNum)
             MsgBox(ex.ToString, MsgBoxStyle.Information, ModName)
         End Try
 
@@ -151,6 +152,7 @@ Public Class Frm_Event
             TextBox1.Text = ""
             Btn_print.Enabled = False
         Else
+            Btn_print.Enabled = True
             ' A zero model value means the model is not yet known, so a "checking" text is shown
             ' instead of ModName.
             If RealTimeData(65) > 0 Then
@@ -329,6 +331,7 @@ Public Class Frm_Event
         Dim frm As New Frm_Printer
         frm.ShowDialog()
         frm.Close()
+        frm.Dispose()
 
     End Sub
 
@@ -349,6 +352,7 @@ Public Class Frm_Event
         qrEncoder.QRCodeForegroundColor = Color.Black
         ' The bitmap is kept in a field because the PrintPage handler draws it after Print()
         ' starts.
+        If image IsNot Nothing Then image.Dispose()
         image = qrEncoder.Encode(TextBox1.Text)
 
         Print_BarCode.PrinterSettings.DefaultPageSettings.PrinterSettings.PrinterName = PrinterPara.打印机名称
