@@ -45,7 +45,7 @@ Public Class Frm_GSM
         ' Captions are set before values are loaded.
         Linguister()
         init()
-        ' IME input is turned off for the digit-only boxes.
+        ' IME input is turned off for the phone number and APN boxes.
         TextBox1.ImeMode = ImeMode.Disable
         TextBox2.ImeMode = ImeMode.Disable
         TextBox3.ImeMode = ImeMode.Disable
@@ -164,7 +164,7 @@ Public Class Frm_GSM
         CharToAscii(BigConfig_GSM.ConfigList, 20, 35, Trim(TextBox4.Text), 32)
         CharToAscii(BigConfig_GSM.ConfigList, 20, 46, Trim(TextBox5.Text), 32)
         '站点信息
-        If Trim(TextBox6.Text) = info_Text_C(49) Or Trim(TextBox6.Text) = info_Text_TW(49) Or Trim(TextBox6.Text) = info_Text_E(49) Then
+        If Trim(TextBox6.Text) = info_Text_C(info_Text.输入站点信息) Or Trim(TextBox6.Text) = info_Text_TW(info_Text.输入站点信息) Or Trim(TextBox6.Text) = info_Text_E(info_Text.输入站点信息) Then
             ' The prompt text in any of the three languages is stored as an empty description, not
             ' as literal text.
             Config_string.GSM站点信息 = ""
@@ -181,11 +181,11 @@ Public Class Frm_GSM
         Dim value_gps As UInt32
         ' Must mirror ReadValue: scale by 1000000, then put the high word in 130 and the low word
         ' in 129.
-        value_gps = SharedFun.CUint32(CInt(Val(TextBox9.Text) * 1000000))
+        value_gps = SharedFun.CUint32(CInt(Val(TextBox9.Text.Replace(",", ".")) * 1000000))
         BigConfig_GSM.ConfigList(130).IndataValue = CUShort(value_gps >> 16)
         BigConfig_GSM.ConfigList(129).IndataValue = CUShort(value_gps And &HFFFFUL)
         '纬度
-        value_gps = SharedFun.CUint32(CInt(Val(TextBox7.Text) * 1000000))
+        value_gps = SharedFun.CUint32(CInt(Val(TextBox7.Text.Replace(",", ".")) * 1000000))
         BigConfig_GSM.ConfigList(132).IndataValue = CUShort(value_gps >> 16)
         BigConfig_GSM.ConfigList(131).IndataValue = CUShort(value_gps And &HFFFFUL)
         '海拔
@@ -218,9 +218,9 @@ Public Class Frm_GSM
   
     Private Sub Textbox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress, TextBox2.KeyPress, TextBox3.KeyPress, TextBox4.KeyPress, TextBox5.KeyPress, TextBox8.KeyPress
         Dim tempTextBox As System.Windows.Forms.TextBox = CType(sender, System.Windows.Forms.TextBox)
-        ' Only digits and backspace get through. TextBox8 shares this handler, so it also accepts
-        ' digits only.
-        If (charSet.IndexOf(e.KeyChar) = -1 And e.KeyChar <> vbBack) Or e.KeyChar = "%" Or e.KeyChar = "'" Then
+        ' Only digits and backspace get through the phone boxes. TextBox8 shares this handler and
+        ' accepts other characters too, except the two below.
+        If (tempTextBox IsNot TextBox8 And charSet.IndexOf(e.KeyChar) = -1 And e.KeyChar <> vbBack) Or e.KeyChar = "%" Or e.KeyChar = "'" Then
             e.Handled = True
         End If
     End Sub
@@ -236,7 +236,7 @@ Public Class Frm_GSM
     ''' Clicking on the prompt clears it so typing starts from empty.
     ''' </summary>
     Private Sub TextBox6_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox6.MouseClick
-        If TextBox6.Text = info_Text_C(48) Or TextBox6.Text = info_Text_E(48) Or TextBox6.Text = info_Text_TW(48) Then
+        If TextBox6.Text = info_Text_C(info_Text.输入站点信息) Or TextBox6.Text = info_Text_E(info_Text.输入站点信息) Or TextBox6.Text = info_Text_TW(info_Text.输入站点信息) Then
             TextBox6.Text = ""
             TextBox6.ForeColor = Color.Black
         End If
