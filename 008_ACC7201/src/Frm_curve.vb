@@ -210,17 +210,16 @@ Public Class Frm_curve
     Private Sub AxTChart1_OnMouseMove(ByVal sender As Object, ByVal e As AxTeeChart.ITChartEvents_OnMouseMoveEvent) Handles AxTChart1.OnMouseMove
         Dim xSeries As TeeChart.ISeries = AxTChart1.Series(0)
         If CurrentPoint > -1 Then
-            ' Y is clamped to the visible axis. A negative value is floored at 0 for Curve_Type 1
-            ' and at -50 for Curve_Type 0, only when the Tag is "0"; any other Tag floors at
-            ' -32768.
+            ' Y is clamped to the visible axis. A negative value is floored at 0 for every
+            ' Curve_Type except 0, and at -50 for Curve_Type 0, the Y controls' minimums.
             If xSeries.YScreenToValue(e.y) > AxTChart1.Axis.Left.Maximum Then
                 xSeries.PointValue(CurrentPoint) = AxTChart1.Axis.Left.Maximum
 
             ElseIf xSeries.YScreenToValue(e.y) < AxTChart1.Axis.Left.Minimum And xSeries.YScreenToValue(e.y) > 0 Then
                 xSeries.PointValue(CurrentPoint) = AxTChart1.Axis.Left.Minimum
-            ElseIf xSeries.YScreenToValue(e.y) < 0 And Curve_Type = 1 And frmTagStr = 0 Then
+            ElseIf xSeries.YScreenToValue(e.y) < 0 And Curve_Type <> 0 Then
                 xSeries.PointValue(CurrentPoint) = 0
-            ElseIf xSeries.YScreenToValue(e.y) < -50 And Curve_Type = 0 And frmTagStr = 0 Then
+            ElseIf xSeries.YScreenToValue(e.y) < -50 And Curve_Type = 0 Then
 
                 xSeries.PointValue(CurrentPoint) = -50
             ElseIf xSeries.YScreenToValue(e.y) < -32768 And frmTagStr <> 0 Then
@@ -244,9 +243,9 @@ Public Class Frm_curve
 
             ' The dragged X is kept between its neighbours. The comparison uses the mouse X
             ' rounded to a whole number, not the value clamped above.
-            If CurrentPoint > 0 And xSeries.ValueLists.Items(0).Value(CurrentPoint - 1) > CDbl(Format(xSeries.XScreenToValue(e.x), "0")) Then
+            If CurrentPoint > 0 AndAlso xSeries.ValueLists.Items(0).Value(CurrentPoint - 1) > CDbl(Format(xSeries.XScreenToValue(e.x), "0")) Then
                 xSeries.ValueLists.Items(0).Value(CurrentPoint) = xSeries.ValueLists.Items(0).Value(CurrentPoint - 1)
-            ElseIf CurrentPoint < XYNums - 1 And xSeries.ValueLists.Items(0).Value(CurrentPoint + 1) < CDbl(Format(xSeries.XScreenToValue(e.x), "0")) Then
+            ElseIf CurrentPoint < XYNums - 1 AndAlso xSeries.ValueLists.Items(0).Value(CurrentPoint + 1) < CDbl(Format(xSeries.XScreenToValue(e.x), "0")) Then
                 xSeries.ValueLists.Items(0).Value(CurrentPoint) = xSeries.ValueLists.Items(0).Value(CurrentPoint + 1)
             End If
             Me.AxTChart1.Repaint()
@@ -1037,7 +1036,7 @@ Public Class Frm_curve
             If Curve_Type = 1 And Curve_MPa Then
                 If AxTChart1.Tools.Items(1).AsAnnotation.Text = "psi" Then
                     AxTChart1.Tools.Items(1).AsAnnotation.Text = "MPa"
-                    For i = 0 To XYNums
+                    For i = 0 To XYNums - 1
                         AxTChart1.Series(0).ValueLists.Items(0).Value(i) = AxTChart1.Series(0).ValueLists.Items(0).Value(i)
                         ' The value is rounded to one decimal, then psi → bar → kPa → MPa: 145 psi
                         ' / 14.5 × 100 / 1000 = 1.0 MPa.
@@ -1072,7 +1071,7 @@ Public Class Frm_curve
                     For i = 0 To XYNums - 1
                         IN1(i) = AxTChart1.Series(0).PointValue(i)
                     Next
-                    For i = 0 To XYNums
+                    For i = 0 To XYNums - 1
                         AxTChart1.Series(0).ValueLists.Items(0).Value(i) = AxTChart1.Series(0).ValueLists.Items(0).Value(i)
                         ' MPa to bar is ×10, for example 1.0 MPa → 10 bar. The value is rounded to
                         ' one decimal first.
@@ -1097,7 +1096,7 @@ Public Class Frm_curve
                     For i = 0 To XYNums - 1
                         IN1(i) = AxTChart1.Series(0).PointValue(i)
                     Next
-                    For i = 0 To XYNums
+                    For i = 0 To XYNums - 1
                         AxTChart1.Series(0).ValueLists.Items(0).Value(i) = AxTChart1.Series(0).ValueLists.Items(0).Value(i)
                         ' bar to psi is ×14.5, for example 10 bar → 145 psi.
                         AxTChart1.Series(0).PointValue(i) = Val(Format(AxTChart1.Series(0).PointValue(i), "0.0")) * 14.5
@@ -1107,14 +1106,14 @@ Public Class Frm_curve
                     AxTChart1.Series(0).ValueFormat = "##0"
                 ElseIf AxTChart1.Tools.Items(1).AsAnnotation.Text = "°C" Then
                     AxTChart1.Tools.Items(1).AsAnnotation.Text = "°F"
-                    For i = 0 To XYNums
+                    For i = 0 To XYNums - 1
                         AxTChart1.Series(0).ValueLists.Items(0).Value(i) = AxTChart1.Series(0).ValueLists.Items(0).Value(i)
                         AxTChart1.Series(0).PointValue(i) = AxTChart1.Series(0).PointValue(i) * 1.8 + 32
                     Next
                     AxTChart1.Axis.Left.SetMinMax((AxTChart1.Axis.Left.Minimum + 1) * 1.8 + 32 - 5, AxTChart1.Axis.Left.Maximum * 1.8 + 32)
                 ElseIf AxTChart1.Tools.Items(1).AsAnnotation.Text = "°F" Then
                     AxTChart1.Tools.Items(1).AsAnnotation.Text = "°C"
-                    For i = 0 To XYNums
+                    For i = 0 To XYNums - 1
                         AxTChart1.Series(0).ValueLists.Items(0).Value(i) = AxTChart1.Series(0).ValueLists.Items(0).Value(i)
                         AxTChart1.Series(0).PointValue(i) = (AxTChart1.Series(0).PointValue(i) - 32) / 1.8
                     Next
@@ -1124,7 +1123,7 @@ Public Class Frm_curve
             Else
                 If AxTChart1.Tools.Items(1).AsAnnotation.Text = "psi" Then
                     AxTChart1.Tools.Items(1).AsAnnotation.Text = "kPa"
-                    For i = 0 To XYNums
+                    For i = 0 To XYNums - 1
                         AxTChart1.Series(0).ValueLists.Items(0).Value(i) = AxTChart1.Series(0).ValueLists.Items(0).Value(i)
                         ' Math.Floor followed by CUShort gives whole kPa, for example 145 psi /
                         ' 14.5 × 100 = 1000. A negative result makes CUShort throw
@@ -1152,7 +1151,7 @@ Public Class Frm_curve
                     Next
                 ElseIf AxTChart1.Tools.Items(1).AsAnnotation.Text = "kPa" Then
                     AxTChart1.Tools.Items(1).AsAnnotation.Text = "bar"
-                    For i = 0 To XYNums
+                    For i = 0 To XYNums - 1
                         AxTChart1.Series(0).ValueLists.Items(0).Value(i) = AxTChart1.Series(0).ValueLists.Items(0).Value(i)
                         ' kPa to bar is /100, for example 1000 kPa → 10 bar. Two decimals are
                         ' shown.
@@ -1175,7 +1174,7 @@ Public Class Frm_curve
                     Next
                 ElseIf AxTChart1.Tools.Items(1).AsAnnotation.Text = "bar" Then
                     AxTChart1.Tools.Items(1).AsAnnotation.Text = "psi"
-                    For i = 0 To XYNums
+                    For i = 0 To XYNums - 1
                         AxTChart1.Series(0).ValueLists.Items(0).Value(i) = AxTChart1.Series(0).ValueLists.Items(0).Value(i)
                         AxTChart1.Series(0).PointValue(i) = AxTChart1.Series(0).PointValue(i) * 14.5
                     Next
@@ -1196,7 +1195,7 @@ Public Class Frm_curve
 
                 ElseIf AxTChart1.Tools.Items(1).AsAnnotation.Text = "°C" Then
                     AxTChart1.Tools.Items(1).AsAnnotation.Text = "°F"
-                    For i = 0 To XYNums
+                    For i = 0 To XYNums - 1
                         AxTChart1.Series(0).ValueLists.Items(0).Value(i) = AxTChart1.Series(0).ValueLists.Items(0).Value(i)
                         ' The result is capped at 18032, which equals 10000 × 1.8 + 32. 10000 is
                         ' the °C maximum set when switching back, so the cap keeps °F inside that
@@ -1219,7 +1218,7 @@ Public Class Frm_curve
                     Next
                 ElseIf AxTChart1.Tools.Items(1).AsAnnotation.Text = "°F" Then
                     AxTChart1.Tools.Items(1).AsAnnotation.Text = "°C"
-                    For i = 0 To XYNums
+                    For i = 0 To XYNums - 1
                         AxTChart1.Series(0).ValueLists.Items(0).Value(i) = AxTChart1.Series(0).ValueLists.Items(0).Value(i)
                         Dim dou As Double = AxTChart1.Series(0).PointValue(i)
                         dou = (dou - 32) / 1.8
@@ -1339,6 +1338,7 @@ Public Class Frm_curve
             ' to NumericUpDown8 map to 0 to 7. This works only while those names end in a single
             ' digit from 1 to 8.
             up = Strings.Right(CType(sender, NumericUpDown).Name, 1) - 1
+            If up >= XYNums Then Return
             If up > 0 And up < XYNums - 1 Then
                 If Me.XNums(up).Value < Me.XNums(up - 1).Value Then
                     ' Assigning Value here raises this handler again for the same control. That
@@ -1400,6 +1400,7 @@ Public Class Frm_curve
         ' Mid from character 14 skips the 13-character prefix "NumericUpDown", so NumericUpDown9
         ' maps to 0 and NumericUpDown16 maps to 7.
         up = Mid(NumUpDown.Name, 14, Len(NumUpDown.Name) - 13) - 9
+        If up >= XYNums Then Return
         AxTChart1.Series(0).PointValue(up) = Me.YNums(up).Value
         Dim MinY1 As Integer
         Dim MaxY1 As Integer
