@@ -79,7 +79,6 @@ Public Class InPW
             Else
                 PasswordLabel.Text = "輸入密碼"
             End If
-            PasswordLabel.Text = ""
             OK.Text = "確定(&O)"
             Cancel.Text = "取消(&C)"
             Me.Text = "輸入密碼"
