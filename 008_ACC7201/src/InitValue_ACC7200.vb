@@ -779,7 +779,7 @@ Module InitValue_ACC7200
         InitValue_Config_Sensor(470) = 0 'Str20
         InitValue_Config_Sensor(471) = 0
 
-        InitValue_Config_Sensor(473) = 0 '00~81 返回温度来源
+        InitValue_Config_Sensor(472) = 0 '00~81 返回温度来源
         InitValue_Config_Sensor(473) = 4 '00~81 返回温度来源
         InitValue_Config_Sensor(474) = 5 '00~81 返回温度来源
         InitValue_Config_Sensor(475) = 6 '00~81 返回温度来源
@@ -1936,8 +1936,8 @@ Module InitValue_ACC7200
         BigConfig_Compressor = New BigConfig(InitValue_Config_Compressor, Addr_Config_Compressor, UBound(InitValue_Config_Compressor) - LBound(InitValue_Config_Compressor) + 1, "Compressor")
         BigConfig_Module = New BigConfig(InitValue_Config_Module, Addr_Config_Module, UBound(InitValue_Config_Module) - LBound(InitValue_Config_Module) + 1, "Module")
         BigConfig_Optional = New BigConfig(InitValue_Config_Optional, Addr_Config_Optional, UBound(InitValue_Config_Optional) - LBound(InitValue_Config_Optional) + 1, "Optional")
-        ' 476 words from Sensor(475). Index 472 is not written in SetInitvalue, so it keeps the
-        ' array's existing value.
+        ' 476 words from Sensor(475). Index 472 is written in SetInitvalue, so it is reset along
+        ' with its neighbours.
         BigConfig_Sensor = New BigConfig(InitValue_Config_Sensor, Addr_Config_Sensor, UBound(InitValue_Config_Sensor) - LBound(InitValue_Config_Sensor) + 1, "Sensor")
         BigConfig_Input = New BigConfig(InitValue_Config_Input, Addr_Config_Input, UBound(InitValue_Config_Input) - LBound(InitValue_Config_Input) + 1, "Input")
         BigConfig_Output = New BigConfig(InitValue_Config_Output, Addr_Config_Output, UBound(InitValue_Config_Output) - LBound(InitValue_Config_Output) + 1, "Output")
