@@ -105,7 +105,7 @@ Module Mod_MoreEvent
             For i = 0 To circularDepth - 1
                 If Not ReadWriteData(ModAddr, 3, MoreEventAddr + 2 + addrDelta * i, 4) Then Return False
 
-                ProgressBar.Value = 40 + (i + 1) * 10
+                ProgressBar.Value = 40 + CInt(i + 1) * 55 \ circularDepth
                 AllData = InData(0)
                 ' The high byte picks the text table and the low byte indexes into it. For
                 ' example, &H0203 gives load table entry 3.
