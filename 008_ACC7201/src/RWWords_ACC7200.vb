@@ -420,7 +420,7 @@ Module RWWords_ACC7200
                 ElseIf InStr(ZK.OtherStrAsc, StrZK, CompareMethod.Text) > 0 Then
                     ZK.MenuString = ZK.MenuString & Hex(InStr(ZK.OtherStrAsc, StrZK, CompareMethod.Text) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrAsc) - 1)
                 ElseIf InStr(ZK.LabelStrWord, StrZK, CompareMethod.Text) > 0 Then
-                    ZK.MenuString = ZK.MenuString & Hex(InStr(ZK.LabelStrWord, StrZK, CompareMethod.Text) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrAsc) + Len(ZK.LabelStrWord) - 1)
+                    ZK.MenuString = ZK.MenuString & Hex(InStr(ZK.LabelStrWord, StrZK, CompareMethod.Text) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrWord) - 1)
                 Else
                     ' Characters with no table entry are written as their Asc value in hex; "A"
                     ' gives "41".
@@ -702,6 +702,7 @@ SendAndReceiveMsg:
                 COM.DiscardInBuffer()
             Else
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据", False)
+                GoTo ExitFunc
             End If
 
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu" & "收到数据" & vbTab & ByteArray2HexString(Chk), False)
