@@ -74,6 +74,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
                         ErrorProvider1.SetError(NumericUpDown11, Info(ParaSet_ACC7201_MITARO.info_Text.误差太大_不能写入))
                     End If
                 End If
+            End If
 
                 i = 1
                 If RValue.Sensor(i) = 0 Then
@@ -104,7 +105,6 @@ Partial Public Class Frm_Calibrate_VoltCurrent
                         End If
                     End If
                 End If
-            End If
 
             ' NumericUpDown11 to NumericUpDown18 map to channels 0 to 7 in order. Every branch of
             ' a block must use that channel's own control so the icon lands on the field whose
