@@ -284,7 +284,7 @@ Partial Public Class Frm_GensState
                 If Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.油位) = 32767 Then
                     Me.LblV_61.Text = "++++%,++++L"
                 ElseIf Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.油位) = 32766 Then
-                    Me.LblV_61.Text = "++++%,++++L"
+                    Me.LblV_61.Text = "####%,####L"
                 Else
                     Me.LblV_61.Text = Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.油位) & "%," & Format((Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.油位) * Capacity) / 100, "0") & "L"
                 End If
@@ -292,7 +292,7 @@ Partial Public Class Frm_GensState
                 If Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.油位) = 32767 Then
                     Me.LblV_61.Text = "++++%"
                 ElseIf Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.油位) = 32766 Then
-                    Me.LblV_61.Text = "++++%"
+                    Me.LblV_61.Text = "####%"
                 Else
                     Me.LblV_61.Text = Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.油位) & "%"
                 End If
