@@ -427,7 +427,7 @@ Module RWWords_ACC7201_MITARO
                 ElseIf InStr(ZK.OtherStrAsc, Qchar, CompareMethod.Text) > 0 Then
                     ZK.MenuString = ZK.MenuString & Microsoft.VisualBasic.Hex(InStr(ZK.OtherStrAsc, Qchar, CompareMethod.Text) + 64000 + Microsoft.VisualBasic.Len(ZK.StrWord) + Microsoft.VisualBasic.Len(ZK.OtherStrAsc) - 1)
                 ElseIf InStr(ZK.LabelStrWord, Qchar, CompareMethod.Text) > 0 Then
-                    ZK.MenuString = ZK.MenuString & Microsoft.VisualBasic.Hex(InStr(ZK.LabelStrWord, Qchar, CompareMethod.Text) + 64000 + Microsoft.VisualBasic.Len(ZK.StrWord) + Microsoft.VisualBasic.Len(ZK.OtherStrAsc) + Microsoft.VisualBasic.Len(ZK.LabelStrWord) - 1)
+                    ZK.MenuString = ZK.MenuString & Microsoft.VisualBasic.Hex(InStr(ZK.LabelStrWord, Qchar, CompareMethod.Text) + 64000 + Microsoft.VisualBasic.Len(ZK.StrWord) + Microsoft.VisualBasic.Len(ZK.OtherStrWord) - 1)
                 Else
                     ZK.MenuString = ZK.MenuString & Microsoft.VisualBasic.Hex(Microsoft.VisualBasic.Asc(Qchar))
                 End If
@@ -692,6 +692,7 @@ Module RWWords_ACC7201_MITARO
                     COM.DiscardInBuffer()
                 Else
                     NorleNix.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据", False)
+                    GoTo WaitRecvExit
                 End If
                 NorleNix.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu收到数据" & vbTab & ByteArray2HexString(Buffer1), False)
             End If
