@@ -236,7 +236,7 @@ Partial Public Class Common
             Else
                 ' bar = raw/100 and psi = raw*0.145. For example, raw 250 gives "250kPa , 2.50 bar
                 ' , 36.25 psi".
-                Return GetMonitorValue(PressValue) & "kPa , " & Format(PressValue / 100, "0.00") & " bar , " & Format(PressValue * 0.145, "0.00") & " psi"
+                Return GetMonitorValue(PressValue) & "kPa , " & Format(Cint16(PressValue) / 100, "0.00") & " bar , " & Format(Cint16(PressValue) * 0.145, "0.00") & " psi"
             End If
 
         End If
