@@ -77,7 +77,7 @@ Public Module Mod_QRcode
         PrinterPara.fontSize = My.Settings.fontSize
         PrinterPara.fontBolid = CBool(My.Settings.fontBolid)
 
-        PrinterPara.fontU = New System.Drawing.Font(PrinterPara.fontName, PrinterPara.fontSize, FontStyle.Bold)
+        PrinterPara.fontU = New System.Drawing.Font(PrinterPara.fontName, PrinterPara.fontSize, If(PrinterPara.fontBolid, FontStyle.Bold, FontStyle.Regular))
 
     End Sub
 
