@@ -58,6 +58,48 @@ Public Class ACC1700Tests
         File.Delete(f)
     End Sub
 
+    <Fact>
+    Public Sub ALabelWithALetterFromF0ToF9_ReadsBackAsWritten()
+        NewPlugin("ACC1700")
+        Dim keepFont As String = NewReadWriteFont.AddFontStr, keepUcode As String = NewReadWriteFont.AddFontUcode
+        Try
+            RWWords_ACC1700.WriteZiKu("Señal", True)
+            RWWords_ACC1700.string_Conversion_A("Señal", Define_ACC1700.BigConfig_Maintain, 170)
+            Assert.Equal("Señal", RWWords_ACC1700.string_Conversion_B(Define_ACC1700.BigConfig_Maintain, 170, True))
+        Finally
+            NewReadWriteFont.AddFontStr = keepFont : NewReadWriteFont.AddFontUcode = keepUcode
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MonitorPage_ShowsTheFaultCodeWithoutUnit_ThirtyTwoShutdowns_AndTheMaintenance8Label()
+        Dim p As Common = NewPlugin("ACC1700")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Monitor", True)(0)))
+        Dim m As BigConfig = Define_ACC1700.BigConfig_Maintain
+        Try
+            Common.ComData_Err = False : Common.Com_Err = False
+            Define_ACC1700.BigConfig_Engine.ConfigList(0).ModValue = 1
+            Define_ACC1700.RealTimeData(45) = 123
+            Define_ACC1700.BitData(1) = &HFFFF : Define_ACC1700.BitData(2) = &HFFFF
+            RWWords_ACC1700.string_Conversion_A("Belt", m, 150)
+            For i As Integer = 150 To 159
+                m.ConfigList(i).ModValue = m.ConfigList(i).IndataValue
+            Next
+            m.ConfigList(140).ModValue = 1
+            Common.fr.GetType().GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Common.fr, {Nothing, EventArgs.Empty})
+            Assert.Equal("123", Common.fr.Controls.Find("LblV_314", True)(0).Text)
+            Assert.Equal(32, CType(Common.fr.Controls.Find("ListBox1", True)(0), ListBox).Items.Count)
+            Assert.Equal("Belt", Common.fr.Controls.Find("LblC_1208", True)(0).Text)
+        Finally
+            Define_ACC1700.BitData(1) = 0 : Define_ACC1700.BitData(2) = 0
+            Define_ACC1700.BigConfig_Engine.ConfigList(0).ModValue = 0
+            m.ConfigList(140).ModValue = 0
+            Common.fr.Close()
+        End Try
+    End Sub
+
     ' ---- with the device stand-in ----
 
     <Fact>

@@ -26,6 +26,12 @@ Public Class NorleNixTests
     End Sub
 
     <Fact>
+    Public Sub GetPressValue_GivesANegativePressureTheSameSignInEveryUnit()
+        Assert.Equal("-10kPa , -0.10 bar , -1.45 psi", Common.GetPressValue(&HFFF6))
+        Assert.Equal("250kPa , 2.50 bar , 36.25 psi", Common.GetPressValue(250))
+    End Sub
+
+    <Fact>
     Public Sub GetLanString_PicksTheLanguageAndFallsBackOnABadIndex()
         Dim C() As String = {"中", "用户"}, TW() As String = {"繁", "用戶"}, E() As String = {"en", "user"}
         Dim keep As Common._Language = Common.Language
