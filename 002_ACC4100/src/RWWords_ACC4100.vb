@@ -638,6 +638,7 @@ GeterrorText:
         ' StrWord plus LabelStrWord is capped at 341 entries by trimming LabelStrWord: with 300
         ' and 50, 41 labels remain. If StrWord alone is longer than 341, Remove throws.
         If Len(ZK.StrWord) + Len(ZK.LabelStrWord) > 341 Then
+            ZK.LabelStrWordUcode = Strings.Left(ZK.LabelStrWordUcode, 4 * (341 - Len(ZK.StrWord)))
             ZK.LabelStrWord = ZK.LabelStrWord.Remove(341 - Len(ZK.StrWord))
 
         End If
