@@ -280,7 +280,8 @@ Module RWWords_ACC4100B
                     If TmpW3 = 0 Then
                         TmpW3 = InStr(ZK.OtherStrWord, Str1) + Len(ZK.StrWord)
                         If TmpW3 = Len(ZK.StrWord) Then
-                            TmpW3 = InStr(ZK.LabelStrWord, Str1) + Len(ZK.StrWord) + Len(ZK.OtherStrWord)
+                            TmpW3 = InStr(ZK.LabelStrWord, Str1)
+                            If TmpW3 > 0 Then TmpW3 = TmpW3 + Len(ZK.StrWord) + Len(ZK.OtherStrWord)
                         End If
                     End If
                     If TmpW3 = 0 Then
@@ -341,7 +342,7 @@ Module RWWords_ACC4100B
             TmpW3 = &H20
             TmpW4 = &H20
             For k = n + nTmp To 20
-                If ((k + nTmp) - 1) Mod 2 = 1 Then
+                If (k - 1) Mod 2 = 1 Then
                     RWcon.ConfigList(N0 + Tc).IndataValue = (CUShort(TmpW3) << 8) + TmpW1
                     Tc = Tc + 1
                     TmpW1 = &H20
