@@ -415,6 +415,7 @@ Partial Public Class Frm_Engine
         dig.Tag = 0
         dig.ShowDialog()
         dig.Close()
+        dig.Dispose()
 
     End Sub
 
