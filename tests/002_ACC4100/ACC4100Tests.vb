@@ -76,6 +76,97 @@ Public Class ACC4100Tests
     End Sub
 End Class
 
+''' <summary>The sensor curve dialog (Frm_curve) as a sensor page's Curve button opens it, and the label text's register words.</summary>
+<Collection("ACC4100")>
+Public Class ACC4100CurveTests
+
+    ''' <summary>Opens the page of node, clicks its Curve button, runs act in the dialog, then closes it; returns what act threw.</summary>
+    Private Shared Function InCurveDialog(ByVal node As String, ByVal page As Action(Of Form), ByVal act As Action(Of Form)) As Exception
+        Dim p As Common = NewPlugin("ACC4100")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find(node, True)(0)))
+        If page IsNot Nothing Then page(Common.fr)
+        Dim err As Exception = Nothing
+        Dim tm As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler tm.Tick, Sub()
+                                Dim f As Form = Application.OpenForms.OfType(Of Frm_curve)().FirstOrDefault()
+                                If f Is Nothing Then Exit Sub
+                                tm.Stop()
+                                Try
+                                    act(f)
+                                Catch ex As Exception
+                                    err = ex
+                                End Try
+                                f.Close()
+                            End Sub
+        tm.Start()
+        CType(Common.fr.Controls.Find("Button1", True)(0), Button).PerformClick()
+        Common.fr.Close()
+        Return err
+    End Function
+
+    Private Shared Function Box(ByVal f As Form, ByVal name As String) As NumericUpDown
+        Return CType(f.Controls.Find(name, True)(0), NumericUpDown)
+    End Function
+
+    <Fact>
+    Public Sub PressureCurve_FewerPoints_ThenKPaToBar()
+        Dim y(2) As Decimal
+        Dim err As Exception = InCurveDialog("OutletPressSensor", Nothing,
+            Sub(f)
+                CType(f.Controls.Find("ComboBox1", True)(0), ComboBox).SelectedItem = "3"
+                Box(f, "NumericUpDown11").Value = 700       ' the last visible point's Y
+                For i As Integer = 0 To 2
+                    y(i) = Box(f, "NumericUpDown" & (9 + i)).Value
+                Next
+                CType(f.Controls.Find("Button3", True)(0), Button).PerformClick()    ' kPa -> bar
+                For i As Integer = 0 To 2
+                    Assert.Equal(Math.Round(y(i) / 100, 2), Box(f, "NumericUpDown" & (9 + i)).Value)
+                Next
+            End Sub)
+        Assert.Null(err)
+        Assert.Empty(Shown)
+        Assert.Equal(7D, y(2) / 100)
+    End Sub
+
+    <Fact>
+    Public Sub TemperatureCurve_AtMinus50C_ShowsMinus58F()
+        Dim err As Exception = InCurveDialog("Flexible Sensor 1",
+            Sub(pg) CType(pg.Controls.Find("ComboBox1", True)(0), ComboBox).SelectedIndex = 1,    ' 1 Temperature
+            Sub(f)
+                Box(f, "NumericUpDown9").Value = -50
+                CType(f.Controls.Find("Button3", True)(0), Button).PerformClick()    ' °C -> °F
+                Assert.Equal(-58D, Box(f, "NumericUpDown9").Value)
+                CType(f.Controls.Find("Button3", True)(0), Button).PerformClick()    ' °F -> °C
+                Assert.Equal(-50D, Box(f, "NumericUpDown9").Value)
+            End Sub)
+        Assert.Null(err)
+        Assert.Empty(Shown)
+    End Sub
+
+    <Fact>
+    Public Sub LabelText_OneChineseCharacterAndOneLetter_FillsAllTenWords()
+        NewPlugin("ACC4100")
+        Dim keep() As String = {Define_ACC4100.ZK.StrWord, Define_ACC4100.ZK.OtherStrWord, Define_ACC4100.ZK.LabelStrWord}
+        Try
+            Define_ACC4100.ZK.StrWord = "中文"
+            Define_ACC4100.ZK.OtherStrWord = ""
+            Define_ACC4100.ZK.LabelStrWord = ""
+            For i As Integer = 0 To 9
+                Define_ACC4100.BigConfig_Sensor.ConfigList(218 + i).IndataValue = &H4242US
+            Next
+            RWWords_ACC4100.string_Conversion_A("中A", Define_ACC4100.BigConfig_Sensor, 218)
+            Dim words() As UShort = Define_ACC4100.BigConfig_Sensor.ConfigList.Skip(218).Take(10).Select(Function(c) c.IndataValue).ToArray()
+            Assert.Equal(New UShort() {&HFA, &H2041, &H2020, &H2020, &H2020, &H2020, &H2020, &H2020, &H2020, &H2020}, words)
+        Finally
+            Define_ACC4100.ZK.StrWord = keep(0)
+            Define_ACC4100.ZK.OtherStrWord = keep(1)
+            Define_ACC4100.ZK.LabelStrWord = keep(2)
+        End Try
+    End Sub
+End Class
+
 ''' <summary>The stand-in with the ACC4100 preset, COM open on the program's end.</summary>
 Public Class ACC4100Device
     Implements IDisposable
@@ -172,6 +263,22 @@ Public Class ACC4100DeviceTests
         Assert.Equal(0UI, Common.ComCmd.WriteJZData)
         Assert.True(Common_ACC4100.ReadWriteData(1, 3, Mod_Enum_ACC4100.JianKongAddr + 73, 7, 0))
         Assert.Equal(New UShort() {27, 1, 2, 5, 3, 4, 5}, Common.InData.Take(7).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub AFontFlashCommandWithNoReply_Fails()
+        Connected("ACC4100")
+        Assert.True(RWWords_ACC4100.ReadWriteZiKu(0, 9, &H803E000UL, 0, "0"))
+        Assert.True(RWWords_ACC4100.ReadWriteZiKu(0, 10, &H8038000UL, 60, New String("4"c, 60)))   ' two serial frames
+        Dim keep As String = Common.COM.PortName
+        Dim quiet As List(Of Process) = Connect("t4100quiet", Nothing)   ' a line with no controller on it
+        Try
+            Assert.False(RWWords_ACC4100.ReadWriteZiKu(0, 9, &H803E000UL, 0, "0"))
+        Finally
+            Disconnect(quiet)
+            Common.COM.PortName = keep
+            Common.COM.Open()
+        End Try
     End Sub
 
     <Fact>
