@@ -34,7 +34,6 @@ Public Class Frm_13DischargePressure
     ''' </summary>
     Private Sub ReadValue()
         Try
-            ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(558).IndataValue
             ' Only a stored 1 checks the box. A change of state also enables or disables the panel
             ' through CheckedChanged.
             CheckBox5.Checked = IIf(BigConfig_Compressor.ConfigList(10).IndataValue = 1, True, False)
@@ -44,6 +43,7 @@ Public Class Frm_13DischargePressure
             EditConfig_13.CValue = BigConfig_Compressor.ConfigList(7).IndataValue
             EditConfig_14.CValue = BigConfig_Compressor.ConfigList(8).IndataValue
             EditConfig_15.CValue = BigConfig_Compressor.ConfigList(9).IndataValue
+            ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(558).IndataValue
         Catch ex As Exception
             MsgBox(ex.Message & vbCr & "Error:" & Me.Name & ".ReadValue", MsgBoxStyle.Critical)
         End Try
