@@ -53,6 +53,32 @@ Public Class ACC5100Tests
         File.Delete(csv)
     End Sub
 
+    <Fact>
+    Public Sub ACancelledWrite_ClearsTheCancelFlag_AndSensorTexts9And10_AreEncodedForTheWrite()
+        NewPlugin("ACC5100")
+        ' Cancel seen at a changed entry: this write stops, the next one starts uncancelled.
+        Dim c As Config = Define_ACC5100.BigConfig_Timer.ConfigList(0)
+        c.IndataValue = CUShort(c.ModValue + 1)
+        Common.CancelFlag = True
+        Try
+            Assert.False(Define_ACC5100.BigConfig_Timer.WriteConfig(0, 10))
+            Assert.False(Common.CancelFlag)
+        Finally
+            Common.CancelFlag = False
+            c.IndataValue = c.ModValue
+        End Try
+
+        ' The texts of programmable sensors 5 and 6 (Sensor 474 and 528) go into their registers.
+        Define_ACC5100.Config_string.传感器9字符串 = "Pump5"
+        Define_ACC5100.Config_string.传感器10字符串 = "Fan6"
+        RWWords_ACC5100.Set_Config_string_Position()
+        Define_ACC5100.Config_string.传感器9字符串 = ""
+        Define_ACC5100.Config_string.传感器10字符串 = ""
+        RWWords_ACC5100.Get_Config_string()
+        Assert.Equal("Pump5", Define_ACC5100.Config_string.传感器9字符串)
+        Assert.Equal("Fan6", Define_ACC5100.Config_string.传感器10字符串)
+    End Sub
+
     ' ---- with the device stand-in ----
 
     <Fact>
@@ -108,6 +134,24 @@ Public Class ACC5100Tests
             Assert.True(Common_ACC5100.ReadWriteData(0, 6, Mod_Enum_ACC5100.JianKongAddr + 65, 15100))
         Finally
             Define_ACC5100.SoftPassword = 0
+            Disconnect(procs)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ADtcShutdownEvent_ShowsTheSpnOfBothRegisters()
+        Dim p As Common = NewPlugin("ACC5100")
+        Dim procs As List(Of Process) = Connect("t5d", "ACC5100")
+        Try
+            ' One record: shutdown item 11 (DTC), SPN 520192 = &H7F000 (register 5 low word, 6 high word), FMI 31.
+            Dim regs() As UShort = {1, 1, (1 << 8) Or 11, 6668, 3593, 7695, 0, &HF000US, 7, 31}
+            For i As Integer = 0 To regs.Length - 1
+                Assert.True(Common_ACC5100.ReadWriteData(0, 6, CUShort(10000 + i), regs(i)))
+            Next
+            Assert.True(Common_ACC5100.ReadEventlog())
+            Assert.Equal(1, Define_ACC5100.EventRecord.Length)
+            Assert.Equal("SPN:520192 FMI:31", Define_ACC5100.EventRecord(0).EventValue)
+        Finally
             Disconnect(procs)
         End Try
     End Sub
