@@ -159,6 +159,7 @@ Public Class Frm_Sensor_1ECUTemp
         myfrm.Tag = 0
         myfrm.ShowDialog()
         myfrm.Close()
+        myfrm.Dispose()
     End Sub
 
     ''' <summary>
