@@ -336,6 +336,7 @@ Public Class Frm_Event
         Dim fpara As New Frm_Printer
         fpara.ShowDialog()
         fpara.Close()
+        fpara.Dispose()
     End Sub
 
     Private Sub Btn_print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_print.Click
