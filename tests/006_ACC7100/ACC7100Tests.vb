@@ -164,4 +164,66 @@ Public Class ACC7100Tests
             Disconnect(procs)
         End Try
     End Sub
+    <Fact>
+    Public Sub OpenAFileWithoutOneLabel_TheLaterLabelsComeFromThatFile()
+        Dim p As Common = NewPlugin("ACC7100")
+        Dim f As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".hgm")
+        Define_ACC7100.Config_string.传感器6字符串 = "Tank"
+        Define_ACC7100.Config_string.开关量输入口1显示字符串 = "Door"
+        Define_ACC7100.Config_string.维护10标签 = "Belt"
+        Assert.True(p.SaveFile(f))
+        Dim x As New Xml.XmlDocument
+        x.Load(f)
+        Dim n As Xml.XmlNode = x.SelectSingleNode("//Sensor1Str")
+        n.ParentNode.RemoveChild(n)
+        x.Save(f)
+        Define_ACC7100.Config_string.传感器6字符串 = "Old"
+        Define_ACC7100.Config_string.开关量输入口1显示字符串 = "Old"
+        Define_ACC7100.Config_string.维护10标签 = "Old"
+        Assert.True(p.LoadFile(f))
+        Assert.Equal("Door", Define_ACC7100.Config_string.开关量输入口1显示字符串)
+        Assert.Equal("Belt", Define_ACC7100.Config_string.维护10标签)
+        File.Delete(f)
+    End Sub
+
+    <Fact>
+    Public Sub OldFontScheme_ALabelTableCharacterInAMenuString_GetsTheCodeTheDecoderReadsBack()
+        NewPlugin("ACC7100")
+        Define_ACC7100.RealTimeData(66) = 51
+        Define_ACC7100.ZK.StrWord = "甲乙"
+        Define_ACC7100.ZK.OtherStrWord = "丙"
+        Define_ACC7100.ZK.OtherStrAsc = ""
+        Define_ACC7100.ZK.LabelStrWord = "丁戊"
+        Define_ACC7100.ZK.MenuString = ""
+        RWWords_ACC7100.WriteZiKu("戊")
+        Dim code As String = Define_ACC7100.ZK.MenuString.Substring(0, 4)
+        Assert.Equal("FA04", code) ' StrWord (2) + OtherStrWord (1) + 2nd of LabelStrWord
+        Dim w As Integer = Convert.ToInt32(code, 16)
+        Define_ACC7100.BigConfig_Sensor.ConfigList(34).IndataValue = CUShort((w And &HFF) * 256 + (w >> 8))
+        For i As Integer = 1 To 9
+            Define_ACC7100.BigConfig_Sensor.ConfigList(34 + i).IndataValue = &H2020US
+        Next
+        Assert.Equal("戊", RWWords_ACC7100.string_Conversion_B(Define_ACC7100.BigConfig_Sensor, 34, True))
+    End Sub
+
+    <Fact>
+    Public Sub EngineSpeedPage_AfterARead_ShowsRpmOfTheNewRatedSpeed()
+        Dim p As Common = NewPlugin("ACC7100")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        Define_ACC7100.BigConfig_Engine.ConfigList(4).IndataValue = 1500
+        Define_ACC7100.BigConfig_Engine.ConfigList(8).IndataValue = 1100
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("EngineSpend", True)(0)))
+        Dim page As Form = Common.fr
+        Dim over As EditConfig_ = CType(page.Controls.Find("EditConfig_1", True)(0), EditConfig_)
+        Assert.Equal("110.0%(1650r/min)", over.CView)
+        ' Device > Read configuration brings rated speed 1800 and the same overspeed setting.
+        Define_ACC7100.BigConfig_Engine.ConfigList(4).IndataValue = 1800
+        page.Enabled = False
+        Define_ACC7100.ReadValueFlag = True
+        page.Enabled = True
+        Define_ACC7100.ReadValueFlag = False
+        Assert.Equal("110.0%(1980r/min)", over.CView)
+        page.Close()
+    End Sub
 End Class
