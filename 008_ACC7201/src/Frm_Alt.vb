@@ -56,8 +56,10 @@ Public Class Frm_Alt
         ' 79. For example, index 2 reads Optional 16..23 and Exp 105..117.
         Me.CheckBox1.Checked = IIf(Define_ACC7200.BigConfig_Optional.ConfigList(0 + index * 8).IndataValue = 1, True, False)
         Panel2.Enabled = Me.CheckBox1.Checked
-        ' The stored value must be -1 or a valid item index, or setting SelectedIndex throws.
-        Me.ComboBox1.SelectedIndex = Define_ACC7200.BigConfig_Optional.ConfigList(5 + index * 8).IndataValue
+        ' A stored value outside the item list is not applied, so the entries below are still read.
+        If Define_ACC7200.BigConfig_Optional.ConfigList(5 + index * 8).IndataValue < Me.ComboBox1.Items.Count Then
+            Me.ComboBox1.SelectedIndex = Define_ACC7200.BigConfig_Optional.ConfigList(5 + index * 8).IndataValue
+        End If
         ' Converting to UInt16 throws if the stored value lies outside 0..65535.
         Me.Label4.Text = CStr(CType(Define_ACC7200.BigConfig_Engine.ConfigList(4).IndataValue, UInt16)) & "r/min"
         ' The hidden EditConfig_3 carries the rated speed so the speed views can show r/min. Its
