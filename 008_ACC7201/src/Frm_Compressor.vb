@@ -101,10 +101,10 @@ Public Class Frm_Compressor
         EditConfig_27.CValue = Define_ACC7200.BigConfig_Exp.ConfigList(72).IndataValue
         EditConfig_28.CValue = Define_ACC7200.BigConfig_Exp.ConfigList(73).IndataValue
         EditConfig_30.CValue = Define_ACC7200.BigConfig_Exp.ConfigList(74).IndataValue
-        ' SelectedIndex throws ArgumentOutOfRangeException unless the stored value is below the
-        ' item count. The items are added in Load before this runs.
-        ComboBox1.SelectedIndex = Define_ACC7200.BigConfig_Exp.ConfigList(75).IndataValue
-        ComboBox3.SelectedIndex = Define_ACC7200.BigConfig_Exp.ConfigList(118).IndataValue
+        ' A stored value not below the item count is not applied, so the next entry is still
+        ' read. The items are added in Load before this runs.
+        If Define_ACC7200.BigConfig_Exp.ConfigList(75).IndataValue < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = Define_ACC7200.BigConfig_Exp.ConfigList(75).IndataValue
+        If Define_ACC7200.BigConfig_Exp.ConfigList(118).IndataValue < ComboBox3.Items.Count Then ComboBox3.SelectedIndex = Define_ACC7200.BigConfig_Exp.ConfigList(118).IndataValue
     End Sub
 
     ''' <summary>
