@@ -638,12 +638,13 @@ L1:
         ContrPassword = InData(0)
 
         If ContrPassword <> SoftPassword Then
-            Dim InputPassword As New InPW
-            If InputPassword.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Return ReadPWResult.密码正确
-            Else
-                Return ReadPWResult.密码错误
-            End If
+            Using InputPassword As New InPW
+                If InputPassword.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    Return ReadPWResult.密码正确
+                Else
+                    Return ReadPWResult.密码错误
+                End If
+            End Using
         Else
             Return ReadPWResult.密码正确
         End If
