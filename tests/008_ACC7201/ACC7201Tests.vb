@@ -90,4 +90,72 @@ Public Class ACC7201Tests
         Common.fr.Close()
         Assert.Equal(CUShort(95), Define_ACC7200.BigConfig_Sensor.ConfigList(33).IndataValue)
     End Sub
+
+    <Fact>
+    Public Sub AWriteCancelledOnce_DoesNotStopTheNextWrite()
+        NewPlugin("ACC7201")
+        Common.Com_Err = False
+        Dim c As ACC7201.Config = Define_ACC7200.BigConfig_Timer.ConfigList(0)
+        c.IndataValue = CUShort(c.ModValue + 1)
+        Common.CancelFlag = True
+        Assert.False(Define_ACC7200.BigConfig_Timer.WriteConfig(58, 1))
+        Assert.True(Define_ACC7200.BigConfig_Timer.WriteConfig(58, 1))
+        Assert.True(Common_ACC7200.ReadWriteData(1, 3, c.Address, 1))
+        Assert.Equal(c.IndataValue, Define_ACC7200.InData(0))
+    End Sub
+
+    <Fact>
+    Public Sub OptionalConfigPage_OfADisabledSet_ShowsItsFieldsDisabled()
+        Dim p As Common = NewPlugin("ACC7201")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        Define_ACC7200.BigConfig_Optional.ConfigList(8).IndataValue = 0 ' set 2 off
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Alt2", True)(0)))
+        Assert.False(Common.fr.Controls.Find("Panel2", True)(0).Enabled)
+        Common.fr.Close()
+    End Sub
+
+    ''' <summary>The AIN8-2 curve dialog of sensor 2, a pressure sensor: its second point dragged below the chart stops at 0, and decimal bar values stay inside the left axis.</summary>
+    <Fact>
+    Public Sub AIN8_2CurveDialog_DragBelowZero_AndDecimalBarValues()
+        Dim p As Common = NewPlugin("ACC7201")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        Define_ACC7200.BigConfig_AIN8_2.ConfigList(2 + 44 + 1).IndataValue = 2 ' pressure sensor
+        Define_ACC7200.BigConfig_AIN8_2.ConfigList(2 + 44 + 2).IndataValue = 0
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("AIN8_2_2", True)(0)))
+        Dim err As Exception = Nothing, dragged As Decimal = -1, top As Double = 0
+        OnDialog(Of Frm_AIN8_2curve)(
+            Sub(f)
+                Try
+                    Dim ch As Control = f.Controls.Find("AxTChart1", True)(0)
+                    Dim chart As Object = ch
+                    Dim mouse = Sub(name As String, x As Integer, y As Integer) GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ch, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+                    Dim px As Integer = -1, py As Integer = -1
+                    For x As Integer = 0 To ch.Width - 1
+                        For y As Integer = 0 To ch.Height - 1
+                            If chart.Series(0).Clicked(x, y) = 1 Then px = x : py = y : Exit For
+                        Next
+                        If px >= 0 Then Exit For
+                    Next
+                    mouse("OnMouseDown", px, py)
+                    mouse("OnMouseMove", px, ch.Height - 1)
+                    mouse("OnMouseUp", px, ch.Height - 1)
+                    dragged = CType(f.Controls.Find("NumericUpDown10", True)(0), NumericUpDown).Value
+                    CType(f.Controls.Find("Button3", True)(0), Button).PerformClick() ' kPa -> bar
+                    For i As Integer = 9 To 16
+                        CType(f.Controls.Find("NumericUpDown" & i, True)(0), NumericUpDown).Value = 1.2D
+                    Next
+                    top = chart.Axis.Left.Maximum
+                Catch ex As Exception
+                    err = ex
+                End Try
+                f.Close()
+            End Sub)
+        Common.fr.Controls(0).Controls.OfType(Of Button)().Last().PerformClick()
+        Common.fr.Close()
+        Assert.Null(err)
+        Assert.Equal(0D, dragged)
+        Assert.True(top >= 1.2, "left axis maximum " & top)
+    End Sub
 End Class
