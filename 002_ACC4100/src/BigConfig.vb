@@ -174,6 +174,7 @@ Public Class BigConfig
                         End If
                     End If
                 ElseIf CancelFlag Then
+                    CancelFlag = False
                     Return False
                 End If
             End If
