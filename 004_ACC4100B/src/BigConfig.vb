@@ -160,6 +160,7 @@ Public Class BigConfig
                     End If
                 Else
                     If CancelFlag Then
+                        CancelFlag = False
                         Return False
                     End If
                 End If
