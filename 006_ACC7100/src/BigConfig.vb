@@ -286,9 +286,8 @@ Public Class BigConfig
                         End If
                     End If
                 Else
-                    ' A cancel seen here returns with the flag still set. Only the check below
-                    ' clears it.
                     If NorleNix.Common.CancelFlag Then
+                        NorleNix.Common.CancelFlag = False
                         Return False
                     End If
                 End If
