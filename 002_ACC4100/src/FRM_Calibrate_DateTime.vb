@@ -83,13 +83,14 @@ Public Class Frm_Calibrate_DateTime
             Exit Sub                    '有未完成的RS232命令,退出
         End If
         ReDim JZDataBuf(6)          '缓冲区
-        JZDataBuf(0) = Val(Now.Year.ToString.Substring(2))
-        JZDataBuf(1) = Now.Month
-        JZDataBuf(2) = Now.Day
-        JZDataBuf(3) = Now.DayOfWeek
-        JZDataBuf(4) = Now.Hour
-        JZDataBuf(5) = Now.Minute
-        JZDataBuf(6) = Now.Second
+        Dim pcNow As DateTime = Now
+        JZDataBuf(0) = Val(pcNow.Year.ToString.Substring(2))
+        JZDataBuf(1) = pcNow.Month
+        JZDataBuf(2) = pcNow.Day
+        JZDataBuf(3) = pcNow.DayOfWeek
+        JZDataBuf(4) = pcNow.Hour
+        JZDataBuf(5) = pcNow.Minute
+        JZDataBuf(6) = pcNow.Second
         ComCmd.WriteJZData = 0 + JianKongAddr + 73
     End Sub
 
