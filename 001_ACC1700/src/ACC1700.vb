@@ -715,26 +715,25 @@ Public Class ACC1700
 
             LoadBigConfig(BigConfig_Compressor, xmlDoc)
 
-            ' A missing label element stops the rest of this block, including the string built
-            ' from BigConfig_Module; labels read before it keep their new values and loading
-            ' continues.
+            ' Each label is read on its own: one missing from the file is set to an empty string,
+            ' as a new file has it, and loading continues.
             Try
-                Config_string.传感器1字符串 = xmlDoc.SelectSingleNode("//Sensor1").Attributes("Value").Value
-                Config_string.传感器2字符串 = xmlDoc.SelectSingleNode("//Sensor2").Attributes("Value").Value
+                Config_string.传感器1字符串 = ReadLabel(xmlDoc, "//Sensor1")
+                Config_string.传感器2字符串 = ReadLabel(xmlDoc, "//Sensor2")
 
-                Config_string.传感器3字符串 = xmlDoc.SelectSingleNode("//Sensor3").Attributes("Value").Value
-                Config_string.传感器4字符串 = xmlDoc.SelectSingleNode("//Sensor4").Attributes("Value").Value
-                Config_string.传感器5字符串 = xmlDoc.SelectSingleNode("//Sensor5").Attributes("Value").Value
+                Config_string.传感器3字符串 = ReadLabel(xmlDoc, "//Sensor3")
+                Config_string.传感器4字符串 = ReadLabel(xmlDoc, "//Sensor4")
+                Config_string.传感器5字符串 = ReadLabel(xmlDoc, "//Sensor5")
 
-                Config_string.开关量输入口1显示字符串 = xmlDoc.SelectSingleNode("//Input1Str").Attributes("Value").Value
-                Config_string.开关量输入口2显示字符串 = xmlDoc.SelectSingleNode("//Input2Str").Attributes("Value").Value
-                Config_string.开关量输入口3显示字符串 = xmlDoc.SelectSingleNode("//Input3Str").Attributes("Value").Value
-                Config_string.开关量输入口4显示字符串 = xmlDoc.SelectSingleNode("//Input4Str").Attributes("Value").Value
-                Config_string.开关量输入口5显示字符串 = xmlDoc.SelectSingleNode("//Input5Str").Attributes("Value").Value
+                Config_string.开关量输入口1显示字符串 = ReadLabel(xmlDoc, "//Input1Str")
+                Config_string.开关量输入口2显示字符串 = ReadLabel(xmlDoc, "//Input2Str")
+                Config_string.开关量输入口3显示字符串 = ReadLabel(xmlDoc, "//Input3Str")
+                Config_string.开关量输入口4显示字符串 = ReadLabel(xmlDoc, "//Input4Str")
+                Config_string.开关量输入口5显示字符串 = ReadLabel(xmlDoc, "//Input5Str")
 
-                Config_string.维护8标签 = xmlDoc.SelectSingleNode("//Maintain8Str").Attributes("Value").Value
-                Config_string.维护9标签 = xmlDoc.SelectSingleNode("//Maintain9Str").Attributes("Value").Value
-                Config_string.维护10标签 = xmlDoc.SelectSingleNode("//Maintain10Str").Attributes("Value").Value
+                Config_string.维护8标签 = ReadLabel(xmlDoc, "//Maintain8Str")
+                Config_string.维护9标签 = ReadLabel(xmlDoc, "//Maintain9Str")
+                Config_string.维护10标签 = ReadLabel(xmlDoc, "//Maintain10Str")
                 Config_string.蓝牙名称 = RWWords_ACC1700.string_Conversion_B(BigConfig_Module, 30, True)   '名称是30个字符
             Catch ex As Exception
 
