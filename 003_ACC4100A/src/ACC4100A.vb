@@ -616,23 +616,23 @@ Public Class ACC4100A
             LoadBigConfig(Define_ACC4100A.BigConfig_Maintenance, xmlDoc)
             LoadBigConfig(Define_ACC4100A.BigConfig_Maintain, xmlDoc)
             LoadBigConfig(Define_ACC4100A.BigConfig_Compressor, xmlDoc)
-            ' Labels are read one by one and a missing element ends the block silently, so labels
-            ' before it take the file's values and labels after it keep their current ones.
+            ' Each label is read on its own: one missing from the file is set to an empty string,
+            ' as a new file has it.
             Try
-                Config_string.传感器5字符串 = xmlDoc.SelectSingleNode("//Sensor1Str").Attributes("Value").Value
-                Config_string.传感器6字符串 = xmlDoc.SelectSingleNode("//Sensor2Str").Attributes("Value").Value
-                Config_string.传感器7字符串 = xmlDoc.SelectSingleNode("//Sensor3Str").Attributes("Value").Value
-                Config_string.传感器8字符串 = xmlDoc.SelectSingleNode("//Sensor4Str").Attributes("Value").Value
+                Config_string.传感器5字符串 = ReadLabel(xmlDoc, "//Sensor1Str")
+                Config_string.传感器6字符串 = ReadLabel(xmlDoc, "//Sensor2Str")
+                Config_string.传感器7字符串 = ReadLabel(xmlDoc, "//Sensor3Str")
+                Config_string.传感器8字符串 = ReadLabel(xmlDoc, "//Sensor4Str")
 
-                Config_string.开关量输入口1显示字符串 = xmlDoc.SelectSingleNode("//Input1Str").Attributes("Value").Value
-                Config_string.开关量输入口2显示字符串 = xmlDoc.SelectSingleNode("//Input2Str").Attributes("Value").Value
-                Config_string.开关量输入口3显示字符串 = xmlDoc.SelectSingleNode("//Input3Str").Attributes("Value").Value
-                Config_string.开关量输入口4显示字符串 = xmlDoc.SelectSingleNode("//Input4Str").Attributes("Value").Value
-                Config_string.开关量输入口5显示字符串 = xmlDoc.SelectSingleNode("//Input5Str").Attributes("Value").Value
+                Config_string.开关量输入口1显示字符串 = ReadLabel(xmlDoc, "//Input1Str")
+                Config_string.开关量输入口2显示字符串 = ReadLabel(xmlDoc, "//Input2Str")
+                Config_string.开关量输入口3显示字符串 = ReadLabel(xmlDoc, "//Input3Str")
+                Config_string.开关量输入口4显示字符串 = ReadLabel(xmlDoc, "//Input4Str")
+                Config_string.开关量输入口5显示字符串 = ReadLabel(xmlDoc, "//Input5Str")
 
-                Config_string.维护8标签 = xmlDoc.SelectSingleNode("//Maintain8Str").Attributes("Value").Value
-                Config_string.维护9标签 = xmlDoc.SelectSingleNode("//Maintain9Str").Attributes("Value").Value
-                Config_string.维护10标签 = xmlDoc.SelectSingleNode("//Maintain10Str").Attributes("Value").Value
+                Config_string.维护8标签 = ReadLabel(xmlDoc, "//Maintain8Str")
+                Config_string.维护9标签 = ReadLabel(xmlDoc, "//Maintain9Str")
+                Config_string.维护10标签 = ReadLabel(xmlDoc, "//Maintain10Str")
 
             Catch ex As Exception
 
