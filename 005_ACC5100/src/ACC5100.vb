@@ -861,57 +861,57 @@ Public Class ACC5100
             LoadBigConfig(BigConfig_Maintain, xmlDoc)
             LoadBigConfig(BigConfig_Compressor, xmlDoc)
             LoadBigConfig(BigConfig_RDCurve, xmlDoc)
-            ' Labels are optional. The first missing element stops this block. Labels assigned
-            ' before it keep the file's text, and those after it keep their current values. The
-            ' settings already loaded still count, and the function can still return True.
+            ' Labels are optional. Each is read on its own: one missing from the file is set to an
+            ' empty string, as a new file has it. The settings already loaded still count, and the
+            ' function can still return True.
             Try
-                Config_string.传感器5字符串 = xmlDoc.SelectSingleNode("//Sensor1Str").Attributes("Value").Value
-                Config_string.传感器6字符串 = xmlDoc.SelectSingleNode("//Sensor2Str").Attributes("Value").Value
-                Config_string.传感器7字符串 = xmlDoc.SelectSingleNode("//Sensor3Str").Attributes("Value").Value
-                Config_string.传感器8字符串 = xmlDoc.SelectSingleNode("//Sensor4Str").Attributes("Value").Value
-                Config_string.传感器9字符串 = xmlDoc.SelectSingleNode("//Sensor5Str").Attributes("Value").Value
-                Config_string.传感器10字符串 = xmlDoc.SelectSingleNode("//Sensor6Str").Attributes("Value").Value
-                Config_string.开关量输入口1显示字符串 = xmlDoc.SelectSingleNode("//Input1Str").Attributes("Value").Value
-                Config_string.开关量输入口2显示字符串 = xmlDoc.SelectSingleNode("//Input2Str").Attributes("Value").Value
-                Config_string.开关量输入口3显示字符串 = xmlDoc.SelectSingleNode("//Input3Str").Attributes("Value").Value
-                Config_string.开关量输入口4显示字符串 = xmlDoc.SelectSingleNode("//Input4Str").Attributes("Value").Value
-                Config_string.开关量输入口5显示字符串 = xmlDoc.SelectSingleNode("//Input5Str").Attributes("Value").Value
-                Config_string.维护1标签 = xmlDoc.SelectSingleNode("//Maintain1Str").Attributes("Value").Value
-                Config_string.维护2标签 = xmlDoc.SelectSingleNode("//Maintain2Str").Attributes("Value").Value
-                Config_string.维护3标签 = xmlDoc.SelectSingleNode("//Maintain3Str").Attributes("Value").Value
-                Config_string.维护4标签 = xmlDoc.SelectSingleNode("//Maintain4Str").Attributes("Value").Value
-                Config_string.维护5标签 = xmlDoc.SelectSingleNode("//Maintain5Str").Attributes("Value").Value
-                Config_string.维护6标签 = xmlDoc.SelectSingleNode("//Maintain6Str").Attributes("Value").Value
-                Config_string.维护7标签 = xmlDoc.SelectSingleNode("//Maintain7Str").Attributes("Value").Value
-                Config_string.维护8标签 = xmlDoc.SelectSingleNode("//Maintain8Str").Attributes("Value").Value
-                Config_string.维护9标签 = xmlDoc.SelectSingleNode("//Maintain9Str").Attributes("Value").Value
-                Config_string.维护10标签 = xmlDoc.SelectSingleNode("//Maintain10Str").Attributes("Value").Value
-                Config_string.控制器描述 = xmlDoc.SelectSingleNode("//Strs/Module").Attributes("Value").Value
+                Config_string.传感器5字符串 = ReadLabel(xmlDoc, "//Sensor1Str")
+                Config_string.传感器6字符串 = ReadLabel(xmlDoc, "//Sensor2Str")
+                Config_string.传感器7字符串 = ReadLabel(xmlDoc, "//Sensor3Str")
+                Config_string.传感器8字符串 = ReadLabel(xmlDoc, "//Sensor4Str")
+                Config_string.传感器9字符串 = ReadLabel(xmlDoc, "//Sensor5Str")
+                Config_string.传感器10字符串 = ReadLabel(xmlDoc, "//Sensor6Str")
+                Config_string.开关量输入口1显示字符串 = ReadLabel(xmlDoc, "//Input1Str")
+                Config_string.开关量输入口2显示字符串 = ReadLabel(xmlDoc, "//Input2Str")
+                Config_string.开关量输入口3显示字符串 = ReadLabel(xmlDoc, "//Input3Str")
+                Config_string.开关量输入口4显示字符串 = ReadLabel(xmlDoc, "//Input4Str")
+                Config_string.开关量输入口5显示字符串 = ReadLabel(xmlDoc, "//Input5Str")
+                Config_string.维护1标签 = ReadLabel(xmlDoc, "//Maintain1Str")
+                Config_string.维护2标签 = ReadLabel(xmlDoc, "//Maintain2Str")
+                Config_string.维护3标签 = ReadLabel(xmlDoc, "//Maintain3Str")
+                Config_string.维护4标签 = ReadLabel(xmlDoc, "//Maintain4Str")
+                Config_string.维护5标签 = ReadLabel(xmlDoc, "//Maintain5Str")
+                Config_string.维护6标签 = ReadLabel(xmlDoc, "//Maintain6Str")
+                Config_string.维护7标签 = ReadLabel(xmlDoc, "//Maintain7Str")
+                Config_string.维护8标签 = ReadLabel(xmlDoc, "//Maintain8Str")
+                Config_string.维护9标签 = ReadLabel(xmlDoc, "//Maintain9Str")
+                Config_string.维护10标签 = ReadLabel(xmlDoc, "//Maintain10Str")
+                Config_string.控制器描述 = ReadLabel(xmlDoc, "//Strs/Module")
 
                 ' A file with no _Other elements loads all the primary labels above and stops at
                 ' this line.
-                Config_string.传感器5字符串_Other = xmlDoc.SelectSingleNode("//Sensor1Str_Other").Attributes("Value").Value
-                Config_string.传感器6字符串_Other = xmlDoc.SelectSingleNode("//Sensor2Str_Other").Attributes("Value").Value
-                Config_string.传感器7字符串_Other = xmlDoc.SelectSingleNode("//Sensor3Str_Other").Attributes("Value").Value
-                Config_string.传感器8字符串_Other = xmlDoc.SelectSingleNode("//Sensor4Str_Other").Attributes("Value").Value
-                Config_string.传感器9字符串_Other = xmlDoc.SelectSingleNode("//Sensor5Str_Other").Attributes("Value").Value
-                Config_string.传感器10字符串_Other = xmlDoc.SelectSingleNode("//Sensor6Str_Other").Attributes("Value").Value
-                Config_string.开关量输入口1显示字符串_Other = xmlDoc.SelectSingleNode("//Input1Str_Other").Attributes("Value").Value
-                Config_string.开关量输入口2显示字符串_Other = xmlDoc.SelectSingleNode("//Input2Str_Other").Attributes("Value").Value
-                Config_string.开关量输入口3显示字符串_Other = xmlDoc.SelectSingleNode("//Input3Str_Other").Attributes("Value").Value
-                Config_string.开关量输入口4显示字符串_Other = xmlDoc.SelectSingleNode("//Input4Str_Other").Attributes("Value").Value
-                Config_string.开关量输入口5显示字符串_Other = xmlDoc.SelectSingleNode("//Input5Str_Other").Attributes("Value").Value
-                Config_string.维护1标签_Other = xmlDoc.SelectSingleNode("//Maintain1Str_Other").Attributes("Value").Value
-                Config_string.维护2标签_Other = xmlDoc.SelectSingleNode("//Maintain2Str_Other").Attributes("Value").Value
-                Config_string.维护3标签_Other = xmlDoc.SelectSingleNode("//Maintain3Str_Other").Attributes("Value").Value
-                Config_string.维护4标签_Other = xmlDoc.SelectSingleNode("//Maintain4Str_Other").Attributes("Value").Value
-                Config_string.维护5标签_Other = xmlDoc.SelectSingleNode("//Maintain5Str_Other").Attributes("Value").Value
-                Config_string.维护6标签_Other = xmlDoc.SelectSingleNode("//Maintain6Str_Other").Attributes("Value").Value
-                Config_string.维护7标签_Other = xmlDoc.SelectSingleNode("//Maintain7Str_Other").Attributes("Value").Value
-                Config_string.维护8标签_Other = xmlDoc.SelectSingleNode("//Maintain8Str_Other").Attributes("Value").Value
-                Config_string.维护9标签_Other = xmlDoc.SelectSingleNode("//Maintain9Str_Other").Attributes("Value").Value
-                Config_string.维护10标签_Other = xmlDoc.SelectSingleNode("//Maintain10Str_Other").Attributes("Value").Value
-                Config_string.控制器描述_Other = xmlDoc.SelectSingleNode("//Module_Other").Attributes("Value").Value
+                Config_string.传感器5字符串_Other = ReadLabel(xmlDoc, "//Sensor1Str_Other")
+                Config_string.传感器6字符串_Other = ReadLabel(xmlDoc, "//Sensor2Str_Other")
+                Config_string.传感器7字符串_Other = ReadLabel(xmlDoc, "//Sensor3Str_Other")
+                Config_string.传感器8字符串_Other = ReadLabel(xmlDoc, "//Sensor4Str_Other")
+                Config_string.传感器9字符串_Other = ReadLabel(xmlDoc, "//Sensor5Str_Other")
+                Config_string.传感器10字符串_Other = ReadLabel(xmlDoc, "//Sensor6Str_Other")
+                Config_string.开关量输入口1显示字符串_Other = ReadLabel(xmlDoc, "//Input1Str_Other")
+                Config_string.开关量输入口2显示字符串_Other = ReadLabel(xmlDoc, "//Input2Str_Other")
+                Config_string.开关量输入口3显示字符串_Other = ReadLabel(xmlDoc, "//Input3Str_Other")
+                Config_string.开关量输入口4显示字符串_Other = ReadLabel(xmlDoc, "//Input4Str_Other")
+                Config_string.开关量输入口5显示字符串_Other = ReadLabel(xmlDoc, "//Input5Str_Other")
+                Config_string.维护1标签_Other = ReadLabel(xmlDoc, "//Maintain1Str_Other")
+                Config_string.维护2标签_Other = ReadLabel(xmlDoc, "//Maintain2Str_Other")
+                Config_string.维护3标签_Other = ReadLabel(xmlDoc, "//Maintain3Str_Other")
+                Config_string.维护4标签_Other = ReadLabel(xmlDoc, "//Maintain4Str_Other")
+                Config_string.维护5标签_Other = ReadLabel(xmlDoc, "//Maintain5Str_Other")
+                Config_string.维护6标签_Other = ReadLabel(xmlDoc, "//Maintain6Str_Other")
+                Config_string.维护7标签_Other = ReadLabel(xmlDoc, "//Maintain7Str_Other")
+                Config_string.维护8标签_Other = ReadLabel(xmlDoc, "//Maintain8Str_Other")
+                Config_string.维护9标签_Other = ReadLabel(xmlDoc, "//Maintain9Str_Other")
+                Config_string.维护10标签_Other = ReadLabel(xmlDoc, "//Maintain10Str_Other")
+                Config_string.控制器描述_Other = ReadLabel(xmlDoc, "//Module_Other")
             Catch ex As Exception
 
             End Try
