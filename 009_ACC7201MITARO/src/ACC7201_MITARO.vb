@@ -1002,73 +1002,72 @@ Public Class ACC7201_MITARO
             LoadBigConfig(BigConfig_AIN8, xmlDoc)
             LoadBigConfig(BigConfig_Exp, xmlDoc)
             LoadBigConfig(BigConfig_AIN8_2, xmlDoc)
-            ' Each missing string element throws and is swallowed here. Labels read before it keep
-            ' the file's values, and labels after it keep their current values. The rest of the
-            ' load still continues, so files lacking the later groups, such as AIN8_2 or the _Str
-            ' set, still load.
+            ' Each label is read on its own: one missing from the file is set to an empty string,
+            ' as a new file has it. The rest of the load still continues, so files lacking the
+            ' later groups, such as AIN8_2 or the _Str set, still load.
             Try
-                Define_ACC7201_MITARO.Config_string.传感器3字符串 = xmlDoc.SelectSingleNode("//Sensor3Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器4字符串 = xmlDoc.SelectSingleNode("//Sensor4Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器5字符串 = xmlDoc.SelectSingleNode("//Sensor5Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器6字符串 = xmlDoc.SelectSingleNode("//Sensor6Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器7字符串 = xmlDoc.SelectSingleNode("//Sensor7Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器8字符串 = xmlDoc.SelectSingleNode("//Sensor8Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器9字符串 = xmlDoc.SelectSingleNode("//Sensor9Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器10字符串 = xmlDoc.SelectSingleNode("//Sensor10Str").Attributes("Value").Value
+                Define_ACC7201_MITARO.Config_string.传感器3字符串 = ReadLabel(xmlDoc, "//Sensor3Str")
+                Define_ACC7201_MITARO.Config_string.传感器4字符串 = ReadLabel(xmlDoc, "//Sensor4Str")
+                Define_ACC7201_MITARO.Config_string.传感器5字符串 = ReadLabel(xmlDoc, "//Sensor5Str")
+                Define_ACC7201_MITARO.Config_string.传感器6字符串 = ReadLabel(xmlDoc, "//Sensor6Str")
+                Define_ACC7201_MITARO.Config_string.传感器7字符串 = ReadLabel(xmlDoc, "//Sensor7Str")
+                Define_ACC7201_MITARO.Config_string.传感器8字符串 = ReadLabel(xmlDoc, "//Sensor8Str")
+                Define_ACC7201_MITARO.Config_string.传感器9字符串 = ReadLabel(xmlDoc, "//Sensor9Str")
+                Define_ACC7201_MITARO.Config_string.传感器10字符串 = ReadLabel(xmlDoc, "//Sensor10Str")
 
-                Define_ACC7201_MITARO.Config_string.开关量输入口1显示字符串 = xmlDoc.SelectSingleNode("//Input1Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口2显示字符串 = xmlDoc.SelectSingleNode("//Input2Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口3显示字符串 = xmlDoc.SelectSingleNode("//Input3Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口4显示字符串 = xmlDoc.SelectSingleNode("//Input4Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口5显示字符串 = xmlDoc.SelectSingleNode("//Input5Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口6显示字符串 = xmlDoc.SelectSingleNode("//Input6Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口7显示字符串 = xmlDoc.SelectSingleNode("//Input7Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口8显示字符串 = xmlDoc.SelectSingleNode("//Input8Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口9显示字符串 = xmlDoc.SelectSingleNode("//Input9Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口10显示字符串 = xmlDoc.SelectSingleNode("//Input10Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.维护8标签 = xmlDoc.SelectSingleNode("//Maintain8Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.维护9标签 = xmlDoc.SelectSingleNode("//Maintain9Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.维护10标签 = xmlDoc.SelectSingleNode("//Maintain10Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8传感器1字符串 = xmlDoc.SelectSingleNode("//AIN81Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8传感器2字符串 = xmlDoc.SelectSingleNode("//AIN82Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8传感器3字符串 = xmlDoc.SelectSingleNode("//AIN83Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8传感器4字符串 = xmlDoc.SelectSingleNode("//AIN84Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8传感器5字符串 = xmlDoc.SelectSingleNode("//AIN85Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8传感器6字符串 = xmlDoc.SelectSingleNode("//AIN86Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8传感器7字符串 = xmlDoc.SelectSingleNode("//AIN87Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8传感器8字符串 = xmlDoc.SelectSingleNode("//AIN88Str").Attributes("Value").Value
+                Define_ACC7201_MITARO.Config_string.开关量输入口1显示字符串 = ReadLabel(xmlDoc, "//Input1Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口2显示字符串 = ReadLabel(xmlDoc, "//Input2Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口3显示字符串 = ReadLabel(xmlDoc, "//Input3Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口4显示字符串 = ReadLabel(xmlDoc, "//Input4Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口5显示字符串 = ReadLabel(xmlDoc, "//Input5Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口6显示字符串 = ReadLabel(xmlDoc, "//Input6Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口7显示字符串 = ReadLabel(xmlDoc, "//Input7Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口8显示字符串 = ReadLabel(xmlDoc, "//Input8Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口9显示字符串 = ReadLabel(xmlDoc, "//Input9Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口10显示字符串 = ReadLabel(xmlDoc, "//Input10Str")
+                Define_ACC7201_MITARO.Config_string.维护8标签 = ReadLabel(xmlDoc, "//Maintain8Str")
+                Define_ACC7201_MITARO.Config_string.维护9标签 = ReadLabel(xmlDoc, "//Maintain9Str")
+                Define_ACC7201_MITARO.Config_string.维护10标签 = ReadLabel(xmlDoc, "//Maintain10Str")
+                Define_ACC7201_MITARO.Config_string.AIN8传感器1字符串 = ReadLabel(xmlDoc, "//AIN81Str")
+                Define_ACC7201_MITARO.Config_string.AIN8传感器2字符串 = ReadLabel(xmlDoc, "//AIN82Str")
+                Define_ACC7201_MITARO.Config_string.AIN8传感器3字符串 = ReadLabel(xmlDoc, "//AIN83Str")
+                Define_ACC7201_MITARO.Config_string.AIN8传感器4字符串 = ReadLabel(xmlDoc, "//AIN84Str")
+                Define_ACC7201_MITARO.Config_string.AIN8传感器5字符串 = ReadLabel(xmlDoc, "//AIN85Str")
+                Define_ACC7201_MITARO.Config_string.AIN8传感器6字符串 = ReadLabel(xmlDoc, "//AIN86Str")
+                Define_ACC7201_MITARO.Config_string.AIN8传感器7字符串 = ReadLabel(xmlDoc, "//AIN87Str")
+                Define_ACC7201_MITARO.Config_string.AIN8传感器8字符串 = ReadLabel(xmlDoc, "//AIN88Str")
 
-                Define_ACC7201_MITARO.Config_string.AIN8_2传感器1字符串 = xmlDoc.SelectSingleNode("//AIN8_2_1Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8_2传感器2字符串 = xmlDoc.SelectSingleNode("//AIN8_2_2Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8_2传感器3字符串 = xmlDoc.SelectSingleNode("//AIN8_2_3Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8_2传感器4字符串 = xmlDoc.SelectSingleNode("//AIN8_2_4Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8_2传感器5字符串 = xmlDoc.SelectSingleNode("//AIN8_2_5Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8_2传感器6字符串 = xmlDoc.SelectSingleNode("//AIN8_2_6Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8_2传感器7字符串 = xmlDoc.SelectSingleNode("//AIN8_2_7Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.AIN8_2传感器8字符串 = xmlDoc.SelectSingleNode("//AIN8_2_8Str").Attributes("Value").Value
+                Define_ACC7201_MITARO.Config_string.AIN8_2传感器1字符串 = ReadLabel(xmlDoc, "//AIN8_2_1Str")
+                Define_ACC7201_MITARO.Config_string.AIN8_2传感器2字符串 = ReadLabel(xmlDoc, "//AIN8_2_2Str")
+                Define_ACC7201_MITARO.Config_string.AIN8_2传感器3字符串 = ReadLabel(xmlDoc, "//AIN8_2_3Str")
+                Define_ACC7201_MITARO.Config_string.AIN8_2传感器4字符串 = ReadLabel(xmlDoc, "//AIN8_2_4Str")
+                Define_ACC7201_MITARO.Config_string.AIN8_2传感器5字符串 = ReadLabel(xmlDoc, "//AIN8_2_5Str")
+                Define_ACC7201_MITARO.Config_string.AIN8_2传感器6字符串 = ReadLabel(xmlDoc, "//AIN8_2_6Str")
+                Define_ACC7201_MITARO.Config_string.AIN8_2传感器7字符串 = ReadLabel(xmlDoc, "//AIN8_2_7Str")
+                Define_ACC7201_MITARO.Config_string.AIN8_2传感器8字符串 = ReadLabel(xmlDoc, "//AIN8_2_8Str")
 
 
-                Define_ACC7201_MITARO.Config_string.传感器3字符串_Str = xmlDoc.SelectSingleNode("//Sensor3Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器4字符串_Str = xmlDoc.SelectSingleNode("//Sensor4Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器5字符串_Str = xmlDoc.SelectSingleNode("//Sensor5Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器6字符串_Str = xmlDoc.SelectSingleNode("//Sensor6Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器7字符串_Str = xmlDoc.SelectSingleNode("//Sensor7Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器8字符串_Str = xmlDoc.SelectSingleNode("//Sensor8Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器9字符串_Str = xmlDoc.SelectSingleNode("//Sensor9Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.传感器10字符串_Str = xmlDoc.SelectSingleNode("//Sensor10Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口1显示字符串_Str = xmlDoc.SelectSingleNode("//Input1Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口2显示字符串_Str = xmlDoc.SelectSingleNode("//Input2Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口3显示字符串_Str = xmlDoc.SelectSingleNode("//Input3Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口4显示字符串_Str = xmlDoc.SelectSingleNode("//Input4Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口5显示字符串_Str = xmlDoc.SelectSingleNode("//Input5Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口6显示字符串_Str = xmlDoc.SelectSingleNode("//Input6Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口7显示字符串_Str = xmlDoc.SelectSingleNode("//Input7Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口8显示字符串_Str = xmlDoc.SelectSingleNode("//Input8Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口9显示字符串_Str = xmlDoc.SelectSingleNode("//Input9Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.开关量输入口10显示字符串_Str = xmlDoc.SelectSingleNode("//Input10Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.维护8标签_Str = xmlDoc.SelectSingleNode("//Maintain8Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.维护9标签_Str = xmlDoc.SelectSingleNode("//Maintain9Str_Str").Attributes("Value").Value
-                Define_ACC7201_MITARO.Config_string.维护10标签_Str = xmlDoc.SelectSingleNode("//Maintain10Str_Str").Attributes("Value").Value
+                Define_ACC7201_MITARO.Config_string.传感器3字符串_Str = ReadLabel(xmlDoc, "//Sensor3Str_Str")
+                Define_ACC7201_MITARO.Config_string.传感器4字符串_Str = ReadLabel(xmlDoc, "//Sensor4Str_Str")
+                Define_ACC7201_MITARO.Config_string.传感器5字符串_Str = ReadLabel(xmlDoc, "//Sensor5Str_Str")
+                Define_ACC7201_MITARO.Config_string.传感器6字符串_Str = ReadLabel(xmlDoc, "//Sensor6Str_Str")
+                Define_ACC7201_MITARO.Config_string.传感器7字符串_Str = ReadLabel(xmlDoc, "//Sensor7Str_Str")
+                Define_ACC7201_MITARO.Config_string.传感器8字符串_Str = ReadLabel(xmlDoc, "//Sensor8Str_Str")
+                Define_ACC7201_MITARO.Config_string.传感器9字符串_Str = ReadLabel(xmlDoc, "//Sensor9Str_Str")
+                Define_ACC7201_MITARO.Config_string.传感器10字符串_Str = ReadLabel(xmlDoc, "//Sensor10Str_Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口1显示字符串_Str = ReadLabel(xmlDoc, "//Input1Str_Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口2显示字符串_Str = ReadLabel(xmlDoc, "//Input2Str_Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口3显示字符串_Str = ReadLabel(xmlDoc, "//Input3Str_Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口4显示字符串_Str = ReadLabel(xmlDoc, "//Input4Str_Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口5显示字符串_Str = ReadLabel(xmlDoc, "//Input5Str_Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口6显示字符串_Str = ReadLabel(xmlDoc, "//Input6Str_Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口7显示字符串_Str = ReadLabel(xmlDoc, "//Input7Str_Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口8显示字符串_Str = ReadLabel(xmlDoc, "//Input8Str_Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口9显示字符串_Str = ReadLabel(xmlDoc, "//Input9Str_Str")
+                Define_ACC7201_MITARO.Config_string.开关量输入口10显示字符串_Str = ReadLabel(xmlDoc, "//Input10Str_Str")
+                Define_ACC7201_MITARO.Config_string.维护8标签_Str = ReadLabel(xmlDoc, "//Maintain8Str_Str")
+                Define_ACC7201_MITARO.Config_string.维护9标签_Str = ReadLabel(xmlDoc, "//Maintain9Str_Str")
+                Define_ACC7201_MITARO.Config_string.维护10标签_Str = ReadLabel(xmlDoc, "//Maintain10Str_Str")
 
             Catch ex As Exception
 
