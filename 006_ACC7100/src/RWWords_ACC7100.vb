@@ -665,7 +665,7 @@ Module RWWords_ACC7100
                     S_Word = Mid(inString, i, 1)
                     ' New scheme: a glyph becomes two bytes, lead byte first, and any other
                     ' character takes one byte from Asc.
-                    If AscW(S_Word) >= &HFA Or Asc(S_Word) < &H0 Then
+                    If AscW(S_Word) >= &HF0 Or Asc(S_Word) < &H0 Then
                         Word_Code = InStr(ZK_Info.FixZk_Str, S_Word, CompareMethod.Binary)
                         If Word_Code = 0 Then
                             Word_Code = InStr(ZK_Info.NewZK_Str, S_Word, CompareMethod.Binary)
