@@ -72,6 +72,7 @@ Public Class ConfigPage
         Curve_MPa = False
         dlg.Tag = sensorIndex
         dlg.ShowDialog()
+        dlg.Dispose()
     End Sub
 
     ''' <summary>A register holding an item index of a list (three languages).</summary>
