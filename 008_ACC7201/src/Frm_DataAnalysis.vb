@@ -82,5 +82,6 @@ Public Class Frm_DataAnalysis
         Dim frm As New Frm_ReadLog
         frm.Tag = data
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 End Class
