@@ -273,7 +273,7 @@ Partial Public Class Frm_GensState
                     If RealTimeData(62) = &H7FFF Then
                         LblV_61.Text = "++++%,++++L"
                     ElseIf RealTimeData(62) = &H7FFE Then
-                        LblV_61.Text = "++++%,++++L"
+                        LblV_61.Text = "####%,####L"
                     Else
                         ' When sensor config entry 454 is 1, litres are derived as percent *
                         ' Capacity / 100, so 60% of 500 gives "60%,300L".
@@ -283,7 +283,7 @@ Partial Public Class Frm_GensState
                     If RealTimeData(62) = &H7FFF Then
                         LblV_61.Text = "++++%"
                     ElseIf RealTimeData(62) = &H7FFE Then
-                        LblV_61.Text = "++++%"
+                        LblV_61.Text = "####%"
                     Else
                         LblV_61.Text = RealTimeData(62) & "%"
                     End If
