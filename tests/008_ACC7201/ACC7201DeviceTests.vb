@@ -137,4 +137,69 @@ Public Class ACC7201DeviceTests
         Assert.Equal("1450r/min", g(5, 0).Value)
         Common.fr.Close()
     End Sub
+
+    <Fact>
+    Public Sub BlackBox_WithMoreThanSixEvents_ReadsEveryRecord()
+        Assert.True(Common_ACC7200.ReadWriteData(1, 6, 30000, 7))
+        Try
+            Common.ComCmd.ReadMoreEventLog_Big = True
+            Cycle(P, 400, Function() Not Common.ComCmd.ReadMoreEventLog_Big)
+            Assert.Equal(7, Mod_MoreEvent.MoreEventRecord_Big.Length)
+            Assert.All(Mod_MoreEvent.MoreEventRecord_Big, Sub(r) Assert.NotNull(r.EventDate))
+        Finally
+            Common_ACC7200.ReadWriteData(1, 6, 30000, 1)
+        End Try
+    End Sub
+End Class
+
+''' <summary>Pages and dialogs of ACC7201 and ACC7201-ZB-ZJ that need no device.</summary>
+<Collection("ACC7201")>
+Public Class ACC7201PageTests
+
+    <Fact>
+    Public Sub CurveDialog_WithFewerPoints_EditingTheLastYKeepsItAndPadsTheRest()
+        Dim p As Common = NewPlugin("ACC7201")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        Define_ACC7200.BigConfig_Sensor.ConfigList(2).IndataValue = 1
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("TemperatureSensor", True)(0)))
+        Dim err As Exception = Nothing
+        Dim tm As New Timer With {.Interval = 200}
+        AddHandler tm.Tick, Sub()
+                                Dim f As Frm_curve = Application.OpenForms.OfType(Of Frm_curve)().FirstOrDefault()
+                                If f Is Nothing Then Exit Sub
+                                tm.Stop()
+                                Try
+                                    Dim cb As ComboBox = f.Controls.Find("ComboBox1", True)(0)
+                                    cb.Text = "2"
+                                    cb.Text = "3"
+                                    CType(f.Controls.Find("NumericUpDown11", True)(0), NumericUpDown).Value = 77
+                                Catch ex As Exception
+                                    err = ex
+                                End Try
+                                CType(f.Controls.Find("Button1", True)(0), Button).PerformClick()
+                            End Sub
+        tm.Start()
+        Common.fr.Controls(0).Controls.OfType(Of Button)().Last().PerformClick()
+        Common.fr.Close()
+        Assert.Null(err)
+        Assert.Equal(CUShort(77), Define_ACC7200.BigConfig_Sensor.ConfigList(33).IndataValue)
+    End Sub
+
+    <Theory>
+    <InlineData("ACC7201")>
+    <InlineData("ACC7201-ZB-ZJ")>
+    Public Sub EngineStatus_InvalidFuelLevel_ShowsTheInvalidMarker(ByVal model As String)
+        Dim p As Common = NewPlugin(model)
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Engine Status", True)(0)))
+        Common.Com_Err = False
+        Common.ComData_Err = False
+        Define_ACC7200.RealTimeData(Mod_Enum_ACC7200.RealTimeData.油位) = &H7FFE
+        Common.fr.GetType().GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Common.fr, {Nothing, EventArgs.Empty})
+        Dim lbl As Label = Common.fr.Controls.Find("LblV_61", True)(0)
+        Common.fr.Close()
+        Assert.StartsWith("####%", lbl.Text)
+    End Sub
 End Class
