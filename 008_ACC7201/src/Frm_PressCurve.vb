@@ -226,9 +226,9 @@ Public Class Frm_PressCurve
 
                         ' A dragged point cannot pass its neighbours; it takes the neighbour's X,
                         ' so equal X values can occur while dragging.
-                        If CurrentPoint > 0 And .ValueLists.Items(0).Value(CurrentPoint - 1) > Format(.XScreenToValue(e.x), "0") Then
+                        If CurrentPoint > 0 AndAlso .ValueLists.Items(0).Value(CurrentPoint - 1) > Format(.XScreenToValue(e.x), "0") Then
                             .ValueLists.Items(0).Value(CurrentPoint) = .ValueLists.Items(0).Value(CurrentPoint - 1)
-                        ElseIf CurrentPoint < XYNums - 1 And .ValueLists.Items(0).Value(CurrentPoint + 1) < Format(.XScreenToValue(e.x), "0") Then
+                        ElseIf CurrentPoint < XYNums - 1 AndAlso .ValueLists.Items(0).Value(CurrentPoint + 1) < Format(.XScreenToValue(e.x), "0") Then
                             .ValueLists.Items(0).Value(CurrentPoint) = .ValueLists.Items(0).Value(CurrentPoint + 1)
                         End If
 
