@@ -128,6 +128,7 @@ Partial Public Class Frm_Sensor_1ECUTemp
         Curve_Type = 0
         fm.Tag = Me.Tag + 4
         fm.ShowDialog()
+        fm.Dispose()
         fm.Close()
     End Sub
     ''' <summary>
