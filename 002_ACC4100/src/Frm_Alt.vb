@@ -153,6 +153,7 @@ Public Class Frm_Alt
         ' The curve dialog takes a 1-based set number.
         frm.Tag = index + 1
         frm.ShowDialog()
+        frm.Dispose()
         frm.Close()
     End Sub
 End Class
