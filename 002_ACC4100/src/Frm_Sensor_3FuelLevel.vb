@@ -163,6 +163,7 @@ Public Class Frm_Sensor_3FuelLevel
         Dim f As New Frm_curve
         f.Tag = "0"
         f.ShowDialog()
+        f.Dispose()
         ReadValue()
     End Sub
 End Class
