@@ -158,6 +158,7 @@ Public Class Frm_Sensor_4DischargePressure
         Dim f As New Frm_curve
         f.Tag = "1"
         f.ShowDialog()
+        f.Dispose()
         ReadValue()
     End Sub
 End Class
