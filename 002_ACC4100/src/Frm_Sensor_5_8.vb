@@ -187,6 +187,7 @@ Public Class Frm_Sensor_5_8
         Dim f As New Frm_curve
         f.Tag = CStr(CInt(Me.Tag) + 2)
         f.ShowDialog()
+        f.Dispose()
         ReadValue()
     End Sub
 End Class
