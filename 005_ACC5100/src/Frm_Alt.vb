@@ -141,6 +141,7 @@ Public Class Frm_Alt
         ' The curve editor receives the one-based set number.
         frmRd.Tag = index + 1
         frmRd.ShowDialog()
+        frmRd.Dispose()
         frmRd.Close()
     End Sub
 End Class
