@@ -33,7 +33,7 @@ Public Class Frm_14Temp
 
     Private Sub ReadValue()
         Try
-            If BigConfig_Sensor.ConfigList(475).IndataValue >= -1 AndAlso BigConfig_Sensor.ConfigList(475).IndataValue < ComboBox1.Items.Count Then
+            If BigConfig_Sensor.ConfigList(475).IndataValue < ComboBox1.Items.Count Then
                 ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(475).IndataValue
             End If
             ' Any stored value other than 1 unchecks the box. The change event then enables or
