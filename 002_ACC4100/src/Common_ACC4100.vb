@@ -717,8 +717,6 @@ ReadWritePic_Error:
     End Function
     Public Function ReadModulePassword() As ReadPWResult
 
-        ' A SoftPassword of 318 returns correct without reading the device.
-        If SoftPassword = 318 Then Return ReadPWResult.密码正确
         If Not ReadWriteData(ModAddr, 3, Mod_Enum_ACC4100.Addr_Config_Module + 3, 1, 0) Then
             Return ReadPWResult.通讯失败
         Else

@@ -704,10 +704,6 @@ L1:
     ''' </summary>
     ''' <returns>ReadPWResult</returns>
     Public Function ReadModulePassword() As ReadPWResult
-        ' This value returns success without reading anything from the controller.
-        If SoftPassword = 318 Then '密码318
-            Return ReadPWResult.密码正确
-        End If
         If Not ReadWriteData(ModAddr, &H3, Addr_Config_Module + 3, 1) Then '密码
             Return ReadPWResult.通讯失败
         End If

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Password dialog. With Tag &amp;HFFFF it asks for the lock password and accepts the module's lock
 ''' password (ContrLockPassword) or 318, storing it in SoftLockPassword; otherwise it accepts the
-''' module password (ContrPassword) or 318 and stores it in SoftPassword.
+''' module password (ContrPassword) and stores it in SoftPassword.
 ''' </summary>
 Public Class InPW
 
@@ -20,7 +20,7 @@ Public Class InPW
             End If
             SoftLockPassword = ContrLockPassword
         Else
-            If pw <> ContrPassword And pw <> 318 Then
+            If pw <> ContrPassword Then
                 MsgBox(Common_ACC5100.Info(ParaSet_ACC5100.info_Text.密码错误或无权操作), MsgBoxStyle.Information, Common_ACC5100.Info(ParaSet_ACC5100.info_Text.提示))
                 PasswordTextBox.SelectAll()
                 Return

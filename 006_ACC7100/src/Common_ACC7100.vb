@@ -359,7 +359,6 @@ Module Common_ACC7100
     End Function
 
     Public Function ReadModulePassword() As ReadPWResult
-        If SoftPassword = &H13E Then Return ReadPWResult.密码正确
         If Not ReadWriteData(ModAddr, 3, Addr_Config_Module + 3, 1, 0, -1, 100) Then Return ReadPWResult.通讯失败
         ContrPassword = InData(0)
         If ContrPassword = SoftPassword Then Return ReadPWResult.密码正确

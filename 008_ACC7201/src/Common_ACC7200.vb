@@ -630,7 +630,6 @@ L1:
     End Function
 
     Public Function ReadModulePassword() As ReadPWResult
-        If SoftPassword = &H13E Then Return ReadPWResult.密码正确 '万能密码
         If Not ReadWriteData(ModAddr, &H3, Addr_Config_Module + 3, 1, 0, -1, 100) Then
             Return ReadPWResult.通讯失败
         End If

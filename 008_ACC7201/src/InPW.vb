@@ -38,7 +38,7 @@ Public Class InPW
                 Return
             End If
         Else
-            If Val(ContrPassword) <> Val(PasswordTextBox.Text) And Val(PasswordTextBox.Text) <> 318 Then
+            If Val(ContrPassword) <> Val(PasswordTextBox.Text) Then
                 MsgBox(Common_ACC7200.Info(ParaSet_ACC7200.info_Text.密码错误或无权操作), MsgBoxStyle.Information, Common_ACC7200.Info(ParaSet_ACC7200.info_Text.提示))
                 PasswordTextBox.Focus()
                 PasswordTextBox.SelectAll()

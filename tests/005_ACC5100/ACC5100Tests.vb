@@ -120,9 +120,7 @@ Public Class ACC5100Tests
             Assert.True(Common_ACC5100.ReadEventlog())
             Assert.Empty(Define_ACC5100.EventRecord)
 
-            ' Passwords: 318 passes without the bus, the module's own password (1234 in the preset) passes after reading it.
-            Define_ACC5100.SoftPassword = 318
-            Assert.Equal(Common_ACC5100.ReadPWResult.密码正确, Common_ACC5100.ReadModulePassword())
+            ' Passwords: the module's own password (1234 in the preset) passes after reading it.
             Define_ACC5100.SoftPassword = 1234
             Assert.Equal(Common_ACC5100.ReadPWResult.密码正确, Common_ACC5100.ReadModulePassword())
             Assert.Equal(1234US, Define_ACC5100.ContrPassword)
@@ -163,10 +161,13 @@ Public Class ACC5100Tests
         Try
             Assert.False(Common_ACC5100.ReadWriteData(1, 3, Mod_Enum_ACC5100.JianKongAddr + 65, 2))
             Assert.True(Common.Com_Err)
+            Define_ACC5100.SoftPassword = 318 ' no value passes without reading the module
+            Assert.Equal(Common_ACC5100.ReadPWResult.通讯失败, Common_ACC5100.ReadModulePassword())
             Define_ACC5100.WorkNum = 0
             p.Main_Cycle()
             Assert.False(Common.Com_Err)
         Finally
+            Define_ACC5100.SoftPassword = 0
             Disconnect(procs)
         End Try
     End Sub

@@ -92,8 +92,8 @@ Public Class ACC7100Tests
             Assert.Equal(9US, Define_ACC7100.BigConfig_Timer.ConfigList(4).IndataValue)
             Assert.Equal(1234US, Define_ACC7100.BigConfig_Module.ConfigList(10).IndataValue)
 
-            ' Write configuration writes the changed word (318 is the master password, no dialog).
-            Define_ACC7100.SoftPassword = 318
+            ' Write configuration writes the changed word (the module's own password, no dialog).
+            Define_ACC7100.SoftPassword = 1234
             Define_ACC7100.BigConfig_Timer.ConfigList(4).IndataValue = 42
             Common.ComCmd.WConfig = True
             Cycle(p, 60, Function() Not Common.ComCmd.WConfig)
@@ -130,9 +130,7 @@ Public Class ACC7100Tests
             Assert.True(Mod_MoreEvent.ReadMoreEventlog_Big())
             Assert.Empty(Mod_MoreEvent.MoreEventRecord_Big)
 
-            ' Passwords: 318 passes without the bus, the module's own (1234) after reading it.
-            Assert.Equal(Common_ACC7100.ReadPWResult.密码正确, Common_ACC7100.ReadModulePassword())
-            Define_ACC7100.SoftPassword = 1234
+            ' Passwords: the module's own (1234) passes after reading it.
             Assert.Equal(Common_ACC7100.ReadPWResult.密码正确, Common_ACC7100.ReadModulePassword())
             Assert.Equal(1234US, Define_ACC7100.ContrPassword)
         Finally
@@ -159,8 +157,10 @@ Public Class ACC7100Tests
         Try
             Assert.False(Common_ACC7100.ReadWriteData(1, 3, Mod_Enum_ACC7100.JianKongAddr + 65, 2))
             Assert.True(Common.ComData_Err)
+            Define_ACC7100.SoftPassword = 318 ' no value passes without reading the module
             Assert.Equal(Common_ACC7100.ReadPWResult.通讯失败, Common_ACC7100.ReadModulePassword())
         Finally
+            Define_ACC7100.SoftPassword = 0
             Disconnect(procs)
         End Try
     End Sub
