@@ -271,6 +271,7 @@ Public Class Frm_Cloud
 
 
         ret = pase1(NumericUpDown1.Value, NumericUpDown2.Value, NumericUpDown3.Value)
+        If NumericUpDown1.Value = 0 And TextBox5.Text.StartsWith("-") Then ret = -ret
         TextBox5.Text = Format(ret, "0.000000")
     End Sub
     Private Sub NumericUpDown4_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown4.ValueChanged, NumericUpDown5.ValueChanged, NumericUpDown6.ValueChanged
@@ -290,6 +291,7 @@ Public Class Frm_Cloud
         Handled2 = False
 
         ret = pase1(NumericUpDown4.Value, NumericUpDown5.Value, NumericUpDown6.Value, 90)
+        If NumericUpDown4.Value = 0 And TextBox6.Text.StartsWith("-") Then ret = -ret
         TextBox6.Text = Format(ret, "0.000000")
     End Sub
 
