@@ -262,6 +262,7 @@ Public Class Frm_GSM
         Handled1 = False
         Dim dd As Double
         dd = pase1(NumericUpDown1.Value, NumericUpDown2.Value, NumericUpDown3.Value)
+        If NumericUpDown1.Value = 0 And TextBox9.Text.StartsWith("-") Then dd = -dd
         ' WriteValue reads this text, not the spinners.
         TextBox9.Text = Format(dd, "0.000000")
 
@@ -284,6 +285,7 @@ Public Class Frm_GSM
         Handled2 = False
         Dim dd As Double
         dd = pase1(NumericUpDown4.Value, NumericUpDown5.Value, NumericUpDown6.Value, 90)
+        If NumericUpDown4.Value = 0 And TextBox7.Text.StartsWith("-") Then dd = -dd
         TextBox7.Text = Format(dd, "0.000000")
     End Sub
     ''' <summary>
