@@ -85,6 +85,7 @@ Partial Public Class Frm_GensState
                         End If
                     Next
                 Else
+                    GroupBox3.Visible = True
                     GroupBox3.Enabled = True
                     If RealTimeData(31) = &H7FFF Then
                         LblV_31.Text = "++++kPa"
