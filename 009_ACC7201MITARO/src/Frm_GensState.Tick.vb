@@ -85,6 +85,7 @@ Partial Public Class Frm_GensState
                     End If
                 Next
             Else
+                Me.GroupBox3.Visible = True
                 Me.GroupBox3.Enabled = True
 
                 If Define_ACC7201_MITARO.RealTimeData(Mod_Enum_ACC7201_MITARO.RealTimeData.Engine_主供油压力) = 32767 Then
