@@ -158,4 +158,41 @@ Public Class ACC7201Tests
         Assert.Equal(0D, dragged)
         Assert.True(top >= 1.2, "left axis maximum " & top)
     End Sub
+
+    ''' <summary>-0.5 degrees (just west of the meridian / south of the equator) keeps its sign when the minutes are edited on the Cloud and SGE02-4G pages.</summary>
+    <Fact>
+    Public Sub CoordinateBetweenMinusOneAndZero_KeepsItsSign_AfterAMinutesEdit()
+        NewPlugin("ACC7201")
+        Dim cl = Define_ACC7200.BigConfig_Cloud.ConfigList, gs = Define_ACC7200.BigConfig_GSM.ConfigList
+        cl(60).IndataValue = &HFFF8US : cl(59).IndataValue = &H5EE0US ' -500000 millionths
+        gs(132).IndataValue = &HFFF8US : gs(131).IndataValue = &H5EE0US
+        For Each f As Form In {New Frm_Cloud, New Frm_GSM}
+            f.Show()
+            CType(f.Controls.Find(If(TypeOf f Is Frm_Cloud, "NumericUpDown2", "NumericUpDown5"), True)(0), NumericUpDown).Value = 15
+            f.Close()
+        Next
+        Assert.Equal("-250000", SharedFun.CU16toInt32(cl(60).IndataValue, cl(59).IndataValue))
+        Assert.Equal("-250000", SharedFun.CU16toInt32(gs(132).IndataValue, gs(131).IndataValue))
+    End Sub
+
+    <Theory>
+    <InlineData("ACC7201")>
+    <InlineData("ACC7201-ZB-ZJ")>
+    Public Sub MonitorPage_EngineGroupShowsAgain_AfterACommunicationError(ByVal model As String)
+        Dim p As Common = NewPlugin(model)
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Engine Status", True)(0)))
+        Dim keep As UShort = Define_ACC7200.BigConfig_Engine.ConfigList(0).ModValue
+        Define_ACC7200.BigConfig_Engine.ConfigList(0).ModValue = 1
+        Common.ComData_Err = False
+        For Each err As Boolean In {True, False}
+            Common.Com_Err = err
+            Common.fr.GetType().GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Common.fr, {Nothing, EventArgs.Empty})
+        Next
+        Dim shown As Boolean = Common.fr.Controls.Find("GroupBox3", True)(0).Visible
+        Define_ACC7200.BigConfig_Engine.ConfigList(0).ModValue = keep
+        Common.fr.Close()
+        Assert.True(shown)
+    End Sub
 End Class
