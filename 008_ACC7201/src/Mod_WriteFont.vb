@@ -251,6 +251,7 @@ Module Mod_WriteFont
 
         Dim tmp1 As String = ""
         StrWord = ""
+        StrWordUcode = ""
         For a As Integer = 0 To Unicode_Contr_Normal.Count - 1
             ' Adding 65536 forces five hex digits, so Mid returns four zero-padded ones. For
             ' example, &H41 becomes "10041" and then "0041", and &H4E2D gives "4E2D".
