@@ -268,6 +268,7 @@ Module Mod_WriteFont
 
         tmp1 = ""
         MenuString = ""
+        OtherStrWordUcode = ""
         For a As Integer = 0 To Unicode_Contr_New.Count - 1
             tmp1 = Mid(Hex(Unicode_Contr_New(a) + 65536), 2, 4)
             OtherStrWordUcode &= tmp1
