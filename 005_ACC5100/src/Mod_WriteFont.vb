@@ -297,6 +297,7 @@ Module Mod_WriteFont
         End If
         tmpStr = ""
         Define_ACC5100.StrWord = ""
+        Define_ACC5100.StrWordUcode = ""
         For i = 0 To Unicode_Contr_Normal.Count - 1
             ' Adding 65536 forces five hex digits, so Mid keeps four with leading zeros: &H41
             ' gives "10041" and then "0041".
