@@ -318,6 +318,7 @@ Module Mod_WriteFont
 
         tmpStr = ""
         Define_ACC5100.MenuString = ""
+        Define_ACC5100.OtherStrWordUcode = ""
         For i = 0 To Unicode_Contr_New.Count - 1
             tmpStr = Mid(Hex(Unicode_Contr_New(i) + 65536), 2, 4)
             Define_ACC5100.OtherStrWordUcode = Define_ACC5100.OtherStrWordUcode + tmpStr
