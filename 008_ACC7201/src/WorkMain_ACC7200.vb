@@ -982,8 +982,9 @@ Module WorkMain_ACC7200
                 If ComCmd.ReadUcode = False And ComCmd.ClearLabelStrWord = False Then Exit Select
                 ' ReadUcode is cleared before the read, but a failure sends the cycle to case 1,
                 ' which sets ReadUcode again, so the table is read again after the next good poll.
-                ' ClearLabelStrWord is not cleared here.
+                ' ClearLabelStrWord is cleared with it.
                 ComCmd.ReadUcode = False
+                ComCmd.ClearLabelStrWord = False
                 If Mod_WriteFont.ReadAllUnicode = False Then
                     WorkNum = 0
                     Exit Select
