@@ -1062,6 +1062,7 @@ Module WorkMain_ACC7201_MITARO
                 ' reset through case 1 sets it again, and the read then repeats after the next
                 ' complete poll.
                 Common.ComCmd.ReadUcode = False
+                Common.ComCmd.ClearLabelStrWord = False
                 If Not ReadAllUnicode() Then
                     Define_ACC7201_MITARO.WorkNum = 0
                 Else
