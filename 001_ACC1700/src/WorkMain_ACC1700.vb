@@ -675,6 +675,7 @@ WriteDone:
                     WorkNum = 0
                 Else
                     ComCmd.ReadUcode = False
+                    ComCmd.ClearLabelStrWord = False
                 End If
             Case Else
                 WorkNum = 1
