@@ -137,6 +137,25 @@ Public Class ACC5100Tests
     End Sub
 
     <Fact>
+    Public Sub ReadingTheUnicodeTablesTwice_GivesTheSameCodeStrings()
+        NewPlugin("ACC5100")
+        Dim procs As List(Of Process) = Connect("t5u", "ACC5100")
+        Try
+            ' Counts 1, 1, 1 at 30000; the normal table at 35000, the new one at 30004, the ZiKu one at 32000.
+            Dim regs() As UShort = {30000, 1, 30001, 1, 30002, 1, 35000, &H4E2D, 30004, &H6EE4, 32000, &H82AF}
+            For i As Integer = 0 To regs.Length - 1 Step 2
+                Assert.True(Common_ACC5100.ReadWriteData(0, 6, regs(i), regs(i + 1)))
+            Next
+            Assert.True(Mod_WriteFont.ReadAllUnicode())
+            Assert.True(Mod_WriteFont.ReadAllUnicode())
+            Assert.Equal("4E2D", Define_ACC5100.StrWordUcode)
+            Assert.Equal("6EE482AF", Define_ACC5100.OtherStrWordUcode)
+        Finally
+            Disconnect(procs)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ADtcShutdownEvent_ShowsTheSpnOfBothRegisters()
         Dim p As Common = NewPlugin("ACC5100")
         Dim procs As List(Of Process) = Connect("t5d", "ACC5100")

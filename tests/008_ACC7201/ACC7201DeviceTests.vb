@@ -108,6 +108,25 @@ Public Class ACC7201DeviceTests
     End Sub
 
     <Fact>
+    Public Sub ReadingTheUnicodeTablesTwice_GivesTheSameCodeStrings()
+        ' Counts 2, 1, 1 at 20000; the normal table at 25000, the new one at 20004, the ZiKu one at 22000.
+        Dim regs() As UShort = {20000, 2, 20001, 1, 20002, 1, 25000, &H4E2D, 25001, &H6587, 20004, &H6EE4, 22000, &H82AF}
+        For i As Integer = 0 To regs.Length - 1 Step 2
+            Assert.True(Common_ACC7200.ReadWriteData(1, 6, regs(i), regs(i + 1)))
+        Next
+        Try
+            Assert.True(Mod_WriteFont.ReadAllUnicode())
+            Assert.True(Mod_WriteFont.ReadAllUnicode())
+            Assert.Equal("4E2D6587", Define_ACC7200.StrWordUcode)
+            Assert.Equal("6EE482AF", Define_ACC7200.OtherStrWordUcode)
+        Finally
+            For a As UShort = 20000 To 20002
+                Common_ACC7200.ReadWriteData(1, 6, a, 0)
+            Next
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AnotherModelOnTheLine_IsNotPolled()
         Assert.True(Common_ACC7200.ReadWriteData(1, 6, Mod_Enum_ACC7200.JianKongAddr + 65, 17202))
         Try
