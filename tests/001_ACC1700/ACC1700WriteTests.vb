@@ -60,6 +60,19 @@ Public Class ACC1700WriteTests
     End Sub
 
     <Fact>
+    Public Sub TheLabelClearCommand_IsDoneOnce()
+        Dim procs As List(Of Process) = Nothing
+        Dim p As Common = Start("w3", procs)
+        Try
+            Common.ComCmd.ClearLabelStrWord = True
+            Cycle(p, 40, Function() Not Common.ComCmd.ClearLabelStrWord)
+            Assert.False(Common.ComCmd.ClearLabelStrWord)
+        Finally
+            [Stop](procs)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub WriteConfiguration_AfterOpeningAFileWithAPicture_SendsThePicture()
         Dim procs As List(Of Process) = Nothing
         Dim p As Common = Start("w2", procs)

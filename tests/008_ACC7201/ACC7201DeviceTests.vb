@@ -126,6 +126,23 @@ Public Class ACC7201DeviceTests
         End Try
     End Sub
 
+    <Theory>
+    <InlineData("ACC7201", 17201)>
+    <InlineData("ACC7201-ZB-ZJ", 17202)>
+    Public Sub TheLabelClearCommand_IsDoneOnce(ByVal model As String, ByVal code As UShort)
+        Assert.True(Common_ACC7200.ReadWriteData(1, 6, Mod_Enum_ACC7200.JianKongAddr + 65, code))
+        Try
+            Dim p As Common = NewPlugin(model)
+            Define_ACC7200.WorkNum = 0
+            Cycle(p, 400, Function() Common.MonitorName = model AndAlso Define_ACC7200.WorkNum >= 3)
+            Common.ComCmd.ClearLabelStrWord = True
+            Cycle(p, 40, Function() Not Common.ComCmd.ClearLabelStrWord)
+            Assert.False(Common.ComCmd.ClearLabelStrWord)
+        Finally
+            Common_ACC7200.ReadWriteData(1, 6, Mod_Enum_ACC7200.JianKongAddr + 65, 17201)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AnotherModelOnTheLine_IsNotPolled()
         Assert.True(Common_ACC7200.ReadWriteData(1, 6, Mod_Enum_ACC7200.JianKongAddr + 65, 17202))
