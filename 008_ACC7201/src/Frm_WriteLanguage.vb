@@ -80,7 +80,7 @@ Public Class Frm_WriteLanguage
             fileWriter = My.Computer.FileSystem.OpenTextFileWriter(filename, False, New UnicodeEncoding)
             Dim k As Integer
             For k = 0 To DataGridView1.RowCount - 1
-                Dim Len_T As Integer = Len(DataGridView1(2, k).Value.ToString)
+                Dim Len_T As Integer = Len(CStr(DataGridView1(2, k).Value))
                 Dim Len_C As Integer = 0
                 Dim i As Integer
                 For i = 0 To Len_T - 1
