@@ -18,9 +18,9 @@ Public Class Frm_WriteLanguage
         Try
             While fileReader.Peek >= 0
                 line = fileReader.ReadLine
-                ' Rows are only ever added, never removed. The grid ends with as many rows as the
-                ' longest file loaded, and rows past the end of a shorter file keep their old
-                ' values.
+                ' Rows are only added here. Opening a file empties the grid first, so it ends with
+                ' as many rows as the longer of the two files, and the shorter file's column stays
+                ' empty past its end.
                 If DataGridView1.RowCount <= Row Then
                     DataGridView1.RowCount = Row + 1
                 End If
@@ -152,6 +152,7 @@ Public Class Frm_WriteLanguage
                     ToolStripButton2.Enabled = True
                 End If
 
+                DataGridView1.Rows.Clear()
                 '将原始的语言文件内容装载到第1列
                 If Language = _Language.简体中文 Then
                     ' Column 1 always holds the default texts for the current UI language, loaded
