@@ -195,4 +195,57 @@ Public Class ACC7201Tests
         Common.fr.Close()
         Assert.True(shown)
     End Sub
+
+    ''' <summary>The language page, with the default texts next to the program as the build puts them next to Main.exe.</summary>
+    Private Shared Function LanguagePage() As Frm_WriteLanguage
+        NewPlugin("ACC7201")
+        Dim dir As String = Path.Combine(Application.StartupPath, "ACC7200")
+        Directory.CreateDirectory(dir)
+        For Each f As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ACC7200"))
+            File.Copy(f, Path.Combine(dir, Path.GetFileName(f)), True)
+        Next
+        Dim page As New Frm_WriteLanguage
+        page.Show()
+        Return page
+    End Function
+
+    ''' <summary>Writes the lines to a new .lang file and opens it with the page's Language files button, through the open dialog.</summary>
+    Private Shared Function OpenLanguageFile(ByVal page As Frm_WriteLanguage, ByVal ParamArray lines() As String) As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".lang")
+        IO.File.WriteAllLines(file, lines, Text.Encoding.Unicode)
+        Dim tm As New Timer With {.Interval = 200}
+        AddHandler tm.Tick, Sub()
+                                Dim d As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm")
+                                If d Is Nothing Then Exit Sub
+                                tm.Stop()
+                                d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                            End Sub
+        tm.Start()
+        page.ToolStripButton1.PerformClick()
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub LanguagePage_SavingAFileShorterThanTheDefaults_WritesEveryRow()
+        Dim page As Frm_WriteLanguage = LanguagePage()
+        Dim f As String = OpenLanguageFile(page, "Go")
+        page.ToolStripButton2.PerformClick()
+        page.Close()
+        Dim lines() As String = File.ReadAllLines(f, Text.Encoding.Unicode)
+        File.Delete(f)
+        Assert.Empty(Shown)
+        Assert.Equal(555, lines.Length) ' the default texts' rows
+        Assert.Equal("Go", lines(0))
+    End Sub
+
+    <Fact>
+    Public Sub LanguagePage_ASecondShorterFile_KeepsNoTextOfTheFirst()
+        Dim page As Frm_WriteLanguage = LanguagePage()
+        File.Delete(OpenLanguageFile(page, "Start", "Stop"))
+        File.Delete(OpenLanguageFile(page, "Go"))
+        Dim second As Object = page.DataGridView1(2, 1).Value
+        page.Close()
+        Assert.Null(second)
+    End Sub
 End Class
