@@ -121,6 +121,7 @@ Public Class Frm_ReadLog
         If e.Item.Checked Then  '选中时，需要显示最新的曲线
             ' The setting is stored before LoadCurve because the rescale only reads slots that are
             ' not -1.
+            If e.Item.Index = My.Settings.Series0 Or e.Item.Index = My.Settings.Series1 Or e.Item.Index = My.Settings.Series2 Then Exit Sub '已在曲线上(加载时勾选)
             If My.Settings.Series0 = -1 Then
                 My.Settings.Series0 = e.Item.Index
                 My.Settings.Save()
