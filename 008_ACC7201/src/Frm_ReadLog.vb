@@ -213,11 +213,11 @@ Public Class Frm_ReadLog
                 If (DisplayData(My.Settings.Series2, PtIdx) > MaxY) Then MaxY = DisplayData(My.Settings.Series2, PtIdx)
             End If
         Next
-        ' Example: points from 0 to 250 give MinY -20 and MaxY 300, so the axis spans -18 to 330.
+        ' Example: points from 0 to 250 give MinY -20 and MaxY 300, so the axis spans -22 to 330.
         If MinY = 0 Then MinY = -20 '至少有20℃的最小值
         If MaxY < 300 Then MaxY = 300
 
-        AxTChart1.Axis.Left.SetMinMax(MinY * 0.9, MaxY * 1.1)
+        AxTChart1.Axis.Left.SetMinMax(MinY * 1.1, MaxY * 1.1)
         ' This is fixed, so only samples 1 to 20 are in view whatever N is.
         AxTChart1.Axis.Bottom.SetMinMax(-1, 20)
     End Sub
