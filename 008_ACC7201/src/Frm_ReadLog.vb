@@ -86,6 +86,8 @@ Public Class Frm_ReadLog
             My.Settings.Series0 = 0
             My.Settings.Series1 = 1
             My.Settings.Series2 = 2
+            My.Settings.Save()
+            Frm_ReadLog_Load(sender, e) '按默认曲线重新加载
         End Try
 
         '第一次开启曲线时显示不正常
