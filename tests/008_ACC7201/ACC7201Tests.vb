@@ -248,4 +248,57 @@ Public Class ACC7201Tests
         page.Close()
         Assert.Null(second)
     End Sub
+
+    ''' <summary>Frm_ReadLog's curve slots (ACC7201 My.Settings Series0..2).</summary>
+    Private Shared Function CurveSlots() As Configuration.ApplicationSettingsBase
+        Return GetType(Frm_ReadLog).Assembly.GetType("ACC7201.My.MySettings").GetProperty("Default").GetValue(Nothing)
+    End Function
+
+    ''' <summary>Black Box page: 60 samples with Temp. at temp; curve slots set to slots; Curve clicked; act runs on the curve dialog and its chart.</summary>
+    Private Shared Sub OnCurveDialog(ByVal slots() As Integer, ByVal temp As String, ByVal act As Action(Of Form, Object))
+        For i As Integer = 0 To 2
+            CurveSlots()("Series" & i) = slots(i)
+        Next
+        Dim p As Common = NewPlugin("ACC7201")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Black Box", True)(0)))
+        ReDim Mod_MoreEvent.MoreEventRecord_Small(59)
+        For i As Integer = 0 To 59
+            Mod_MoreEvent.MoreEventRecord_Small(i).水温 = temp
+        Next
+        CType(Common.fr, Frm_DataAnalysis).ReadLog_Small()
+        OnDialog(Of Frm_ReadLog)(Sub(f)
+                                     act(f, f.Controls.Find("AxTChart1", True)(0))
+                                     f.Close()
+                                 End Sub)
+        CType(Common.fr.Controls.Find("Button3", True)(0), Button).PerformClick()
+        Common.fr.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CurveDialog_WithOnlyTheFirstSlotSaved_DrawsThatCurveOnce()
+        Dim second As Boolean = True
+        OnCurveDialog({0, -1, -1}, "80", Sub(f, chart) second = chart.Series(1).Active)
+        Assert.False(second)
+        Assert.Equal(-1, CurveSlots()("Series1"))
+    End Sub
+
+    <Fact>
+    Public Sub CurveDialog_NegativeTemp_StaysInsideTheLeftAxis()
+        Dim bottom As Double = 0
+        OnCurveDialog({1, 2, 3}, "-100", Sub(f, chart) bottom = chart.Axis.Left.Minimum)
+        Assert.True(bottom <= -100, "left axis minimum " & bottom)
+    End Sub
+
+    <Fact>
+    Public Sub CurveDialog_SavedSlotBeyondTheList_ChecksWhatTheSlotsHold()
+        Dim checkedItems As String = "", slots As String = ""
+        OnCurveDialog({0, 20, -1}, "80",
+                      Sub(f, chart)
+                          checkedItems = String.Join(",", CType(f.Controls.Find("ListView1", True)(0), ListView).CheckedIndices.Cast(Of Integer)())
+                          slots = String.Join(",", {0, 1, 2}.Select(Function(i) CurveSlots()("Series" & i)).Where(Function(x) x <> -1))
+                      End Sub)
+        Assert.Equal(slots, checkedItems)
+    End Sub
 End Class
