@@ -621,7 +621,7 @@ ReadWritePic_Error:
                 Return True
             End If
             ReDim EventRecord(num - 1)
-            ReadOk = ReadWriteData(ModAddr, &H3, &H2712, 6 * num, 0)
+            ReadOk = ReadWriteData(ModAddr, &H3, &H2712, 5 * num, 0)
 
             If Not ReadOk Then
                 Return False

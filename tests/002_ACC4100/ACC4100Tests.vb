@@ -255,6 +255,15 @@ Public Class ACC4100DeviceTests
     End Sub
 
     <Fact>
+    Public Sub EventLog_ReadsFiveWordsARecord_NotPastTheLog()
+        Connected("ACC4100")
+        Assert.True(Common_ACC4100.ReadWriteData(0, 6, 10000, 3, 0))   ' the preset's three records, also after a clear
+        Assert.True(Common_ACC4100.ReadEventlog())
+        Assert.Equal(3 * 5, Common.InData.Length)
+        Assert.Equal("2026-12-14", Define_ACC4100.EventRecord(0).EventDate)
+    End Sub
+
+    <Fact>
     Public Sub DateTimePage_WritesTheClock()
         Dim p As Common = Connected("ACC4100")
         Define_ACC4100.JZDataBuf = New Long() {27, 1, 2, 5, 3, 4, 5}
