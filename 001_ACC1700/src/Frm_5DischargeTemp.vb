@@ -35,9 +35,9 @@ Public Class Frm_5DischargeTemp
     ''' </summary>
     Private Sub ReadValue()
         Try
-            ' A stored value that is not a valid item index throws here, and the later fields are
-            ' then left unread.
-            Me.ComboBox3.SelectedIndex = CInt(BigConfig_Sensor.ConfigList(343).IndataValue)
+            ' A stored value that is not a valid item index is not applied, and the later fields
+            ' are still read.
+            If BigConfig_Sensor.ConfigList(343).IndataValue < Me.ComboBox3.Items.Count Then Me.ComboBox3.SelectedIndex = CInt(BigConfig_Sensor.ConfigList(343).IndataValue)
             ' Only a stored 1 checks the box. Any other value unchecks it, and saving turns it
             ' into 0.
             Me.CheckBox2.Checked = IIf(BigConfig_Sensor.ConfigList(345).IndataValue = 1, True, False)
@@ -56,8 +56,9 @@ Public Class Frm_5DischargeTemp
     ''' 将控件值写入模块
     ''' </summary>
     Private Sub WriteValue()
-        ' Indexes 343 and 345 to 352 are written. Index 344 is not touched by this page.
-        BigConfig_Sensor.ConfigList(343).IndataValue = Me.ComboBox3.SelectedIndex       '信号来源
+        ' Indexes 343 (while an item is selected) and 345 to 352 are written. Index 344 is not
+        ' touched by this page.
+        If Me.ComboBox3.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(343).IndataValue = Me.ComboBox3.SelectedIndex       '信号来源
         BigConfig_Sensor.ConfigList(345).IndataValue = IIf(Me.CheckBox2.Checked, 1, 0)
         BigConfig_Sensor.ConfigList(346).IndataValue = Cuint16(Me.EditConfig_3.CValue)
         BigConfig_Sensor.ConfigList(347).IndataValue = Cuint16(Me.EditConfig_4.CValue)

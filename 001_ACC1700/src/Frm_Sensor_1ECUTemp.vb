@@ -32,9 +32,8 @@ Partial Public Class Frm_Sensor_1ECUTemp
     Private Sub ReadValue()
         Try
             ' Slot 300 holds the combo index, so AddComboItem must run first. An out-of-range
-            ' value throws, and because one Try covers the whole read, every control after the
-            ' failing line keeps its old value.
-            ComboBox3.SelectedIndex = CInt(BigConfig_Sensor.ConfigList(300).IndataValue)
+            ' value is not applied, and the controls after it are still read.
+            If BigConfig_Sensor.ConfigList(300).IndataValue < ComboBox3.Items.Count Then ComboBox3.SelectedIndex = CInt(BigConfig_Sensor.ConfigList(300).IndataValue)
 
             ' Only a stored 1 checks the box. Any other value unchecks it.
             CheckBox1.Checked = IIf(BigConfig_Sensor.ConfigList(301).IndataValue = 1, True, False)
@@ -71,9 +70,8 @@ Partial Public Class Frm_Sensor_1ECUTemp
     End Sub
     Private Sub WriteValue()
         Try
-            ' A SelectedIndex of -1 makes CUShort throw. The error is caught, so none of the later
-            ' slots are written.
-            BigConfig_Sensor.ConfigList(300).IndataValue = CUShort(ComboBox3.SelectedIndex)
+            ' With no item selected, slot 300 keeps its stored value.
+            If ComboBox3.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(300).IndataValue = CUShort(ComboBox3.SelectedIndex)
 
             ' Stores the check state as 1 or 0, which is the form ReadValue expects.
             BigConfig_Sensor.ConfigList(301).IndataValue = IIf(CheckBox1.Checked, 1, 0)

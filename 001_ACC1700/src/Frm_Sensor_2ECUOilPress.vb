@@ -24,7 +24,7 @@ Public Class Frm_Sensor_2ECUOilPress
     End Sub
     Private Sub ReadValue()
         Try
-            ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(320).IndataValue
+            If BigConfig_Sensor.ConfigList(320).IndataValue < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(320).IndataValue
             CheckBox1.Checked = IIf(BigConfig_Sensor.ConfigList(321).IndataValue = 1, True, False)
             EditConfig_1.CValue = BigConfig_Sensor.ConfigList(322).IndataValue
             EditConfig_2.CValue = BigConfig_Sensor.ConfigList(323).IndataValue
@@ -37,7 +37,7 @@ Public Class Frm_Sensor_2ECUOilPress
         End Try
     End Sub
     Private Sub WriteValue()
-        BigConfig_Sensor.ConfigList(320).IndataValue = ComboBox1.SelectedIndex
+        If ComboBox1.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(320).IndataValue = ComboBox1.SelectedIndex
         BigConfig_Sensor.ConfigList(321).IndataValue = IIf(CheckBox1.Checked, 1, 0)
         BigConfig_Sensor.ConfigList(322).IndataValue = EditConfig_1.CValue
         BigConfig_Sensor.ConfigList(323).IndataValue = EditConfig_2.CValue

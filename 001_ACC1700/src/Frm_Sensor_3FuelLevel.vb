@@ -24,7 +24,7 @@ Public Class Frm_Sensor_3FuelLevel
     End Sub
     Private Sub ReadValue()
         Try
-            ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(328).IndataValue
+            If BigConfig_Sensor.ConfigList(328).IndataValue < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(328).IndataValue
             CheckBox1.Checked = IIf(BigConfig_Sensor.ConfigList(329).IndataValue = 1, True, False)
             EditConfig_1.CValue = BigConfig_Sensor.ConfigList(330).IndataValue
             EditConfig_2.CValue = BigConfig_Sensor.ConfigList(331).IndataValue
@@ -36,7 +36,7 @@ Public Class Frm_Sensor_3FuelLevel
         End Try
     End Sub
     Private Sub WriteValue()
-        BigConfig_Sensor.ConfigList(328).IndataValue = ComboBox1.SelectedIndex
+        If ComboBox1.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(328).IndataValue = ComboBox1.SelectedIndex
         BigConfig_Sensor.ConfigList(329).IndataValue = IIf(CheckBox1.Checked, 1, 0)
         BigConfig_Sensor.ConfigList(330).IndataValue = EditConfig_1.CValue
         BigConfig_Sensor.ConfigList(331).IndataValue = EditConfig_2.CValue

@@ -29,8 +29,8 @@ Public Class Frm_Sensor_4DischargePressure
     Private Sub ReadValue()
         Try
             ' The combo items must already exist, since the stored value is used as an item index.
-            ' An out-of-range value throws, and the remaining fields are then left unloaded.
-            ComboBox3.SelectedIndex = BigConfig_Sensor.ConfigList(335).IndataValue
+            ' An out-of-range value is not applied, and the remaining fields are still loaded.
+            If BigConfig_Sensor.ConfigList(335).IndataValue < ComboBox3.Items.Count Then ComboBox3.SelectedIndex = BigConfig_Sensor.ConfigList(335).IndataValue
             ' Only a stored 1 checks the box. Any other value clears it.
             CheckBox5.Checked = IIf(BigConfig_Sensor.ConfigList(340).IndataValue = 1, True, False)
             EditConfig_11.CValue = BigConfig_Sensor.ConfigList(341).IndataValue
@@ -47,8 +47,8 @@ Public Class Frm_Sensor_4DischargePressure
     ''' There is no Try here, so a failed assignment reaches the calling event handler.
     ''' </summary>
     Private Sub WriteValue()
-        ' If no item is selected, -1 is written.
-        BigConfig_Sensor.ConfigList(335).IndataValue = ComboBox3.SelectedIndex
+        ' If no item is selected, the stored value is kept.
+        If ComboBox3.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(335).IndataValue = ComboBox3.SelectedIndex
         BigConfig_Sensor.ConfigList(340).IndataValue = IIf(CheckBox5.Checked, 1, 0)
         BigConfig_Sensor.ConfigList(341).IndataValue = EditConfig_11.CValue
         BigConfig_Sensor.ConfigList(342).IndataValue = EditConfig_12.CValue

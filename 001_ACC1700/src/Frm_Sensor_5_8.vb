@@ -57,7 +57,7 @@ Public Class Frm_Sensor_5_8
     End Sub
     Private Sub ReadValue()
         Try
-            ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(Base + 0).IndataValue
+            If BigConfig_Sensor.ConfigList(Base + 0).IndataValue < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(Base + 0).IndataValue
             EditConfig_1.CValue = BigConfig_Sensor.ConfigList(Base + 1).IndataValue
             EditConfig_2.CValue = BigConfig_Sensor.ConfigList(Base + 2).IndataValue
             EditConfig_3.CValue = BigConfig_Sensor.ConfigList(Base + 4).IndataValue
@@ -82,7 +82,7 @@ Public Class Frm_Sensor_5_8
         End Try
     End Sub
     Private Sub WriteValue()
-        BigConfig_Sensor.ConfigList(Base + 0).IndataValue = ComboBox1.SelectedIndex
+        If ComboBox1.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(Base + 0).IndataValue = ComboBox1.SelectedIndex
         BigConfig_Sensor.ConfigList(Base + 1).IndataValue = EditConfig_1.CValue
         BigConfig_Sensor.ConfigList(Base + 2).IndataValue = EditConfig_2.CValue
         BigConfig_Sensor.ConfigList(Base + 4).IndataValue = EditConfig_3.CValue

@@ -23,7 +23,7 @@ Public Class Frm_Sensor_3FuelLevel
 
     Private Sub ReadValue()
         Try
-            ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(97).IndataValue
+            If BigConfig_Sensor.ConfigList(97).IndataValue < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(97).IndataValue
             EditConfig_1.CValue = BigConfig_Sensor.ConfigList(96).IndataValue
             EditConfig_2.CValue = BigConfig_Sensor.ConfigList(98).IndataValue
             EditConfig_3.CValue = BigConfig_Sensor.ConfigList(99).IndataValue
@@ -50,7 +50,7 @@ Public Class Frm_Sensor_3FuelLevel
 
     Private Sub WriteValue()
         Try
-            BigConfig_Sensor.ConfigList(97).IndataValue = ComboBox1.SelectedIndex
+            If ComboBox1.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(97).IndataValue = ComboBox1.SelectedIndex
             BigConfig_Sensor.ConfigList(96).IndataValue = EditConfig_1.CValue
             BigConfig_Sensor.ConfigList(98).IndataValue = EditConfig_2.CValue
             BigConfig_Sensor.ConfigList(99).IndataValue = EditConfig_3.CValue

@@ -23,7 +23,7 @@ Public Class Frm_Sensor_4DischargePressure
 
     Private Sub ReadValue()
         Try
-            ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(141).IndataValue
+            If BigConfig_Sensor.ConfigList(141).IndataValue < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(141).IndataValue
             EditConfig_1.CValue = BigConfig_Sensor.ConfigList(140).IndataValue
             EditConfig_2.CValue = BigConfig_Sensor.ConfigList(142).IndataValue
             EditConfig_3.CValue = BigConfig_Sensor.ConfigList(143).IndataValue
@@ -49,7 +49,7 @@ Public Class Frm_Sensor_4DischargePressure
 
     Private Sub WriteValue()
         Try
-            BigConfig_Sensor.ConfigList(141).IndataValue = ComboBox1.SelectedIndex
+            If ComboBox1.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(141).IndataValue = ComboBox1.SelectedIndex
             BigConfig_Sensor.ConfigList(140).IndataValue = EditConfig_1.CValue
             BigConfig_Sensor.ConfigList(142).IndataValue = EditConfig_2.CValue
             BigConfig_Sensor.ConfigList(143).IndataValue = EditConfig_3.CValue

@@ -28,8 +28,8 @@ Public Class Frm_Sensor_5_8
 
     Private Sub ReadValue()
         Try
-            ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(B + 0).IndataValue
-            ComboBox2.SelectedIndex = BigConfig_Sensor.ConfigList(B + 1).IndataValue
+            If BigConfig_Sensor.ConfigList(B + 0).IndataValue < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(B + 0).IndataValue
+            If BigConfig_Sensor.ConfigList(B + 1).IndataValue < ComboBox2.Items.Count Then ComboBox2.SelectedIndex = BigConfig_Sensor.ConfigList(B + 1).IndataValue
             EditConfig_1.CValue = BigConfig_Sensor.ConfigList(B + 2).IndataValue
             EditConfig_2.CValue = BigConfig_Sensor.ConfigList(B + 3).IndataValue
             EditConfig_3.CValue = BigConfig_Sensor.ConfigList(B + 4).IndataValue
@@ -63,8 +63,8 @@ Public Class Frm_Sensor_5_8
 
     Private Sub WriteValue()
         Try
-            BigConfig_Sensor.ConfigList(B + 0).IndataValue = ComboBox1.SelectedIndex
-            BigConfig_Sensor.ConfigList(B + 1).IndataValue = ComboBox2.SelectedIndex
+            If ComboBox1.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(B + 0).IndataValue = ComboBox1.SelectedIndex
+            If ComboBox2.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(B + 1).IndataValue = ComboBox2.SelectedIndex
             BigConfig_Sensor.ConfigList(B + 2).IndataValue = EditConfig_1.CValue
             BigConfig_Sensor.ConfigList(B + 3).IndataValue = EditConfig_2.CValue
             BigConfig_Sensor.ConfigList(B + 4).IndataValue = EditConfig_3.CValue

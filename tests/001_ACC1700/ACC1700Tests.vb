@@ -36,6 +36,22 @@ Public Class ACC1700Tests
     End Sub
 
     <Fact>
+    Public Sub ASignalSourceOutOfTheList_LeavesTheOtherDischargePressureSettingsAsStored()
+        Dim p As Common = NewPlugin("ACC1700")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        Dim s As BigConfig = Define_ACC1700.BigConfig_Sensor
+        s.ConfigList(335).IndataValue = 9     ' the list has six sources
+        s.ConfigList(341).IndataValue = 77
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("OutletPressSensor", True)(0)))
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Timer", True)(0)))
+        Common.fr.Close()
+        Assert.Equal(CUShort(77), s.ConfigList(341).IndataValue)
+        Assert.Equal(CUShort(9), s.ConfigList(335).IndataValue)
+        s.ConfigList(335).IndataValue = 0
+    End Sub
+
+    <Fact>
     Public Sub SaveAs_ThenOpen_GivesTheSameValues_AndAnotherModelsFileIsRefused()
         Dim p As Common = NewPlugin("ACC1700")
         Dim f As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".hgm")

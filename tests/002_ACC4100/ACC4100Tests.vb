@@ -39,6 +39,23 @@ Public Class ACC4100Tests
         Common.fr.Close()
     End Sub
 
+    <Fact>
+    Public Sub ASignalTypeOutOfTheList_LeavesTheOtherDischargePressureSettingsAsStored()
+        Dim p As Common = NewPlugin("ACC4100")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        Dim s As BigConfig = Define_ACC4100.BigConfig_Sensor
+        s.ConfigList(141).IndataValue = 99    ' the list has sixteen types
+        s.ConfigList(140).IndataValue = 77
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("OutletPressSensor", True)(0)))
+        Assert.Equal(77L, CType(Common.fr.Controls.Find("EditConfig_1", True)(0), EditConfig_).CValue)
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Timer", True)(0)))
+        Common.fr.Close()
+        Assert.Equal(CUShort(77), s.ConfigList(140).IndataValue)
+        Assert.Equal(CUShort(99), s.ConfigList(141).IndataValue)
+        s.ConfigList(141).IndataValue = 0
+    End Sub
+
     <Theory>
     <InlineData("ACC4100", "ACC4100B")>
     <InlineData("ACC4100A", "ACC4100")>
