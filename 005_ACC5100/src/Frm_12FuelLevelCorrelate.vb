@@ -52,8 +52,8 @@ Public Class Frm_12FuelLevelCorrelate
 
     Private Sub WriteValue()
         Try
-            ' If nothing is selected, -1 is written.
-            Define_ACC5100.BigConfig_Sensor.ConfigList(557).IndataValue = ComboBox1.SelectedIndex
+            ' If nothing is selected, the stored value is kept.
+            If ComboBox1.SelectedIndex >= 0 Then Define_ACC5100.BigConfig_Sensor.ConfigList(557).IndataValue = ComboBox1.SelectedIndex
             Define_ACC5100.BigConfig_Sensor.ConfigList(549).IndataValue = IIf(CheckBox3.Checked, 1, 0)
             Define_ACC5100.BigConfig_Sensor.ConfigList(550).IndataValue = EditConfig_6.CValue
             Define_ACC5100.BigConfig_Sensor.ConfigList(551).IndataValue = EditConfig_7.CValue

@@ -50,8 +50,8 @@ Public Class Frm_13DischargePressure
     End Sub
     Private Sub WriteValue()
         Try
-            ' With nothing selected this writes -1.
-            BigConfig_Sensor.ConfigList(558).IndataValue = ComboBox1.SelectedIndex
+            ' With nothing selected the stored value is kept.
+            If ComboBox1.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(558).IndataValue = ComboBox1.SelectedIndex
             BigConfig_Compressor.ConfigList(10).IndataValue = IIf(CheckBox5.Checked, 1, 0)
             ' Values are written even while their panel is disabled.
             BigConfig_Compressor.ConfigList(11).IndataValue = EditConfig_11.CValue

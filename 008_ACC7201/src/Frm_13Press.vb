@@ -26,9 +26,8 @@ Public Class Frm_13Press
     End Sub
     Private Sub ReadValue()
         Try
-            ' One exception here skips every later assignment, so the controls below keep their
-            ' previous values.
-            ComboBox1.SelectedIndex = Define_ACC7200.BigConfig_Sensor.ConfigList(474).IndataValue
+            ' A stored value outside the list is not applied, and the controls below are still read.
+            If Define_ACC7200.BigConfig_Sensor.ConfigList(474).IndataValue < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = Define_ACC7200.BigConfig_Sensor.ConfigList(474).IndataValue
             ' Only 1 counts as enabled, matching the 1/0 that WriteValue stores. Setting Checked
             ' also enables or disables Panel6.
             CheckBox5.Checked = IIf(Define_ACC7200.BigConfig_Sensor.ConfigList(460).IndataValue = 1, True, False)
@@ -48,8 +47,8 @@ Public Class Frm_13Press
     End Sub
     Private Sub WriteValue()
         Try
-            ' With no selection this writes -1.
-            Define_ACC7200.BigConfig_Sensor.ConfigList(474).IndataValue = ComboBox1.SelectedIndex
+            ' With no selection the stored value is kept.
+            If ComboBox1.SelectedIndex >= 0 Then Define_ACC7200.BigConfig_Sensor.ConfigList(474).IndataValue = ComboBox1.SelectedIndex
             Define_ACC7200.BigConfig_Sensor.ConfigList(460).IndataValue = IIf(CheckBox5.Checked, 1, 0)
             Define_ACC7200.BigConfig_Sensor.ConfigList(461).IndataValue = EditConfig_11.CValue
             Define_ACC7200.BigConfig_Sensor.ConfigList(462).IndataValue = EditConfig_12.CValue

@@ -56,8 +56,8 @@ Public Class Frm_14Temp
     Private Sub WriteValue()
 
         Try
-            ' With nothing selected, SelectedIndex is -1 and -1 is stored.
-            BigConfig_Sensor.ConfigList(475).IndataValue = ComboBox1.SelectedIndex
+            ' With nothing selected the stored value is kept.
+            If ComboBox1.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(475).IndataValue = ComboBox1.SelectedIndex
             ' Stored as 1 or 0 to match the = 1 test in ReadValue.
             BigConfig_Sensor.ConfigList(463).IndataValue = IIf(CheckBox5.Checked, 1, 0)
             BigConfig_Sensor.ConfigList(464).IndataValue = EditConfig_11.CValue

@@ -29,10 +29,9 @@ Public Class Frm_15Fule
     End Sub
 
     Private Sub ReadValue()
-        ' One Try covers all fields, so a failure on an earlier item leaves the later controls
-        ' unchanged.
+        ' A stored value outside the list is not applied, and the later controls are still read.
         Try
-            ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(473).IndataValue
+            If BigConfig_Sensor.ConfigList(473).IndataValue < ComboBox1.Items.Count Then ComboBox1.SelectedIndex = BigConfig_Sensor.ConfigList(473).IndataValue
             ' Only a stored 1 checks the box; the CheckedChanged handler then enables or disables
             ' Panel4 to match.
             CheckBox3.Checked = IIf(BigConfig_Sensor.ConfigList(450).IndataValue = 1, True, False)
@@ -50,8 +49,8 @@ Public Class Frm_15Fule
 
     Private Sub WriteValue()
         Try
-            ' With no selection, SelectedIndex is -1 and that is stored.
-            BigConfig_Sensor.ConfigList(473).IndataValue = ComboBox1.SelectedIndex
+            ' With no selection the stored value is kept.
+            If ComboBox1.SelectedIndex >= 0 Then BigConfig_Sensor.ConfigList(473).IndataValue = ComboBox1.SelectedIndex
             BigConfig_Sensor.ConfigList(450).IndataValue = IIf(CheckBox3.Checked, 1, 0)
             BigConfig_Sensor.ConfigList(451).IndataValue = EditConfig_6.CValue
             BigConfig_Sensor.ConfigList(452).IndataValue = EditConfig_7.CValue

@@ -190,4 +190,18 @@ Public Class ACC5100Tests
             Disconnect(procs)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ACorrelatedSensorOutOfTheList_KeepsTheEditsOfTheDischargePressurePage()
+        Dim p As Common = NewPlugin("ACC5100")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        Define_ACC5100.BigConfig_Sensor.ConfigList(558).IndataValue = 99
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("DischargePressure", True)(0)))
+        CType(Common.fr.Controls.Find("EditConfig_11", True)(0), EditConfig_).CValue = 880
+        Common.fr.Close()
+        Dim kept() As UShort = {Define_ACC5100.BigConfig_Compressor.ConfigList(11).IndataValue, Define_ACC5100.BigConfig_Sensor.ConfigList(558).IndataValue}
+        Define_ACC5100.BigConfig_Sensor.ConfigList(558).IndataValue = 0
+        Assert.Equal(New UShort() {880, 99}, kept)
+    End Sub
 End Class

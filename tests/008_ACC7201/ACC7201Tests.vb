@@ -301,4 +301,24 @@ Public Class ACC7201Tests
                       End Sub)
         Assert.Equal(slots, checkedItems)
     End Sub
+
+    <Fact>
+    Public Sub ACorrelatedSensorOutOfTheList_StillLoadsAndKeepsTheEditsOfItsPage()
+        Dim p As Common = NewPlugin("ACC7201")
+        Dim tv As New TreeView
+        p.LoadTree(tv)
+        Dim s As BigConfig = Define_ACC7200.BigConfig_Sensor
+        s.ConfigList(474).IndataValue = 99
+        s.ConfigList(461).IndataValue = 770
+        p.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find("Press", True)(0)))
+        Dim box As EditConfig_ = CType(Common.fr.Controls.Find("EditConfig_11", True)(0), EditConfig_)
+        Dim shownValue As Long = box.CValue
+        box.CValue = 880
+        Common.fr.Close()
+        Dim kept() As UShort = {s.ConfigList(461).IndataValue, s.ConfigList(474).IndataValue}
+        s.ConfigList(474).IndataValue = 0
+        Assert.Equal(770L, shownValue)
+        Assert.Equal(New UShort() {880, 99}, kept)
+        Assert.Empty(Shown)
+    End Sub
 End Class
